@@ -1,0 +1,202 @@
+Option Explicit On
+Imports System.Data.OleDb
+
+Partial Public Class InsNomi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents HScrollBar1 As System.Windows.Forms.HScrollBar
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape4 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents NuovoIns As System.Windows.Forms.Button
+    Friend WithEvents Vedi As System.Windows.Forms.Button
+    Friend WithEvents ModiCli As System.Windows.Forms.Button
+    Friend WithEvents SalvaCli As System.Windows.Forms.Button
+    Friend WithEvents Cestino As System.Windows.Forms.Button
+    Friend WithEvents USCITA As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents FrecDestra As System.Windows.Forms.Button
+    Friend WithEvents ShapeContainer3 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents AffiglNaz As System.Windows.Forms.GroupBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+
+    Public Sub inizia()
+        ' Marks the entry as new only when TextBox10 is zero and not above TextBox8; Label36 keeps
+        ' the value because TextBox1_Validated reads provenienza back from it.
+        If Val(TextBox10.Text) = 0 And Val(TextBox10.Text) <= Val(TextBox8.Text) Then
+            provenienza = "nuovo"
+            Label36.Text = provenienza
+        End If
+        ' Coming from the tax-code lookup, the name is built as surname then name; Azione is
+        ' switched to SOCI so this copy does not run again.
+        If Azione = "CODICEFISCALE" Then
+            provenienza = "nuovo"
+
+            NUOVO()
+            TextBox1.Text = CODFIS.TxtCognome.Text + " " + CODFIS.TxtNome.Text
+            TextBox7.Text = CODFIS.TxtCF.Text
+            TextBox13.Text = CODFIS.TxtDT.Text
+            Azione = "SOCI"
+
+            ' xcf is cleared before controllacf so an earlier result cannot reject this code; "no"
+            ' clears the code and skips the year and label setup below.
+            cof = TextBox7.Text
+            xcf = ""
+            controllacf()
+            If xcf = "no" Then
+                TextBox7.Text = ""
+                Exit Sub
+            End If
+
+            ' The year fields are set from today's date only on this path.
+            d = Now
+            gg = d.Day
+            mm = d.Month
+            aaaa = d.Year
+            TextBox12.Text = aaaa
+            TextBox23.Text = aaaa
+            anno = aaaa
+        End If
+
+        ' trovadescrizioni works from CODICE and leaves its result in TipoPre, so CODICE must be
+        ' set before each call and TipoPre read right after, before the next call overwrites it.
+        Label26.Text = CodAddTess
+        Label27.Text = DescrAddTess
+        CODICE = CodAddTess
+        trovadescrizioni()
+        Label10.Text = TipoPre
+        Label32.Text = CodTesAFF
+        Label33.Text = DesTesAFF
+        CODICE = CodTesAFF
+        trovadescrizioni()
+        Label14.Text = TipoPre
+
+        Label35.Visible = False
+        ComboBox3.Visible = False
+        Label34.Visible = False
+        TextBox18.Visible = False
+        ComboBox2.Visible = False
+        Label34.Visible = False
+        Label35.Visible = False
+        ' The forward button is shown only when mm is 12.
+        If Val(mm) = 12 Then
+            FrecDestra.Visible = True
+        End If
+        NUOVO()
+
+    End Sub
+
+    Private Sub InsNomi_Load(sender As Object, e As EventArgs)
+        ' A failing image load jumps to label 2, skipping the remaining logo loads but still
+        ' filling the centre details.
+        On Error GoTo 2
+        Width = 1000
+        Height = 700
+
+        ' Dir returns an empty string for a missing file, so the built-in logo is used instead.
+        If Dir(cartel) <> "" Then
+            Logo1.Image = Image.FromFile(cartel)
+        Else
+            Logo1.Image = My.Resources.LogoCentro
+        End If
+
+        If Dir(carte1) <> "" Then
+            Logo2.Image = Image.FromFile(carte1)
+        Else
+            Logo2.Image = My.Resources.LogoCentro
+        End If
+
+2:
+        Label41.Text = NomeCentro
+        Label42.Text = Via_Ce
+        Label43.Text = Citta_Ce
+        Label76.Text = TipoAssoc
+
+        TextBox1.Focus()
+        PictureBox1.Image = My.Resources.IconaBaseV
+        If Dir(carte2) <> "" Then
+            PictureBox2.Image = Image.FromFile(carte2)
+        Else
+            PictureBox2.Image = My.Resources.IconaBaseV
+        End If
+
+        ' On these paths FrecDestra keeps the visibility set by inizia.
+        If provenienza = "CODICEFISCALE" Then Exit Sub
+        If Azione = "PASSAGGIO" Then Exit Sub
+        FrecDestra.Visible = False
+    End Sub
+
+    Private Sub USCITA_Click(sender As System.Object, e As System.EventArgs) Handles USCITA.Click
+        ' Hiding keeps this form instance and its field values for the next show.
+        Paginiz.Show()
+        Me.Hide()
+    End Sub
+
+    Private Sub TextBox1_Validated(sender As Object, e As EventArgs) Handles TextBox1.Validated
+        ' Closed first so Open below does not fail on a connection left open.
+        ConnessioneS.Close()
+        provenienza = Label36.Text
+        If provenienza = "modifica" Then Exit Sub
+        If TextBox1.Text = "-" Or TextBox1.Text = "" Then Exit Sub
+        ' e.g. "d'amico" becomes "D AMICO" before the lookup.
+        TextBox1.Text = Replace(TextBox1.Text, "'", " ")
+        TextBox1.Text = UCase(TextBox1.Text)
+        inserim = "NO"
+        TextBox1.Text = UCase(TextBox1.Text)
+        nome = TextBox1.Text
+
+        ' OleDb parameters are positional, so the name fills the single ? placeholder.
+        Dim str As New OleDbCommand("SELECT * From soci Where soci.NomeSocio=?")
+        str.Parameters.AddWithValue("?", nome)
+        ConnessioneS.Open()
+        str.Connection = ConnessioneS
+        rst = str.ExecuteReader
+        While rst.Read = True
+            TextBox1.Text = rst("NomeSocio")
+            inserim = "SI"
+        End While
+        ConnessioneS.Close()
+        ' A match ticks CheckBox4, blocks saving and clears the name for re-entry.
+        If inserim = "SI" Then
+            MsgBox("NOMINATIVO GIA' INSERITO ", MsgBoxStyle.Information, "CONTROLLO INSERIMENTI")
+            CheckBox4.Checked = True
+            SalvaCli.Enabled = False
+            TextBox1.Text = ""
+            TextBox1.Focus()
+        End If
+    End Sub
+
+    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
+        trovasoci()
+    End Sub
+
+End Class

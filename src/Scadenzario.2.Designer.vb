@@ -1,0 +1,4 @@
+Partial Class Scadenzario
+    Inherits System.Windows.Forms.Form
+
+End Class
