@@ -42,8 +42,8 @@ Public Class CaricaLoghi
         ' dir is shared with ListBox1_SelectedIndexChanged and trovafile.
         dir = DirectCast(FoldersList.SelectedItem, System.IO.DirectoryInfo)
         ' The trailing backslash lets the subfolder name be appended directly.
-        CartNuova = Disco & dir.ToString & "\"
-        TextBox1.Text = Disco & dir.ToString
+        CartNuova = Disco & dir.Name & "\"
+        TextBox1.Text = Disco & dir.Name
         ListBox1.Items.Clear()
         For Each dir1 As System.IO.DirectoryInfo In dir.GetDirectories()
             ListBox1.Items.Add(dir1)
@@ -52,7 +52,7 @@ Public Class CaricaLoghi
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         FilesList.Items.Clear()
         dir = DirectCast(ListBox1.SelectedItem, System.IO.DirectoryInfo)
-        SotDir = CartNuova & dir.ToString & "\"
+        SotDir = CartNuova & dir.Name & "\"
         TextBox1.Text = SotDir
         trovafile()
     End Sub
@@ -120,7 +120,7 @@ Public Class CaricaLoghi
         End If
     End Sub
     Private Sub FilesList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilesList.SelectedIndexChanged
-        FILE = FilesList.SelectedItem.ToString
+        FILE = FilesList.SelectedItem.Name
 
         ' SotDir ends with a backslash, so the file name joins it directly.
         TextBox1.Text = SotDir.ToString & FILE
@@ -392,7 +392,7 @@ L0:
         End If
         If Logo2.Checked = True Then
             pip = CartDest & "\logocom" & Estens
-            nomefile = CartDest & "\loghi\logocom" & Estens
+            nomefile = "logocom" & "-" & Estens
         End If
         If Immag_EVE.Checked = True Then
             pip = CartDest & "\FotoEve" & Estens
@@ -404,15 +404,13 @@ L0:
         ' Kept for the delete message and for chiudi_processo.
         filedachiude = pip
 
-        ' The existing file is moved to nomefile before the answer is read, so it leaves pip
-        ' whether the user says yes or no. nomefile has no folder except for Logo2, so it lands in
-        ' the current directory, e.g. "IconaBase-.jpg".
+        ' On Yes the existing file is moved aside in the same folder, e.g. "IconaBase-.jpg".
         If System.IO.File.Exists(pip) Then
             risposta = MsgBox("il File esiste !!  ---  Vuoi Cancellarlo  SI/NO ", MsgBoxStyle.YesNo)
-            My.Computer.FileSystem.MoveFile(pip, nomefile)
 
             ' 6 is the Yes result of MsgBox. On No the method returns and nothing is copied.
             If risposta = 6 Then
+                My.Computer.FileSystem.MoveFile(pip, CartDest & "\" & nomefile, True)
                 If Logo1.Checked = True Then
                     Logo1.Image = My.Resources.LogoCentro
                 End If
@@ -433,16 +431,16 @@ L0:
         ' Only the base icon, the two header logos and the event photo are pushed to Paginiz. The
         ' four menu icons are only copied.
         If Gest_LogoB.Checked = True Then
-            Paginiz.Logo3.Image = Image.FromFile(cartelloghi & "IconaBase" & ".jpg")
+            Paginiz.Logo3.Image = Image.FromFile(cartelloghi & "\IconaBase" & ".jpg")
         End If
         If Logo1.Checked = True Then
-            Paginiz.Logo1.Image = Image.FromFile(cartelloghi & "Logo" & ".jpg")
+            Paginiz.Logo1.Image = Image.FromFile(cartelloghi & "\logo" & ".jpg")
         End If
         If Logo2.Checked = True Then
-            Paginiz.Logo2.Image = Image.FromFile(cartelloghi & "LogoCom" & ".jpg")
+            Paginiz.Logo2.Image = Image.FromFile(cartelloghi & "\logocom" & ".jpg")
         End If
         If Immag_EVE.Checked = True Then
-            Paginiz.EventoPross.Image = Image.FromFile(cartelloghi & "FotoEve" & ".jpg")
+            Paginiz.EventoPross.Image = Image.FromFile(cartelloghi & "\FotoEve" & ".jpg")
         End If
     End Sub
     ''' <summary>

@@ -208,7 +208,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
 
         MioDato = ListBox4.SelectedItem
         ' The item has the form "number - name - tax code - amount". elem(0) keeps its trailing
@@ -330,10 +330,10 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub TextBox47_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox47_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox47.Validated
     End Sub
 
-    Private Sub TextBox48_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox48_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox48.Validated
 
         TextBox48.Text = UCase(TextBox48.Text)
 
@@ -365,7 +365,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub ListBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox6.SelectedIndexChanged
 
         CODICE = ListBox6.SelectedItem.ToString()
         ' Only the first four characters of the item are taken as the code.
@@ -383,7 +383,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub CheckBox8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox8_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox8.CheckedChanged
         If CheckBox8.Checked = True Then
             CheckBox8.ForeColor = Color.Black
             CheckBox8.Text = "Stampa la Ricevuta"
@@ -401,7 +401,7 @@ Partial Public Class Contr_Soci
     ''' TextBox13 gets Int(total), shown as 153.00. Label58 keeps the full 153.61. The amount before
     ''' the fee is saved in ContributoAttivo so unchecking can restore it.
     ''' </summary>
-    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
 
         If RadioButton6.Checked = True Then
             BoxPos.Visible = True
@@ -474,7 +474,7 @@ Partial Public Class Contr_Soci
     ''' The other payment modes hide the card box and re-enable saving, which card mode turns off
     ''' until the payment is confirmed.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         If RadioButton3.Checked = True Then
             BoxPos.Visible = False
             SALVACLI.Enabled = True
@@ -482,7 +482,7 @@ Partial Public Class Contr_Soci
         End If
     End Sub
 
-    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
 
         If RadioButton4.Checked = True Then
             BoxPos.Visible = False
@@ -492,7 +492,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
         If RadioButton5.Checked = True Then
             BoxPos.Visible = False
             SALVACLI.Enabled = True

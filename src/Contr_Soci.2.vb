@@ -8,7 +8,7 @@ Partial Public Class Contr_Soci
     ''' provenienza is "RiempiText" or "ControlloArchivioSoci", so it neither recalculates nor
     ''' enables saving then.
     ''' </summary>
-    Private Sub CheckBox4_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox4_Click(sender As System.Object, e As System.EventArgs) Handles CheckBox4.Click
 
         If provenienza = "RiempiText" Then
             Exit Sub

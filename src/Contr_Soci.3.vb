@@ -6,7 +6,7 @@ Partial Public Class Contr_Soci
     ''' Nothing is recalculated while provenienza is PulisciText or RiempiText, or while no name is
     ''' entered.
     ''' </summary>
-    Private Sub CheckBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.Click
         If provenienza = "PulisciText" Then Exit Sub
         If provenienza = "RiempiText" Then Exit Sub
         If TextBox1.Text = "" Then Exit Sub
@@ -78,7 +78,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub CheckBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.Click
         If CheckBox8.Checked = True Then
             CheckBox8.ForeColor = Color.Black : CheckBox8.Text = "Stampa la Ricevuta"
         End If
@@ -89,7 +89,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub CheckBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.Click
         If CheckBox9.Checked = True Then
             ' The current code and description are saved so that unchecking restores them.
             codmov = TextBox9.Text
@@ -113,12 +113,12 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmdEsci_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEsci.Click
         TitoloEvent.Visible = False
         Button2.Visible = True
         USCITA.Visible = True
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' A member lookup needs a chosen event.
         If evento = "" Then
             MESSAGGIO = MsgBox("ATTENZIONE !!!  Devi prima creare o selezionare un evento")

@@ -146,7 +146,6 @@ SALT2:
             rst = comandE.ExecuteReader
 
         End If
-        If provenienza = "LISTA" Then GoTo SALT2
         ' Every path through the body ends in GoTo SALT5, GoTo SALT6 or Exit Sub. Only the first
         ' booking row is ever handled, and the code after the loop runs only when there is none.
         While rst.Read

@@ -51,12 +51,11 @@ Partial Public Class Contr_Soci
             risposta = MsgBox("Il codice fiscane non inserito ", , "CONTROLLO C.F.")
             Exit Sub
         End If
-        Dim Intervallo As Integer = 0
         Dim time1 As DateTime = DateTime.Parse(datnasccli)
         Dim time2 As DateTime = DateTime.Parse(Now.Date)
-        ' Intervallo 0 is DateInterval.Year, so DateDiff counts calendar-year boundaries, not
+        ' DateInterval.Year makes DateDiff count calendar-year boundaries, not
         ' completed birthdays. Someone born in December and checked the following January gets 1.
-        etacli = DateDiff(Intervallo, time1, time2)
+        etacli = DateDiff(DateInterval.Year, time1, time2)
         TextBox29.Text = etacli
         If PrimSoc = 0 And CompagnoSoc <> "-" Then
             TrovaCompagno()
@@ -64,18 +63,18 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CheckBox3.CheckedChanged
         Button6.Visible = True
     End Sub
 
-    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
         TextBox17.Text = ComboBox3.Text
         ComboBox3.Visible = False
         TextBox17.Visible = True
         Button6.Visible = True
     End Sub
 
-    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox4.SelectedIndexChanged
         MioDato = ComboBox4.SelectedItem
 
         elem = Split(MioDato, "-")
@@ -87,7 +86,7 @@ Partial Public Class Contr_Soci
     End Sub
 
 
-    Private Sub ComboBox5_Click(sender As Object, e As EventArgs)
+    Private Sub ComboBox5_Click(sender As Object, e As EventArgs) Handles ComboBox5.Click
         nome = ComboBox5.SelectedItem
         Azione = "CONTRIBUTI"
         Call TrovaNonSocio()
@@ -98,10 +97,9 @@ Partial Public Class Contr_Soci
             DataNascita = TextBox5.Text
             ' The age is computed only when TextBox5 is not empty.
             If DataNascita <> "" Then
-                Dim Intervallo As Integer = 0
-                Dim time1 As DateTime = DateTime.Parse(datnasccli)
+                Dim time1 As DateTime = DateTime.Parse(DataNascita)
                 Dim time2 As DateTime = DateTime.Parse(Now.Date)
-                TextBox29.Text = DateDiff(Intervallo, time1, time2)
+                TextBox29.Text = DateDiff(DateInterval.Year, time1, time2)
             End If
             ComboBox5.Visible = False
             Label31.Visible = False
@@ -114,7 +112,7 @@ Partial Public Class Contr_Soci
         SALVACLI.Visible = True
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button1.Click
         comandobut1()
     End Sub
     Sub comandobut1()
@@ -186,7 +184,7 @@ XXX:
     End Sub
 
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click, AnnIns.Click
         evento = ""
         Call CambiaEvento()
     End Sub
@@ -278,7 +276,7 @@ XXX:
         EVENTOSCELTO.Image = My.Resources.FotoEve
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click
         Call RevocaPren()
     End Sub
     Sub RevocaPren()
@@ -377,22 +375,22 @@ XXX:
         End If
         Call CercaNota()
     End Sub
-    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button4_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button4.Click
         TextBox23.Text = TextBox23.Text + 1
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button5_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button5.Click
         TextBox23.Text = TextBox23.Text - 1
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button6_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button6.Click
         provenienza = "EVENTI"
         InsGruppiSpesa.inizia()
         InsGruppiSpesa.Show()
         Me.Hide()
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button7_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button7.Click
         ' TextBox34 must hold a number, or the conversion throws. CambiaEvento does not touch
         ' TextBox34, so the new year survives the reset and is then copied to AnnoR.
         TextBox34.Text = TextBox34.Text - 1
@@ -401,14 +399,14 @@ XXX:
         CaricaListaTitoli()
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button8_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button8.Click
         TextBox34.Text = TextBox34.Text + 1
         Call CambiaEvento()
         AnnoR = TextBox34.Text
         CaricaListaTitoli()
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button9_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button9.Click, AnnStra.Click
         If evento = "" Then
             MsgBox("Non è stato selezionato nessun evento da annullere")
             Exit Sub
@@ -447,7 +445,7 @@ XXX:
         End If
     End Sub
 
-    Private Sub CONFERMA_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub CONFERMA_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CONFERMA.Click
 
         Call ConfermaAzione()
     End Sub

@@ -42,9 +42,8 @@ Partial Public Class Contr_Soci
             ' comma-decimal culture, "1234,5" becomes 1234.5 and is shown as "1.234,50".
             cifra = CSng(TextBox20.Text)
             TextBox13.Text = Format(cifra, "##,##0.00")
-            ' This assigns the control reference, not the text. From here on TextBox23 is the same
-            ' control as TextBox34, so later reads of TextBox23.Text read TextBox34.
-            Me.TextBox23 = Me.TextBox34
+            ' The management year follows the event's year.
+            Me.TextBox23.Text = Me.TextBox34.Text
             ' Val reads only up to the first character it cannot parse, so "15,00" gives 15 but
             ' "0,50" gives 0. The single-room group is shown only when both values come out above
             ' zero.
@@ -130,7 +129,7 @@ Partial Public Class Contr_Soci
         End If
     End Sub
 
-    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
         nc = ListBox1.TopIndex
         ' The list entry must hold at least three "-" separated parts, otherwise elem(2) is out of
         ' range. Part 0 is trimmed and upper-cased, and part 2 goes to TextBox3.
@@ -142,7 +141,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub ListBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.Click
         nome = ListBox2.SelectedItem
         ListBox2.Visible = False
         TextBox1.Text = nome
@@ -164,7 +163,7 @@ Partial Public Class Contr_Soci
         End If
     End Sub
 
-    Private Sub ListBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox3.Click
         Ricevuta = ListBox3.SelectedItem
         ListBox3.Visible = False
         MioDato = Ricevuta
@@ -203,6 +202,7 @@ Partial Public Class Contr_Soci
             cmd.Parameters.AddWithValue("@DataMov", CStr(DataMovimento))
             cmd.Parameters.AddWithValue("@CodiceGruppo", CStr(CodGrup))
             cmd.Parameters.AddWithValue("@RicevutaStra", CStr(ricev))
+            Connessione.Open()
             cmd.Connection = Connessione
             rst = cmd.ExecuteReader
         End If
@@ -233,7 +233,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub ModEve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ModEve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModEve.Click
         Azione = "Modifica"
 
         CaricaListaNote()
@@ -250,7 +250,7 @@ Partial Public Class Contr_Soci
         VediElenco.Visible = False
     End Sub
 
-    Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifica.Click
         ' Assigning the date to Text formats it with the current culture.
         TextBox8.Text = Now.Date
         Modifica.Visible = False
@@ -267,7 +267,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub NonSoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NonSoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NonSoc.Click
         pulisci_text()
         TextBox1.Visible = True
         TextBox2.Enabled = False
@@ -290,7 +290,7 @@ Partial Public Class Contr_Soci
 
     End Sub
 
-    Private Sub NUOVOEVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NUOVOEVE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NUOVOEVE.Click
         ComboBox2.Items.Clear()
         CaricaListaNote()
         carica_comboevento()
@@ -328,32 +328,32 @@ Partial Public Class Contr_Soci
         TextBox49.Text = IBAN_CE
     End Sub
 
-    Private Sub RadioButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
         If RadioButton3.Checked = True Then
             Assegno.Visible = False
         End If
     End Sub
 
-    Private Sub RadioButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
         If RadioButton4.Checked = True Then
             ' Of the payment options, only RadioButton4 shows the cheque details.
             Assegno.Visible = True
         End If
     End Sub
 
-    Private Sub RadioButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
         If RadioButton5.Checked = True Then
             Assegno.Visible = False
         End If
     End Sub
 
-    Private Sub RadioButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
         If RadioButton6.Checked = True Then
             Assegno.Visible = False
         End If
     End Sub
 
-    Private Sub SALVACLI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SALVACLI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALVACLI.Click
         salva_prenotazione()
     End Sub
 End Class

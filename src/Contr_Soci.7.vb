@@ -82,7 +82,9 @@ Partial Public Class Contr_Soci
 
         If provenienza = "REVOCA" Then
             numprenot = ""
-                numprenot = TextBox45.Text
+            ' A revoke of a whole cancelled event has the booking in TextBox45 (ListBox4); a single
+            ' revoke (Button3) has it in TextBox30.
+            If Azione = "ANNULLA" Then numprenot = TextBox45.Text Else numprenot = TextBox30.Text
 
             TipMov = "A5U"
             DaMov = TextBox22.Text

@@ -354,13 +354,12 @@ Partial Public Class Contr_Soci
 
         ' Without a birth date the age is not computed, but saving is still offered below.
         If datnasccli <> "" And datnasccli <> "-" Then
-            Dim inter As Integer = 0
             ' Date.Parse follows the current culture and throws on text it cannot read.
             Dim dat As Date = Date.Parse(datnasccli)
             d = Now
-            ' inter is 0, which is DateInterval.Year, so the age is the difference in year numbers
+            ' DateInterval.Year makes the age the difference in year numbers
             ' only. A birthday still to come this year is already counted.
-            etacli = DateDiff(inter, dat, Date.Parse(d.Date))
+            etacli = DateDiff(DateInterval.Year, dat, Date.Parse(d.Date))
             TextBox29.Text = etacli
 
         Else
@@ -400,10 +399,11 @@ Partial Public Class Contr_Soci
         EVENTOSCELTO.Image = My.Resources.FotoEve
         Button2.Visible = False
         CambiaEvento()
+        CaricaListaTitoli()
     End Sub
 
     Private Sub ComboBox2_SelectedIndexChanged(sender As System.Object, _
-    e As System.EventArgs)
+    e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
         ' The previous connection is closed before apreconnessioneE opens the archive of the
         ' chosen event.

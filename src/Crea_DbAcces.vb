@@ -68,6 +68,8 @@ Module Crea_DbAcces
         Connessione.Open()
         rst2.Connection = Connessione
         rst = rst2.ExecuteReader
+        rst2.CommandText = "ALTER TABLE VoceMov ADD COLUMN CodiceUnico Counter"
+        rst = rst2.ExecuteReader
         Connessione.Close()
 
     End Sub
@@ -189,6 +191,8 @@ Module Crea_DbAcces
         Connessione.Open()
         rst2.Connection = Connessione
         rst = rst2.ExecuteReader
+        rst2.CommandText = "ALTER TABLE TessereAffiliazione ADD COLUMN ImportoPremio VARCHAR (10)"
+        rst = rst2.ExecuteReader
         Connessione.Close()
     End Sub
     Public Sub AggiungiTab_CodRendicCassa()
@@ -232,6 +236,8 @@ Module Crea_DbAcces
         ConnessioneS.Open()
         rst2.Connection = ConnessioneS
         rst = rst2.ExecuteReader
+        rst2.CommandText = "ALTER TABLE Tessere ADD COLUMN AttBalliGru VARCHAR (50)"
+        rst = rst2.ExecuteReader
         ConnessioneS.Close()
     End Sub
     Public Sub aggiungiFregAttivita()
@@ -267,6 +273,8 @@ Module Crea_DbAcces
         ConnessioneS.Open()
         rst2.Connection = ConnessioneS
         rst = rst2.ExecuteReader
+        rst2.CommandText = "CREATE TABLE CentriSoci (NumeroCentro VARCHAR (5) NOT NULL,NomeCentro VARCHAR (50) NULL,ViaCentro VARCHAR (50) NULL,CapCentro VARCHAR (50) NULL,CittaCentro VARCHAR (50) NULL,TelefonoCentro VARCHAR (50) NULL,ProvinciaCentro VARCHAR (50) NULL,CodFisCentro VARCHAR (50) NULL,EmailCentro VARCHAR (50) NULL)"
+        rst = rst2.ExecuteReader
         ConnessioneS.Close()
     End Sub
     Public Sub AggiungiTBUtenti()
@@ -291,6 +299,8 @@ Module Crea_DbAcces
         rst2 = New OleDbCommand("CREATE TABLE ContrAttiv " & "(" & "Progressivo" & " Counter Constraint Progressivo PRIMARY KEY,CodicAtt VARCHAR (5) NOT NULL,CodicSoc  VARCHAR (5) NOT NULL,ImportContr VARCHAR (10) NOT NULL,AnnoAtt VARCHAR (10) NOT NULL" & ")")
         ConnessioneS.Open()
         rst2.Connection = ConnessioneS
+        rst = rst2.ExecuteReader
+        rst2.CommandText = "ALTER TABLE ContrAttiv ADD COLUMN CostoMagg VARCHAR (10)"
         rst = rst2.ExecuteReader
         ConnessioneS.Close()
     End Sub

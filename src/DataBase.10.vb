@@ -142,7 +142,7 @@ Partial Module DataBase
                 NumeroNCli = Mid(SocCred, 6, 4)
                 trova_nonsocio()
                 nome = NomeNCli
-                If nome = "" Then GoTo 5
+                If nome = "" Then GoTo 4
                 cgr = cgr + 1
                 nomeidsocio = Trim(Str(cgr))
                 GoTo 2
@@ -174,7 +174,7 @@ Partial Module DataBase
                 End If
 
             End While
-            If nome = "" Then GoTo 5
+            If nome = "" Then GoTo 4
             w = ""
             ' With Label57 set to "VEDI" only repaid credits are listed; otherwise only open ones,
             ' where "-" marks a credit not yet repaid.
@@ -279,8 +279,10 @@ ERR:
         If SocCred = "" And Gest_Crediti.Label10.Text = "NUOVO" Then SocCred = Gest_Crediti.TextBox2.Text
         cmdPre = New OleDbCommand("SELECT * From creditosoci Where creditosoci.sociocredito=?")
         cmdPre.Parameters.AddWithValue("?", SocCred & "")
-        Connessione.Open()
-        cmdPre.Connection = Connessione
+        ' Its own connection: trovadescrizioni and CercaGruppoMovim below close Connessione.
+        Dim cnCr As New OleDbConnection(Connessione.ConnectionString)
+        cnCr.Open()
+        cmdPre.Connection = cnCr
         rst2 = cmdPre.ExecuteReader
         While rst2.Read
             AnnoCred = rst2("AnnoCredito")
@@ -298,9 +300,9 @@ ERR:
             cmdSoc.Parameters.AddWithValue("?", SocCred & "")
             ConnessioneS.Open()
             cmdSoc.Connection = ConnessioneS
-            rst2 = cmdSoc.ExecuteReader
-            While rst2.Read
-                nome = rst2("NomeSocio")
+            Dim rstSoc As OleDbDataReader = cmdSoc.ExecuteReader
+            While rstSoc.Read
+                nome = rstSoc("NomeSocio")
                 Gest_Crediti.TextBox1.Text = nome
                 Gest_Crediti.TextBox2.Text = SocCred
                 Gest_Crediti.TextBox3.Text = AnnoCred
@@ -324,7 +326,7 @@ ERR:
             If Val(Credito) = Val(ImpCred) Then GoTo 1
 3:
         End While
-1:      Connessione.Close()
+1:      cnCr.Close()
         ' The checkbox follows the last credit read, marked repaid when its date is not "-".
         If datRimbCred <> "-" Then
             Gest_Crediti.CheckBox1.Checked = True

@@ -38,12 +38,12 @@ Partial Module DataBase
 
         '-------------------------------
 
-        ModuloVariabili.Connessione.Close()
+        ModuloVariabili.ConnessioneS.Close()
         ' Every stored letter is read. The year and the name or date filters are applied row by
         ' row in the loop.
         Dim produci As New OleDbCommand("SELECT * From compleanni")
-        ModuloVariabili.Connessione.Open()
-        produci.Connection = ModuloVariabili.Connessione
+        ModuloVariabili.ConnessioneS.Open()
+        produci.Connection = ModuloVariabili.ConnessioneS
         ModuloVariabili.rst = produci.ExecuteReader()
 
         ' When CheckBox5 is not ticked, no rows are read and the list stays empty.
@@ -89,9 +89,9 @@ K:                      If (Trim(ModuloVariabili.nomeCL) <> "-") Then
 
                             ' For a member whose name is "-", gin, men and anna keep the values
                             ' from an earlier row.
-                            ModuloVariabili.gin = ModuloVariabili.d.Day
-                            ModuloVariabili.men = ModuloVariabili.d.Month
-                            ModuloVariabili.anna = ModuloVariabili.d.Year
+                            ModuloVariabili.gin = Mid(ModuloVariabili.datnasccli, 1, 2)
+                            ModuloVariabili.men = Mid(ModuloVariabili.datnasccli, 4, 2)
+                            ModuloVariabili.anna = Mid(ModuloVariabili.datnasccli, 7, 4)
                         End If
 
 

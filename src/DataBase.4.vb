@@ -329,7 +329,7 @@ Errore:
             ContCent(7) = rst("ContrCentro7")
             ContCent(8) = rst("ContrCentro8")
         End While
-        Connessione.Close()
+        ConnessioneS.Close()
     End Sub
 
     Public Sub ScriviAttivita()
@@ -357,7 +357,7 @@ Errore:
         ConnessioneS.Open()
         cmd102.Connection = ConnessioneS
         cmd102.ExecuteNonQuery()
-        Connessione.Close()
+        ConnessioneS.Close()
     End Sub
     Public Sub ModificaAttivita()
         ConnessioneS.Close()

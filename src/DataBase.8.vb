@@ -89,7 +89,7 @@ Partial Module DataBase
                                                     "PrimaNota.NumeroAssegno=?, PrimaNota.AnnoGestione=?, " & _
                                                     "PrimaNota.CodiceGruppo=?, PrimaNota.Documento=?, " & _
                                                     "PrimaNota.RicevutaStra=?, PrimaNota.operatore=?" & _
-                                                    " WHERE PrimaNota.CodiceTesSocio= ? and PrimaNota.AnnoTessera=?")
+                                                    " WHERE PrimaNota.CodiceSocioMov= ? and PrimaNota.AnnoGestione=?")
         CMD4.Parameters.AddWithValue("?", ValoreTesto(CodSocMov))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(Movim))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(ImMov))
@@ -124,7 +124,7 @@ Partial Module DataBase
                                                     "PrimaNota.NumeroAssegno=?, PrimaNota.AnnoGestione=?, " & _
                                                     "PrimaNota.CodiceGruppo=?, PrimaNota.Documento=?, " & _
                                                     "PrimaNota.RicevutaStra=?, PrimaNota.Operatore=?" & _
-                                                    " WHERE PrimaNota.CodiceTesSocio= ? and PrimaNota.Movimento= ? and PrimaNota.DataMov=?")
+                                                    " WHERE PrimaNota.CodiceSocioMov= ? and PrimaNota.Movimento= ? and PrimaNota.DataMov=?")
         CMD4.Parameters.AddWithValue("?", ValoreTesto(CodSocMov))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(Movim))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(ImMov))
@@ -139,8 +139,7 @@ Partial Module DataBase
         CMD4.Parameters.AddWithValue("?", ValoreTesto(NRicevStra))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(OperatoreMov))
         ' The WHERE reuses the values just written to CodiceSocioMov, Movimento and DataMov. Only
-        ' rows that already hold that code in CodiceTesSocio, that movement and that date are
-        ' changed.
+        ' rows that already hold that code, that movement and that date are changed.
         CMD4.Parameters.AddWithValue("?", ValoreTesto(CodSocMov))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(Movim))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(DaMov))

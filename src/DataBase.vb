@@ -4,6 +4,7 @@ Partial Module DataBase
 
 
     Public Sub TRASFERISCICOMUNI()
+        Dim record As String
 
         Camp1 = ""
         Camp2 = ""

@@ -79,20 +79,16 @@ Partial Module DataBase
 
     End Sub
     Public Sub ModificaSociD()
-        Connessione.Close()
         Dim Cmd As OleDbCommand
         ' numcli is both the new code and the key, so only the card year and renewal date change.
-        ' controlladate runs only after the connection is closed again.
+        ' It runs on the ConnessioneS that controlladate holds open, whose reading then goes on.
         Cmd = New OleDbCommand("UPDATE Soci SET Soci.CodiceSocio = ?, Soci.annotessera= ?, Soci.DataRinnovo= ? WHERE Soci.CodiceSocio= ?")
         Cmd.Parameters.AddWithValue("?", If(numcli, ""))
         Cmd.Parameters.AddWithValue("?", If(Annotess, ""))
         Cmd.Parameters.AddWithValue("?", If(datrinnovo, ""))
         Cmd.Parameters.AddWithValue("?", If(numcli, ""))
-        Connessione.Open()
-        Cmd.Connection = Connessione
+        Cmd.Connection = ConnessioneS
         Cmd.ExecuteNonQuery()
-        Connessione.Close()
-        controlladate()
     End Sub
     Sub CancellaRecord()
         'si inizia la cancellazione
@@ -108,9 +104,8 @@ A0:
         Cmd.ExecuteNonQuery()
         Connessione.Close()
         kj = kj + 1
-        ' The delete repeats only when kj, after the increment, equals kz. NumeroDaCanc(1) is
-        ' always deleted, whatever kz holds.
-        If kj = kz Then GoTo A0
+        ' Repeats for every number cercamovimentogiorno stored, NumeroDaCanc(1) to (kz - 1).
+        If kj < kz Then GoTo A0
 
     End Sub
 
@@ -145,7 +140,7 @@ A0:
             AttivBal = rst.Item("Ballo")
             datrinnovo = rst.Item("DataRinnovo")
             cittanasc = rst.Item("CittaNascita")
-            ProvNasc = rst.Item("ProvinciaMascita")
+            ProvNasc = rst.Item("ProvinciaNascita")
             StatoAnag = rst.Item("SituazioneAnag")
             CompagnoSoc = rst.Item("NomeCompagno")
         Loop

@@ -51,7 +51,8 @@ Public Class Fornitori
         For i = 2 To 7
             Controls("Textbox" & i).Text = Nothing
         Next
-        For i = 9 To 12
+        ' TextBox12 keeps the code, which ModificaFornitore needs to find the row.
+        For i = 9 To 11
             Controls("Textbox" & i).Text = Nothing
         Next
     End Sub
@@ -81,6 +82,7 @@ Public Class Fornitori
         HScrollBar1.Visible = False
         TextBox1.Visible = True
         TextBox1.Enabled = False
+        CARICA_FORNITORI()
         ' With Azione cleared, SALVA writes nothing until NUOVO or MODIF. is pressed.
         Azione = ""
         Label16.Text = Azione

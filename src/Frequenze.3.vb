@@ -86,7 +86,7 @@ Partial Public Class Frequenze
                 Label17.Text = NumeroInLettere(TextBox11.Text)
                 TextBox23.Text = Format(cifra, "##,##0.00")
 
-                If AttivBallo = "SI / SI" Then
+                If AttivGinn = "SI / SI" Then
                     cifra = ContCent(MsCor)
                 Else
                     cifra = "0"

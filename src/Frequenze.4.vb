@@ -57,6 +57,8 @@ Partial Public Class Frequenze
                 AttivBallo = rst3!AttBallo
                 AttivGinn = rst3!AttGinnastica
                 AttivBGrup = rst3!AttBalliGru
+                ComunDive = rst3!ComuneDive
+                NAffDive = rst3!NumAffDive
             Loop
 
             ' "SI" ticks the first box of an activity pair, and "SI / SI" also ticks the second.
@@ -77,13 +79,13 @@ Partial Public Class Frequenze
             If AttivBallo = "SI / SI" Then
                 CheckBox3.Checked = True
                 CheckBox7.Checked = True
-                attivi = "GINNASTICA"
+                attivi = "BALLO"
             End If
             If AttivGinn = "SI" Then CheckBox8.Checked = True
             If AttivGinn = "SI / SI" Then
                 CheckBox8.Checked = True
                 CheckBox9.Checked = True
-                attivi = "BALLO"
+                attivi = "GINNASTICA"
             End If
             If AttivBGrup = "SI" Then CheckBox10.Checked = True
             If AttivBGrup = "SI / SI" Then
@@ -108,6 +110,7 @@ Partial Public Class Frequenze
         ListaFreg.Text = " LISTA FREQUENZE ATTIVITA' ANNO " & TextBox8.Text
         ListaFreg.INIZIO()
         ListaFreg.Show()
+        Timer1.Enabled = True
     End Sub
 
     ''' <summary>
@@ -151,13 +154,11 @@ Partial Public Class Frequenze
         ' From here on, any runtime error jumps to SALTA. SALTA offers to create the table and
         ' then resumes at Salta2 with the values loaded up to that point.
         On Error GoTo SALTA
-        ' This test uses the SocioAtt held before this click, because it is only set from TextBox7
-        ' on the next line.
+        SocioAtt = TextBox7.Text
         If SocioAtt = "" Then
             MESSAGGIO = MsgBox("Codice Socio Non Inserito ", , "CONTROLLO ATTIVITA'")
             Exit Sub
         End If
-        SocioAtt = TextBox7.Text
         AnnoAtt = TextBox8.Text
         ArchContr = "NO"
         Inse_Contr.TextBox1.Text = ""

@@ -250,6 +250,7 @@ DNO:
             TextBox19.Text = ImpMag
             TextBox26.Text = ImpPremio
         End While
+        Connessione.Close()
 
     End Sub
 

@@ -47,6 +47,7 @@ Partial Public Class GestTessAff
 		AnnoR = CInt(TextBox8.Text)
 		Dim strSQL As String = "SELECT * From tessere Where tessere.AnnoTessera='" & AnnoR & "'"
 		Dim cmd As New OleDbCommand(strSQL)
+		ConnessioneS.Close()
 		ConnessioneS.Open()
 		cmd.Connection = ConnessioneS
 		rst = cmd.ExecuteReader
@@ -84,7 +85,7 @@ Partial Public Class GestTessAff
 			' provenienza is "SCORRE".
 			If nb < G Then nb = G - 1
 		Loop
-		Connessione.Close()
+		ConnessioneS.Close()
 		Label9.Text = TesAss
 		scrivelab()
 	End Sub
@@ -201,13 +202,13 @@ Partial Public Class GestTessAff
 		Next
 	End Sub
 
-	Private Sub TextBox13_Validated(sender As Object, e As EventArgs)
+	Private Sub TextBox13_Validated(sender As Object, e As EventArgs) Handles TextBox13.Validated
 		cifra = TextBox13.Text
 		TextBox13.Text = Format(cifra, "##,##0.00")
 	End Sub
 
 
-	Private Sub TextBox20_Validated(sender As Object, e As EventArgs)
+	Private Sub TextBox20_Validated(sender As Object, e As EventArgs) Handles TextBox20.Validated
 		mov = ""
 		AnnoR = CInt(TextBox8.Text)
 		nblo = TextBox20.Text

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Partial Public Class GestTessAff
     Inherits System.Windows.Forms.Form
 
-    Private Sub TextBox21_Validated(sender As Object, e As System.EventArgs)
+    Private Sub TextBox21_Validated(sender As Object, e As System.EventArgs) Handles TextBox21.Validated
 
         ' A return count needs a block number, so the count is cleared without one.
         If TextBox21.Text <> "" And TextBox20.Text = "" Then
@@ -34,7 +34,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub TextBox3_Validated(sender As Object, e As EventArgs)
+    Private Sub TextBox3_Validated(sender As Object, e As EventArgs) Handles TextBox3.Validated
 
         ' When withdrawing, the start number is typed freely, so there is no lookup.
         If Label40.Text = "PRELIEVO TESSERE " Then : Exit Sub
@@ -44,7 +44,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub TextBox4_Validated(sender As Object, e As EventArgs)
+    Private Sub TextBox4_Validated(sender As Object, e As EventArgs) Handles TextBox4.Validated
 
         If Label40.Text = "PRELIEVO TESSERE " Then
             TextBox5.Text = 0
@@ -67,7 +67,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub USCITA_Click(sender As Object, e As EventArgs)
+    Private Sub USCITA_Click(sender As Object, e As EventArgs) Handles USCITA.Click
 
         ' Only these two callers are shown again; for any other value the form is just hidden.
         If provenienza = "PAGINAINIZ" Then
@@ -205,7 +205,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs)
+    Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
 
         If Val(TextBox7.Text) = 0 Then : Azione = ""
         End If
@@ -325,7 +325,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
 
         ' scrivelab runs with provenienza set to "SCORRE", and the caller's value is put back
         ' afterwards.
@@ -343,7 +343,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles PictureBox2.Click
 
         Dim provenienze As String = provenienza
         provenienza = "SCORRE"
@@ -357,7 +357,7 @@ Partial Public Class GestTessAff
         End If
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
 
         x = 0
         a = 1
@@ -401,7 +401,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub NUOVO_Click(sender As Object, e As EventArgs)
+    Private Sub NUOVO_Click(sender As Object, e As EventArgs) Handles NUOVO.Click
 
         Registra.Visible = True
         PulisciText()
@@ -416,14 +416,14 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub RadioButton16_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton16_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton16.CheckedChanged
         TextBox12.Text = ""
         TextBox24.Text = ""
         assegno.Visible = False
         CostBonif.Visible = True
     End Sub
 
-    Private Sub RadioButton17_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton17_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton17.CheckedChanged
         If RadioButton17.Checked = True Then
             assegno.Visible = True
         Else
@@ -433,13 +433,13 @@ Partial Public Class GestTessAff
         End If
     End Sub
 
-    Private Sub RadioButton18_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RadioButton18_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton18.CheckedChanged
         TextBox12.Text = ""
         TextBox24.Text = ""
         assegno.Visible = False
     End Sub
 
-    Private Sub meno_Click(sender As Object, e As EventArgs)
+    Private Sub meno_Click(sender As Object, e As EventArgs) Handles meno.Click
 
         ' The year can only move within 2010 to anno + 1; the list and the journal are reloaded
         ' for the new year.
@@ -454,7 +454,7 @@ Partial Public Class GestTessAff
         leggiprimanota()
     End Sub
 
-    Private Sub Piu_Click(sender As Object, e As EventArgs)
+    Private Sub Piu_Click(sender As Object, e As EventArgs) Handles Piu.Click
 
         TextBox8.Text = Val(TextBox8.Text + 1)
         If Val(TextBox8.Text) > Val(anno + 1) Then
@@ -468,7 +468,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub Pago_Click(sender As Object, e As EventArgs)
+    Private Sub Pago_Click(sender As Object, e As EventArgs) Handles Pago.Click
         ' A residual of zero or less leaves nothing to pay.
         If Val(Label34.Text) <= 0 Then
             MsgBox("Non c'è niente da pagare !!! ", MsgBoxStyle.Information, "CONTROLLO RESIDUO")

@@ -10,7 +10,7 @@ Partial Public Class GestTessAff
     Friend WithEvents CostBonif As System.Windows.Forms.GroupBox
     Friend WithEvents TextBox25 As System.Windows.Forms.TextBox
 
-    Private Sub SalvaSald_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalvaSald_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaSald.Click
         ' TotaleRes is zeroed before any check, so a refused or silent exit leaves it at zero
         ' rather than at the previous payment.
         TotaleRes = 0
@@ -42,7 +42,7 @@ Partial Public Class GestTessAff
         Exit Sub
     End Sub
 
-    Private Sub TextBox12_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox12_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox12.Validated
         If RadioButton17.Checked = True Then
             NumAss = TextBox12.Text
             ' A lone "-" is refused the same as an empty number.
@@ -53,7 +53,8 @@ Partial Public Class GestTessAff
             Else
                 NumeAss = NumAss         'Assegni
             End If
-            ControlloArchivioAssegni()
+            ' "TESSERE" makes ControlloArchivioAssegni show the cheque book in TextBox24.
+            provenienza = "TESSERE" : ControlloArchivioAssegni() : provenienza = Label36.Text
             If Blocc = "OK" Then
                 controllamovass()
             End If
@@ -71,11 +72,11 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub TextBox22_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox22_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox22.Click
         TextBox22.Text = ""
     End Sub
 
-    Private Sub TextBox22_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox22_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox22.Validated
         ' controlladata works only through shared fields, so datacontrll must be set before the
         ' call and datacontrollata read after it.
         datacontrll = TextBox22.Text
@@ -83,17 +84,17 @@ Partial Public Class GestTessAff
         TextBox22.Text = datacontrollata
     End Sub
 
-    Private Sub TextBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Click
         TextBox2.Text = ""
     End Sub
 
-    Private Sub TextBox2_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.Validated
         datacontrll = TextBox2.Text
         controlladata()
         TextBox2.Text = datacontrollata
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         If RadioButton2.Checked = True Then
             Label55.Text = "Totali Tessere Restit."
             ' Unchecking the other button raises its handler, but that handler does nothing while
@@ -104,7 +105,7 @@ Partial Public Class GestTessAff
         End If
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked = True Then
             Label55.Text = "Totali Tessere Prelevate"
             RadioButton2.Checked = False
@@ -113,7 +114,7 @@ Partial Public Class GestTessAff
         End If
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         Restituz.Visible = False
         Button3.Visible = True
@@ -121,7 +122,7 @@ Partial Public Class GestTessAff
         Label40.Text = ""
     End Sub
 
-    Private Sub TextBox25_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox25_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox25.Validated
         If TextBox25.Text = "" Or Val(TextBox25.Text) < 0 Then
             MsgBox("il costo non può essere inferiore a ZERO", MsgBoxStyle.Information, "COSTO BONIFICO")
             TextBox25.Focus()
@@ -195,7 +196,7 @@ Partial Public Class GestTessAff
         TextBox11.Text = nx
     End Sub
 
-    Private Sub TextBox14_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox14_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox14.Validated
         cifra = 0
         ' Negative or non-numeric input becomes 0.00. Val reads only the leading digits, so
         ' "12abc" becomes 12.00.
@@ -203,13 +204,13 @@ Partial Public Class GestTessAff
         TextBox14.Text = Format(cifra, "##,##0.00")
     End Sub
 
-    Private Sub TextBox17_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox17_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox17.Validated
         cifra = 0
         If Val(TextBox17.Text) > 0 Then cifra = Val(TextBox17.Text)
         TextBox17.Text = Format(cifra, "##,##0.00")
     End Sub
 
-    Private Sub TextBox19_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox19_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox19.Validated
         cifra = 0
         If Val(TextBox19.Text) > 0 Then cifra = Val(TextBox19.Text)
         TextBox19.Text = Format(cifra, "##,##0.00")

@@ -148,12 +148,12 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub Chiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chiudi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chiudi.Click
         Pagamenti.Visible = False
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         LISTABLOC.Visible = True
         Button2.Visible = True
         Button1.Visible = False
@@ -165,7 +165,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Pago.Visible = True
         LISTABLOC.Visible = False
         Button2.Visible = False
@@ -178,7 +178,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub Registra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Registra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Registra.Click
         ' Val gives 0 for empty or non-numeric text, so with no start and no end number nothing is
         ' written and only the buttons are restored.
         If Val(TextBox3.Text) <= 0 And Val(TextBox4.Text) <= 0 Then
@@ -264,7 +264,7 @@ Partial Public Class GestTessAff
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' When TextBox6 and Label4 hold the same value, the message treats every card taken as
         ' already assigned and the return panel is not opened.
         If Val(TextBox6.Text) = Val(Label4.Text) Or Val(TextBox6.Text) = Val(Label4.Text) Then

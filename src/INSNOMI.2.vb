@@ -322,12 +322,14 @@ Partial Public Class InsNomi
                     sociox = "0" & sociox
                 End While
                 Call Trova_tessera()
-
+                If nome <> "" Then k = 1 : ListBox2.Items.Add(nome)
+                Exit While
             End If
             If provenienza = "TESSERAAFF" Then
              
                 Call trova_tesseraaff()
-                
+                If nome <> "" Then k = 1 : ListBox2.Items.Add(nome)
+                Exit While
             End If
             k = k + 1
             ListBox2.Items.Add(nome)
@@ -335,11 +337,10 @@ Partial Public Class InsNomi
         ConnessioneS.Close()
         If k > 1 Then ListBox2.Visible = True
         If k = 1 Then
-            ' Card and tax code searches keep the name in nome. All other searches take it from
-            ' Socio.
+            ' Only the name search takes it from Socio; the others keep the matched name in nome.
             If provenienza = "TESSERAAFF" Then
 
-            ElseIf provenienza = "CF" Then
+            ElseIf provenienza <> "NOME" Then
 
             Else
                 nome = Socio
@@ -373,6 +374,7 @@ Partial Public Class InsNomi
         Dim com As New OleDbCommand("SELECT * From soci Where soci.Codicesocio=?")
         com.Parameters.AddWithValue("?", If(CStr(sociox), ""))
 
+        ConnessioneS.Close()
         ConnessioneS.Open()
 
         com.Connection = ConnessioneS
@@ -395,6 +397,7 @@ Partial Public Class InsNomi
         ' A card matches only for the year held in anno.
         com.Parameters.AddWithValue("?", If(CStr(anno), ""))
 
+        ConnessioneS.Close()
         ConnessioneS.Open()
 
         com.Connection = ConnessioneS
@@ -404,7 +407,7 @@ Partial Public Class InsNomi
         nl = Len(sociox)
 
         While rst.Read()
-            CodSoc = rst2.Fields("CodiceTesSocio")
+            CodSoc = rst("CodiceTesSocio")
 
             ' Looks up the member that owns each card row by its code.
             Dim com1 As New OleDbCommand("SELECT * From soci Where soci.Codicesocio=?")

@@ -475,7 +475,7 @@ TryAgain: On Error GoTo Riprova
 
         NUOVO()
 
-        CaricaComboNonSocio()
+        Contr_Soci.CaricaComboNonSocio()
         ComboBox4.Visible = True
         Label37.Visible = True
         ' These are set again after NUOVO and the combo load, so they are the images left showing.

@@ -58,7 +58,7 @@ Partial Public Class InsNomi
         End If
         ' Coming from the tax-code lookup, the name is built as surname then name; Azione is
         ' switched to SOCI so this copy does not run again.
-        If Azione = "CODICEFISCALE" Then
+        If provenienza = "CODICEFISCALE" Then
             provenienza = "nuovo"
 
             NUOVO()
@@ -115,7 +115,7 @@ Partial Public Class InsNomi
 
     End Sub
 
-    Private Sub InsNomi_Load(sender As Object, e As EventArgs)
+    Private Sub InsNomi_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' A failing image load jumps to label 2, skipping the remaining logo loads but still
         ' filling the centre details.
         On Error GoTo 2
@@ -197,6 +197,135 @@ Partial Public Class InsNomi
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
         trovasoci()
+    End Sub
+
+    ' Clears the entry fields for a new member and proposes the next member number.
+    Public Sub NUOVO()
+        For Each t As TextBox In New TextBox() {TextBox1, TextBox2, TextBox3, TextBox4, TextBox5, TextBox6, TextBox7, TextBox9, TextBox11, TextBox13, TextBox15, TextBox16, TextBox17, TextBox18, TextBox19, TextBox20, TextBox21, TextBox22, TextBox26, TextBox27, TextBox28, TextBox29}
+            t.Text = ""
+        Next
+        ComboBox2.Text = "" : ComboBox3.Text = ""
+        RadioButton1.Checked = False : RadioButton2.Checked = False
+        CheckBox4.Checked = False : CheckBox5.Checked = False : CheckBox6.Checked = False
+        Label31.Text = "0.00" : Label23.Text = "0.00" : Label47.Text = ""
+        AffDiv.Visible = False : AffiglNaz.Visible = True
+        TextBox22.Enabled = True : SalvaCli.Enabled = True
+        TextBox12.Text = Now.Year : TextBox23.Text = Now.Year : TextBox14.Text = Now.Date
+        provenienza = "nuovo"
+        Label36.Text = provenienza
+        LeggeSoci()
+        TextBox10.Text = Format(Val(TextBox8.Text) + 1, "0000")
+        HScrollBar1.Maximum = Val(TextBox8.Text)
+    End Sub
+
+    Private Sub SalvaCli_Click(sender As Object, e As EventArgs) Handles SalvaCli.Click
+        If TextBox1.Text = "" Then Exit Sub
+        provenienza = Label36.Text
+        SCRIVI_CLIENTI()
+        ' The member now exists: a second save modifies it.
+        provenienza = "modifica"
+        Label36.Text = provenienza
+    End Sub
+
+    Private Sub ModiCli_Click(sender As Object, e As EventArgs) Handles ModiCli.Click
+        provenienza = "modifica"
+        Label36.Text = provenienza
+        SalvaCli.Enabled = True
+    End Sub
+
+    Private Sub Cestino_Click(sender As Object, e As EventArgs) Handles Cestino.Click
+        If Label36.Text <> "modifica" Then Exit Sub
+        If MsgBox("CANCELLARE IL SOCIO " & TextBox1.Text & " ?", MsgBoxStyle.YesNo, "CANCELLAZIONE SOCI") = MsgBoxResult.No Then Exit Sub
+        ' The register number is kept; the name "-ELIMINATO-" takes the member off the lists.
+        TextBox1.Text = "-ELIMINATO-"
+        provenienza = "modifica"
+        SCRIVI_CLIENTI()
+        NUOVO()
+    End Sub
+
+    Private Sub Vedi_Click(sender As Object, e As EventArgs) Handles Vedi.Click
+        sociox = ""
+        provenienza = "NOME"
+        leggisoc()
+    End Sub
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Azione = "NOMINATIVI"
+        CODFIS.Show()
+        CODFIS.inizia()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        Azione = "SOCI"
+        provenienza = Label36.Text
+        RiempiScheda()
+    End Sub
+
+    Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
+        ' Membership form and receipt of the member on the form.
+        provenienza = "nuovo"
+        stampa_sheda_TesseraANCE()
+        provenienza = "INSERIMENTO"
+        Stm_Ricevuta_Tessera()
+        provenienza = Label36.Text
+    End Sub
+
+    Private Sub CheckBox6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox6.CheckedChanged
+        ' A booking uses the proposal card type TP01 instead of the affiliation card.
+        If CheckBox6.Checked Then CODICE = "TP01" Else CODICE = CodTesAFF
+        trovadescrizioni()
+        Label32.Text = CODICE
+        Label14.Text = TipoPre
+        If CheckBox6.Checked Then Label33.Text = NotaPre : TextBox22.Text = "PROPOSTA" Else Label33.Text = DesTesAFF : TextBox22.Text = ""
+        TextBox22.Enabled = Not CheckBox6.Checked
+    End Sub
+
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
+        TextBox18.Text = ComboBox2.Text
+        ComboBox2.Visible = False
+        TextBox18.Visible = True
+    End Sub
+
+    Private Sub ComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox3.SelectedIndexChanged
+        TextBox19.Text = ComboBox3.Text
+        ComboBox3.Visible = False
+        TextBox19.Visible = True
+    End Sub
+
+    Private Sub TextBox18_DoubleClick(sender As Object, e As EventArgs) Handles TextBox18.DoubleClick
+        caricacombo2()
+        ComboBox2.Visible = True
+        TextBox18.Visible = False
+    End Sub
+
+    Private Sub TextBox19_DoubleClick(sender As Object, e As EventArgs) Handles TextBox19.DoubleClick
+        ComboBox3.Visible = True
+        TextBox19.Visible = False
+    End Sub
+
+    Private Sub TextBox18_Validated(sender As Object, e As EventArgs) Handles TextBox18.Validated
+        TextBox18.Text = UCase(TextBox18.Text)
+    End Sub
+
+    Private Sub TextBox19_Validated(sender As Object, e As EventArgs) Handles TextBox19.Validated
+        TextBox19.Text = UCase(TextBox19.Text)
+    End Sub
+
+    Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
+        ' Steps through the register: the bar position is the member number.
+        TextBox9.Text = HScrollBar1.Value
+        TextBox9_Validated(sender, e)
+    End Sub
+
+    Private Sub TextBox9_Validated(sender As Object, e As EventArgs) Handles TextBox9.Validated
+        If Val(TextBox9.Text) = 0 Then Exit Sub
+        nome = ""
+        sociox = Format(Val(TextBox9.Text), "0000")
+        Trova_tessera()
+        If nome = "" Then Exit Sub
+        scrivitext()
+        provenienza = "modifica"
+        Label36.Text = provenienza
     End Sub
 
 End Class

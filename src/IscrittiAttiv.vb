@@ -125,8 +125,8 @@ Public Class IscrittiAttiv
         sqlv.Parameters.AddWithValue("@annoA", annoA)
         sqlv.Parameters.AddWithValue("@annoB", annoB)
 
-        ' OleDbConnection.Open throws if the connection is already open, so ConnessioneS must be
-        ' closed when this runs. It is closed again after the loop.
+        ' Closed first, because OleDbConnection.Open throws if the connection is already open.
+        ConnessioneS.Close()
         ConnessioneS.Open()
         sqlv.Connection = ConnessioneS
         rst1 = sqlv.ExecuteReader()
@@ -147,27 +147,27 @@ Public Class IscrittiAttiv
 
             ' NAttiv counts the activities marked on this card, and a ends as the highest-numbered
             ' one. For example, pool and gymnastics marked gives NAttiv = 2 and a = 4.
-            If AttivPisc = "SI" Or AttivPisc = "SI/SI" Then
+            If AttivPisc = "SI" Or AttivPisc = "SI / SI" Then
                 NAttiv = NAttiv + 1
                 a = 1
             End If
 
-            If AttivPale = "SI" Or AttivPale = "SI/SI" Then
+            If AttivPale = "SI" Or AttivPale = "SI / SI" Then
                 NAttiv = NAttiv + 1
                 a = 2
             End If
 
-            If AttivBallo = "SI" Or AttivBallo = "SI/SI" Then
+            If AttivBallo = "SI" Or AttivBallo = "SI / SI" Then
                 NAttiv = NAttiv + 1
                 a = 3
             End If
 
-            If AttivGinn = "SI" Or AttivGinn = "SI/SI" Then
+            If AttivGinn = "SI" Or AttivGinn = "SI / SI" Then
                 NAttiv = NAttiv + 1
                 a = 4
             End If
 
-            If AttivBGrup = "SI" Or AttivBGrup = "SI/SI" Then
+            If AttivBGrup = "SI" Or AttivBGrup = "SI / SI" Then
                 NAttiv = NAttiv + 1
                 a = 5
             End If
@@ -461,8 +461,8 @@ salto:
     End Sub
 
     ''' <summary>
-    ''' Only records the chosen list in Ritorno ("ATTIVITA1" to "ATTIVITA5") and sets provenienza.
-    ''' With no box checked, both are left unchanged.
+    ''' Records the chosen list in Ritorno ("ATTIVITA1" to "ATTIVITA5"), sets provenienza and prints
+    ''' it. With no box checked, nothing happens.
     ''' </summary>
     Private Sub STAMPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STAMPA.Click
         If CheckBox1.Checked = False And CheckBox2.Checked = False And CheckBox3.Checked = False And CheckBox4.Checked = False And CheckBox5.Checked = False Then
@@ -486,7 +486,7 @@ salto:
         End If
 
         provenienza = "ATTIVITA"
-
+        Stampa_elenco_mese()
 
     End Sub
 
@@ -507,7 +507,7 @@ salto:
         Dim indirizcli = elem(1)
         Ritorno = "ATTIVITA"
 
-        Tesserament.TextBox1.Text = Trim(nomesoc)
+        nome = Trim(nomesoc) : Tesserament.inizia() : Tesserament.ControllaSocio()
 
         Me.Hide()
         Tesserament.Show()
@@ -525,7 +525,7 @@ salto:
         numerSoc = elem(1)
         Ritorno = "ATTIVITA"
 
-        Tesserament.TextBox1.Text = Trim(nomesoc)
+        nome = Trim(nomesoc) : Tesserament.inizia() : Tesserament.ControllaSocio()
 
         Me.Hide()
         Tesserament.Show()
@@ -543,7 +543,7 @@ salto:
         numerSoc = elem(1)
         Ritorno = "ATTIVITA"
 
-        Tesserament.TextBox1.Text = Trim(nomesoc)
+        nome = Trim(nomesoc) : Tesserament.inizia() : Tesserament.ControllaSocio()
         Me.Hide()
         Tesserament.Show()
     End Sub
@@ -560,7 +560,7 @@ salto:
         Dim indirizcli = elem(1)
         Ritorno = "ATTIVITA"
 
-        Tesserament.TextBox1.Text = Trim(nomesoc)
+        nome = Trim(nomesoc) : Tesserament.inizia() : Tesserament.ControllaSocio()
 
 
         Me.Hide()
@@ -581,7 +581,7 @@ salto:
         Dim indirizcli = elem(1)
         Ritorno = "ATTIVITA"
 
-        Tesserament.TextBox1.Text = Trim(nomesoc)
+        nome = Trim(nomesoc) : Tesserament.inizia() : Tesserament.ControllaSocio()
         Me.Hide()
         Tesserament.Show()
 

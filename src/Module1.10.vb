@@ -93,6 +93,7 @@ vociSING:
                 ' The year is passed as the text of its numeric value, so surrounding spaces in
                 ' TextBox2 are dropped.
                 comando1.Parameters.AddWithValue("@AnnoGestione", CStr(Val(ANNOCORR)))
+                ConnessioneP.Close()
                 ConnessioneP.Open()
                 comando1.Connection = ConnessioneP
                 rst1 = comando1.ExecuteReader

@@ -318,6 +318,7 @@ Partial Module Module1
         ' cash figure uses Cassa as it stands after conteggi_CCP.
         SommaPrec = Cassa
 
+        ModuloVariabili.mese = mese_1
         provenienza = "SingoloMes" : conteggi_CCP()
 
         cifra = Cassa + (TotaleEntrate - TotaleUscite)

@@ -247,7 +247,7 @@ Partial Module Module1
 
             rstP2 = New OleDbCommand("SELECT * From PrimaNota Where PrimaNota.AnnoGestione='" & Val(ANNOCORR) & "'")
             ConnessioneP.Open()
-            rstP2.Connection = Connessione
+            rstP2.Connection = ConnessioneP
             rstMov = rstP2.ExecuteReader
 
         Else

@@ -214,6 +214,7 @@ vai:
         Resocont.TextBox14.Text = Format(cifra, "##,##0.00")
 
         provenienza = "SingoloMes"
+        ModuloVariabili.mese = mese
         Call conteggi_CCP()
 
         ' This is the month's net minus Totale, e.g. 500 in, 200 out and Totale 100 gives 200,00.

@@ -242,7 +242,7 @@ Ciccio:
         PrimNot.TextBox6.Text = Format(cifra, "##,##0.00")
         cddc = PrimNot.TextBox6.Text
         cifra = "0"
-        cifra = PrimNot.TextBox5.Text
+        cifra = Cassa
         PrimNot.TextBox5.Text = Format(cifra, "##,##0.00")
         If Azione <> "PRIMANOTA" Then PrimNot.ListBox2.Visible = True
         led.Hide()

@@ -89,7 +89,7 @@ Partial Module Module1
 
         Dim cmd As OleDbCommand
 
-        BANC = 0
+        Cassa = 0
         importo = 0
         DaMovCont = ""
         MovimCont = ""
@@ -106,7 +106,7 @@ Partial Module Module1
 
 
         Dim strsql As String
-        ' This uses <=, so BANC is the running bank total for every year up to and including
+        ' This uses <=, so Cassa is the running bank total for every year up to and including
         ' ANNOCORR, not that year alone.
         strsql = "SELECT * From ContoCorrente Where ContoCorrente.AnnoGestioneCont<=?"
         cmd = New OleDbCommand(strsql)
@@ -129,12 +129,12 @@ Partial Module Module1
                 MeseRic = Resocont.TextBox6.Text
                 NumMese = Mid(MeseRic, 1, 2)
 
-                ' Rows from other months jump past the addition, so BANC only sums the chosen
+                ' Rows from other months jump past the addition, so Cassa only sums the chosen
                 ' month.
                 If Val(mes) <> Val(NumMese) Then GoTo Nomese
             End If
 
-            BANC = BANC + ImMovCont
+            Cassa = Cassa + ImMovCont
 Nomese:
 
 

@@ -34,6 +34,7 @@ nome:   ncar = Len(nominat)
         letc(1) = ""
         letc(2) = ""
         letc(3) = ""
+        letn(1) = "" : letn(2) = "" : letn(3) = ""
         For X = 1 To ncar
             letn(G) = ""
             car = Mid(nominat, X, 1)
@@ -103,9 +104,9 @@ nome:   ncar = Len(nominat)
                 GoTo ribat
             End If
             risult = letc(1) & letc(2) & letc(3)
-            ' Once three consonants are held, P stops growing, so later consonants never reach
-            ' risult.
-            If P > 3 Then
+            ' Once four consonants are held, P stops growing, so later consonants never reach
+            ' risult; letc(4) keeps the fourth one for the first name.
+            If P > 4 Then
                 GoTo ribat
             End If
             P = P + 1
@@ -140,7 +141,9 @@ ribat:      vocal = letn(1) & ";" & letn(2) & ";" & letn(3)
             ElseIf letc(3) = "" Then
                 risnom = letc(1) & letc(2) & letn(1)
                 GoTo calcolo
-            Else
+            ElseIf letc(4) <> "" Then
+                ' A first name with four or more consonants takes the 1st, 3rd and 4th.
+                risnom = letc(1) & letc(3) & letc(4)
             End If
         Else
             ' The first pass covered the surname; run the same scan again on the first name.
@@ -149,6 +152,7 @@ ribat:      vocal = letn(1) & ";" & letn(2) & ";" & letn(3)
             GoTo nome
         End If
 calcolo:
+        riscog = Left(riscog & "XXX", 3) : risnom = Left(risnom & "XXX", 3)
         codpaese = CODFIS.Label2.Text
         dd = CODFIS.TxtDT.Text
         gg = dd.Day

@@ -125,7 +125,7 @@ Partial Module Module1
                 a = Now
                 ' Interval 0 is DateInterval.Year, so this counts year boundaries, not birthdays:
                 ' someone born in December gets 1 the following January.
-                etacli = DateDiff(tip, dac, Date.Parse(a.Date))
+                etacli = DateDiff(DateInterval.Year, dac, Date.Parse(a.Date))
             End If
 
             If Len(nome) > 1 Then
@@ -158,9 +158,9 @@ Partial Module Module1
         SchedaSocio.ListBox1.Items.Clear()
         nrt = 0
         tessaff = ""
-        ' Both paths list cards and entries by InsNomi.TextBox10, replacing the NumSoc set
-        ' earlier.
-        NumSoc = InsNomi.TextBox10.Text
+        ' The form path lists cards and entries by InsNomi.TextBox10; the list path keeps the
+        ' code read from the list item.
+        If provenienza <> "ELENCOTESS" Then NumSoc = InsNomi.TextBox10.Text
 
         Dim Command1 As New OleDbCommand("SELECT * From tessere Where tessere.CodiceTesSocio=?")
         Command1.Parameters.AddWithValue("@CodiceTesSocio", Trim(NumSoc))

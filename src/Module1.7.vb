@@ -115,6 +115,7 @@ Partial Module Module1
             If NmIstr = "_" Then
                 risposta = MsgBox("NON E' STATO INSERITO NESSUN ISTRUTTORE " & vbCr & " Vuoi inserirlo adesso SI/NO ", vbYesNo, "ISTRUTTORE")
                 If risposta = vbYes Then
+                    Istruttor.TextBox25.Text = AnnoAtt
                     Istruttor.TextBox1.Text = CdAtt
                     Istruttor.TextBox2.Text = DsAtt
                     Istruttor.TextBox4.Text = NmIstr

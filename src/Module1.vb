@@ -184,6 +184,7 @@ Partial Module Module1
         If Dir(cartelstamp, FileAttribute.Directory) = "" Then
             MkDir(cartelstamp)
         End If
+        CopiaModelliStampa()
         Cartella = percorso & "\archivio\"
         ' The eight subfolders are created only when archivio itself is new. An existing archivio
         ' is left as it is.

@@ -72,4 +72,11 @@ Module Module2
     Public Sub vedipdf_incartella()
     End Sub
 
+    ''' <summary>
+    ''' Shown when the logged-in operator lacks the AttivoFlagN a function needs.
+    ''' </summary>
+    Public Sub NoAutorizzazione()
+        MsgBox("ATTENZIONE !!!  Operatore NON autorizzato a questa funzione", MsgBoxStyle.Critical, "CONTROLLO OPERATORE")
+    End Sub
+
 End Module

@@ -52,7 +52,7 @@ Partial Module ModuloStampe
         zu(48) = "     FIRMA "
         zu(22) = "______________________"
         zu(50) = "______________________"
-        DestFile = cartelstamp & "CompenzoSport.xls"
+        DestFile = cartelstamp & "\CompenzoSport.xls"
         ' Operazioni di stampa 
         On Error Resume Next
         ExcelApp = CreateObject("Excel.Application")

@@ -31,7 +31,7 @@ Partial Module ModuloStampe
         'TESTATA
         ContaPagine = 7
 
-        DestFile = cartelstamp & "resoconto.xls"
+        DestFile = cartelstamp & "\resoconto.xls"
         ' From here on, any runtime error is skipped and execution continues with the next
         ' statement, so a missing template or sheet does not stop the routine.
         On Error Resume Next
@@ -97,13 +97,13 @@ Partial Module ModuloStampe
 
 
         passo = 1
-        NumeroRighe = Val(Resocont.Label3)
+        NumeroRighe = Val(Resocont.Label3.Text)
         ' Data rows start at row 7, just below the column headings written on row 6.
         ContaPagine = 7
         Riga = 29
 
 Ricominciaaa:
-        Dati = Resocont.ListBox1.Items(Contaquanti - 1)
+        Dati = Resocont.ListBox1.Items(passo - 1)
         ' An item with no "*" is an account title or a separator; otherwise it is expected as
         ' sub-account*income*expense.
         Dati1 = Split(Dati, "*")

@@ -297,7 +297,7 @@ Partial Module ModuloStampe
             oExcelApp2.Selection.Font.Size = 14
             oExcelApp2.Selection.Font.Name = "Times New Roman"
             oExcelApp2.Selection.Font.Bold = True
-            oExcelApp2.ActiveCell.FormulaR1C1 = "SALDO PRECEDENTE       €. " & Resocont.TextBox13.Text
+            oExcelApp2.ActiveCell.FormulaR1C1 = "SALDO PRECEDENTE       €. " & Resocont.TextBox12.Text
 
 
             oExcelApp2.Cells(41, 2).Select()
@@ -313,7 +313,7 @@ Partial Module ModuloStampe
             oExcelApp2.Selection.Font.Size = 14
             oExcelApp2.Selection.Font.Name = "Times New Roman"
             oExcelApp2.Selection.Font.Bold = True
-            oExcelApp2.ActiveCell.FormulaR1C1 = "AVANZO/DISAVANZO       €. " & Resocont.TextBox13.Text
+            oExcelApp2.ActiveCell.FormulaR1C1 = "AVANZO/DISAVANZO       €. " & Resocont.TextBox1.Text
 
 
             oExcelApp2.Cells(43, 2).Select()
@@ -321,7 +321,7 @@ Partial Module ModuloStampe
             oExcelApp2.Selection.Font.Size = 14
             oExcelApp2.Selection.Font.Name = "Times New Roman"
             oExcelApp2.Selection.Font.Bold = True
-            oExcelApp2.ActiveCell.FormulaR1C1 = "LIGUIDITA' CASSA       €. " & Resocont.TextBox13.Text
+            oExcelApp2.ActiveCell.FormulaR1C1 = "LIGUIDITA' CASSA       €. " & Resocont.TextBox10.Text
 
 
             oExcelApp2.Cells(44, 2).Select()
@@ -329,12 +329,13 @@ Partial Module ModuloStampe
             oExcelApp2.Selection.Font.Size = 14
             oExcelApp2.Selection.Font.Name = "Times New Roman"
             oExcelApp2.Selection.Font.Bold = True
-            oExcelApp2.ActiveCell.FormulaR1C1 = "DISPONIBILITA' C.C.    €. " & Resocont.TextBox13.Text
+            oExcelApp2.ActiveCell.FormulaR1C1 = "DISPONIBILITA' C.C.    €. " & Resocont.TextBox11.Text
         End If
 
         ' The export runs before the final print, so the PDF holds the page that is currently
         ' filled.
         If provenienza = "PDF" Then
+            FilePdf = Cartelpdf & "resoconto"
             oExcelApp2.ActiveWorkbook.ExportAsFixedFormat(Type:=exportformat, FileName:=FilePdf & oggetto _
             & ".pdf", Quality:=qualtots, IncludeDocProperties:=True, IgnorePrintAreas:= _
             False, OpenAfterPublish:=True)

@@ -15,7 +15,7 @@ Module ModuloStampe
         Dim numpag, buono, chissa, ws_source
 
 
-        DestFile = cartelstamp & "resoconto.xls"
+        DestFile = cartelstamp & "\resoconto.xls"
 
         ' With errors ignored, a missing template, sheet or field, or a date CDate cannot read, is
         ' skipped and the routine carries on.
@@ -34,7 +34,7 @@ Module ModuloStampe
         chissa = 1
 
 
-        ModuloVariabili.LogStamp = cartelloghi & "LogoStampa.jpg"
+        ModuloVariabili.LogStamp = cartelloghi & "\LogoStampa.jpg"
 
         ' "&G" places the header picture set below.
         XlApp.ActiveSheet.PageSetup.CenterHeader = "&G"

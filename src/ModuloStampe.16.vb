@@ -14,7 +14,7 @@ Partial Module ModuloStampe
         Dim RigheSocio As Object
         Dim NC As Object
         Dim MasterR, MIA, FM, C1, C2, C3, C4 As Object
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
         MasterR = Resocont.TextBox2.Text
         DaR = Resocont.TextBox3.Text
         DaA = Resocont.TextBox4.Text
@@ -22,7 +22,7 @@ Partial Module ModuloStampe
         ' printed. TotG must not exceed the number of list items.
         TotG = Val(Resocont.Label3.Text)
         RigheSocio = 7
-        DestFile = cartelstamp & "resoconto.xls"
+        DestFile = cartelstamp & "\resoconto.xls"
         'Creo Istanza di Excel
         On Error Resume Next
         Dim objXLS As Object

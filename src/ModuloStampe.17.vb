@@ -425,6 +425,7 @@ imposto:
         'salva come pdf
 
         MyWorkBook = MyExcel.ActiveWorkbook
+        FilePdf = Cartelpdf & "resoconto mese "
 
         ' IgnorePrintAreas False makes each sheet export only its A1:D47 print area. The file name
         ' is FilePdf followed by the text of TextBox2.

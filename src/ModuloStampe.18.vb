@@ -12,7 +12,7 @@ Partial Module ModuloStampe
         Dim AnnoSel, Excel, Wkb, Wks, Foglio, r, xlPortrait As Object
 
         AnnoSel = Resocont.TextBox2.Text
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
         Elem1 = Resocont.TextBox3.Text
         Elem2 = Resocont.TextBox4.Text
         ' iRig is the last list position to read, counted from 1. Val gives 0 for non-numeric
@@ -21,7 +21,7 @@ Partial Module ModuloStampe
         r = 8
 
 
-        DestFile = cartelstamp & "resocontoor.xls"
+        DestFile = cartelstamp & "\resocontoor.xls"
         ' From here on any failing statement is skipped and the next one runs. A missing template
         ' or a malformed list line therefore ends in no error message.
         On Error Resume Next

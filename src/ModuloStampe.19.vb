@@ -8,7 +8,7 @@ Partial Module ModuloStampe
         Exit Sub
 
         ANNOCORR = Resocont.TextBox2.Text
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
         Dim riga, n_max, i, v_appo, rigatot, totmov
         Dim contin As Object
         Dim testo3, testo4 As Object
@@ -19,7 +19,7 @@ Partial Module ModuloStampe
         rigatot = Val(Resocont.Label3.Text)
         ' Row 8 is a thin spacer. Data rows start at 9.
         riga = 8
-        DestFile = cartelstamp & "resoconto.xls"
+        DestFile = cartelstamp & "\resoconto.xls"
         ' From here on, any Excel call that fails is skipped and the next line runs. A missing
         ' template or sheet therefore raises no error.
         On Error Resume Next

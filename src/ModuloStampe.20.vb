@@ -21,7 +21,7 @@ Module ModuloStampe
         ' Row 6 holds the column titles and row 7 is a thin spacer, so movements start at row 8.
         intj = 7
 
-        DestFile = cartelstamp & "resoconto.xls"
+        DestFile = cartelstamp & "\resoconto.xls"
         'carica il logo su excel
         On Error Resume Next
         app = CreateObject("Excel.Application")
@@ -33,7 +33,7 @@ Module ModuloStampe
         y = 1
         With app
 
-            LogStamp = cartelloghi & "LogoStampa.jpg"
+            LogStamp = cartelloghi & "\LogoStampa.jpg"
             ' ACTIVESHEET di EXCEL
             With .ActiveSheet.PageSetup
                 ' The "&G" code puts the picture set in CenterHeaderPicture into the centre

@@ -8,6 +8,7 @@ Public Sub pdf_resoconto()
         UltRiga = Resocont.Label3.Text
         Dim FINE As Object = ""
         DestFile = cartelstamp + "\resoconto.xls"
+        FilePdf = Cartelpdf + "resoconto" + Azione
         If Azione = "GRUPPI-Movimenti" Then FilePdf = Cartelpdf + "resoconto"
         If Azione = "CASSA" Then FilePdf = Cartelpdf + "resoconto Voci "
         ' From here on, any failing statement, including every Excel call, is skipped and the next
@@ -352,7 +353,7 @@ Public Sub pdf_resoconto()
             xlApp.ActiveCell.FormulaR1C1 = "DISPONIBILITA' C.C.    €. " & Resocont.TextBox11.Text
         End If
         ' The PDF name is FilePdf followed by the text from TextBox2, e.g. Cartelpdf + "resoconto"
-        ' + that text + ".pdf". FilePdf is set above only for "GRUPPI-Movimenti" and "CASSA".
+        ' + that text + ".pdf". Other Azione values add their own name to "resoconto".
         xlApp.ActiveWorkbook.ExportAsFixedFormat(Type:=xlTypePDF, FileName:=FilePdf & anno & ".pdf", Quality:=xlQualityStandard, IncludeDocProperties:=True, _
              IgnorePrintAreas:=False, OpenAfterPublish:=True)
         xlApp.Application.Goto(Reference:="pdf")

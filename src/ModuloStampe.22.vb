@@ -15,7 +15,8 @@ Module ModuloStampe
         Dim vuote As String = Resocont.TextBox3.Text
         Dim sostr As String = Resocont.TextBox4.Text
         DestFile = cartelstamp & "\RendicontodiCassa.xls"
-        ' Any other Azione value leaves FilePdf and the title cell B4 as they were.
+        ' Any other Azione value leaves the title cell B4 as it was, and names the PDF "resoconto" & Azione.
+        FilePdf = Cartelpdf & "resoconto" & Azione
         If Azione = "GRUPPI-Movimenti" Then FilePdf = Cartelpdf & "resoconto"
         If Azione = "CASSA" Then FilePdf = Cartelpdf & "resoconto Voci "
         ' From here on any failing Excel call is skipped and the next line runs, so no error

@@ -10,10 +10,12 @@ Partial Module ModuloStampe
         Dim genere(10), lire(10)
         Dim BeneRifugio
         Dim NumBeneficiario, i
+        Dim RigaStampa, SottoG, SottoGruppo, k1, TotPagina, WB2, SH2, Pr1, commento, Direction, Formato, Ordine, Errori
+        Const xlWorkbookNormal = -4143
 
 
         DaAnno = Resocont.TextBox2.Text
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
 
         AnnoCor = Resocont.TextBox3.Text
         BeneRifugio = Resocont.TextBox4.Text
@@ -23,7 +25,7 @@ Partial Module ModuloStampe
         RigaStampa = 8
 
 
-        DestFile = cartelstamp & "resocontoor.xls"
+        DestFile = cartelstamp & "\resocontoor.xls"
         FilePdf = Cartelpdf & "resocontoGruppi"
 
         ' From here on, any failing Excel call is skipped and execution carries on with the next
@@ -191,19 +193,22 @@ Partial Module ModuloStampe
                 NomeFile = 1
                 ' NomeFile counts up as a group code, padded to three digits before each lookup: 1
                 ' becomes "01", then "001", and the lookup runs. On a mismatch, "001" + 1 gives
-                ' the number 2, which is padded again to "002". The loop exits only when the first
-                ' 15 characters of DescGrupMov match this line's group description.
+                ' the number 2, which is padded again to "002". The loop exits when the first
+                ' 15 characters of DescGrupMov match this line's group description, or after code 999.
                 Do
 
                     If Len(NomeFile) < 3 Then
                         NomeFile = "0" & NomeFile
                     Else
 
+                        gruppo = NomeFile
                         CercaGruppoMovim()
 
                         SottoGruppo = Trim(Rigasuddivisa(1))
                         If Trim(Left(DescGrupMov, 15)) <> Trim(SottoGruppo) Then
                             NomeFile = NomeFile + 1
+                            ' No group up to 999 matches: the line is printed with its own description and no code.
+                            If Val(NomeFile) > 999 Then CodGrupMov = "" : DescGrupMov = SottoGruppo : Exit Do
                         Else
                             Exit Do
 

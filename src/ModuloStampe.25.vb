@@ -21,7 +21,7 @@ Partial Module ModuloStampe
         Do
             ' Ticking CheckBox2 stops the run before the next member; letters already printed stay
             ' recorded.
-            If Comun_Soci.CheckBox2.Checked = 1 Then
+            If Comun_Soci.CheckBox2.Checked = True Then
                 Return
             End If
             pp = 26

@@ -158,7 +158,7 @@ Partial Module ModuloStampe
             End If
         End If
 
-        DestFile = Cartelstamp & "Lettera_Compleanni.xls"
+        DestFile = Cartelstamp & "\Lettera_Compleanni.xls"
 
         '- apri Excel
         On Error Resume Next
@@ -169,7 +169,7 @@ Partial Module ModuloStampe
         oApp.Visible = True
         exsht = exbok.Worksheets("Foglio1")
         '''''stampa logo''
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
         With oApp.ActiveSheet.PageSetup
             ' "&G" shows the picture assigned to CenterHeaderPicture just below.
             .CenterHeader = "&G"
@@ -207,7 +207,7 @@ Partial Module ModuloStampe
 
 
         '''''stampa logo infer''
-        logoinfer = cartelloghi & "affigliaz.jpg"
+        logoinfer = cartelloghi & "\affigliaz.jpg"
         With oApp.ActiveSheet.PageSetup
 
             .LeftFooter = "&G"

@@ -85,8 +85,8 @@ Partial Module ModuloStampe
         oXL.Selection.Font.Bold = False
         oXL.ActiveCell.FormulaR1C1 = " Situazione iniziale "
         itesto = ResocontBanc.TextBox4.Text
-        ' The sign of cifra picks the column. Zero or negative goes under USCITE.
-        If Val(cifra) > 0 Then
+        ' The sign of itesto picks the column. Zero or negative goes under USCITE.
+        If Val(itesto) > 0 Then
             oXL.Cells(riga, 3).Select()
             oXL.Selection.Font.Size = 12
             oXL.Selection.Font.Bold = False
@@ -237,7 +237,7 @@ Partial Module ModuloStampe
         oXL.Selection.Font.Bold = True
         oXL.ActiveCell.FormulaR1C1 = DisavanzTot
         ' CartellaElab is joined without a separator, so it must end with one.
-        FilePdf = CartellaElab & "RESOCONTO BANCA PER L'ANNO " & mese & " AL  31-12-2022"
+        FilePdf = CartellaElab & "RESOCONTO BANCA PER L'ANNO " & mese & " AL  " & Format(CDate(ResocontBanc.TextBox3.Text), "dd-MM-yyyy")
         ' Stops Excel from asking before it overwrites an existing PDF.
         oXL.DisplayAlerts = False
         oXL.ActiveWorkbook.ExportAsFixedFormat( _

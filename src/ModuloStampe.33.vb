@@ -133,8 +133,8 @@ Partial Module ModuloStampe
                 End If
             Next
 
-            ' The total printed is the text of TextBox2, written to E43.
-            .Cells(43, 5).Select()
+            ' The total printed is the text of TextBox2, written in column E below the last invoice.
+            .Cells(index, 5).Select()
             .Selection.Font.Size = 14
             .Selection.Font.Bold = True
             .ActiveCell.FormulaR1C1 = VisuScadenzario.TextBox2.Text

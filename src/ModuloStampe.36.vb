@@ -208,7 +208,7 @@ Partial Module ModuloStampe
                 .Cells(Colind, 8).Select()
                 .ActiveCell.FormulaR1C1 = "MARZO"
                 .Cells(Colind, 9).Select()
-                .ActiveCell.FormulaR1C1 = "CAPRILE"
+                .ActiveCell.FormulaR1C1 = "APRILE"
                 .Cells(Colind, 10).Select()
                 .ActiveCell.FormulaR1C1 = "MAGGIO"
                 .Columns("A:A").Select()
@@ -474,7 +474,7 @@ avanti:
                     .Selection.Font.Size = 14
                     .Selection.Font.Bold = True
                     .ActiveCell.FormulaR1C1 = " IMPORTO VERSATO DAI SOCI "
-                    PISCINA = ListaFreg.Label20
+                    PISCINA = ListaFreg.Label20.Text
                     PISCINA = Format(PISCINA, "##,##0.00")
                     .Cells(20, 10).Select()
                     .Selection.HorizontalAlignment = nCdestra
@@ -492,7 +492,7 @@ avanti:
                     .Selection.Font.Size = 14
                     .Selection.Font.Bold = True
                     .ActiveCell.FormulaR1C1 = " IMPORTO A CARICO DEL CENTRO "
-                    PALESTRA = ListaFreg.Label29
+                    PALESTRA = ListaFreg.Label29.Text
                     PALESTRA = Format(PALESTRA, "##,##0.00")
                     .Cells(21, 10).Select()
                     .Selection.HorizontalAlignment = nCdestra
@@ -510,7 +510,7 @@ avanti:
                     .Selection.Font.Size = 14
                     .Selection.Font.Bold = True
                     .ActiveCell.FormulaR1C1 = " QUOTA DA VERSARE "
-                    BALLO = ListaFreg.Label39
+                    BALLO = ListaFreg.Label39.Text
                     BALLO = Format(BALLO, "##,##0.00")
                     .Cells(22, 10).Select()
                     .Selection.HorizontalAlignment = nCdestra
@@ -528,7 +528,7 @@ avanti:
                     .Selection.Font.Size = 14
                     .Selection.Font.Bold = True
                     .ActiveCell.FormulaR1C1 = " QUOTA VERSATA "
-                    GINNASTICA = ListaFreg.Label64
+                    GINNASTICA = ListaFreg.Label64.Text
                     GINNASTICA = Format(GINNASTICA, "##,##0.00")
                     .Cells(23, 10).Select()
                     .Selection.HorizontalAlignment = nCdestra
@@ -546,7 +546,7 @@ avanti:
                     .Selection.Font.Size = 14
                     .Selection.Font.Bold = True
                     .ActiveCell.FormulaR1C1 = " RESIDUO DA VERSARE "
-                    residuo = ListaFreg.Label73
+                    residuo = ListaFreg.Label73.Text
                     quotaresidua = residuo
                     quotaresidua = Format(quotaresidua, "##,##0.00")
                     .Cells(24, 10).Select()

@@ -187,7 +187,7 @@ stponi:
         End If
 
 
-        DestFile = cartelstamp & "Lettera_Compleanni.xls"
+        DestFile = cartelstamp & "\Lettera_Compleanni.xls"
 
 
         ' From here on, errors are skipped, so the letter is still recorded below even if Excel
@@ -203,7 +203,7 @@ stponi:
 
         Xw = Xl
 
-        LogStamp = cartelloghi & "LogoStampa.jpg"
+        LogStamp = cartelloghi & "\LogoStampa.jpg"
 
         ' "&G" places the picture given in CenterHeaderPicture into the header.
         Xl.ActiveSheet.PageSetup.CenterHeader = "&G"
@@ -240,7 +240,7 @@ stponi:
         Xl.ActiveCell.FormulaR1C1 = Stringac(48)
 
 
-        logoinfer = cartelloghi & "affigliaz.jpg"
+        logoinfer = cartelloghi & "\affigliaz.jpg"
         Xw.ActiveSheet.PageSetup.LeftFooter = "&G"
         Xw.ActiveSheet.PageSetup.CenterHorizontally = True
         Xw.ActiveSheet.PageSetup.Orientation = Orientamento

@@ -105,7 +105,7 @@ Partial Module ModuloStampe
             ElencoDescrizioni(20) = Citta_Ce + " Li.  " + Frequenze.TextBox19.Text
             ElencoDescrizioni(47) = Citta_Ce + " Li.  " + Frequenze.TextBox19.Text
         Else
-            ' No FilePdf is assigned in this branch.
+            FilePdf = CartellaElab + " Ricevuta - " + PrimNot.ComboBox3.Text + " - " + PrimNot.Label19.Text
             ElencoDescrizioni(9) = "     Io Sottoscritto/a  " + Trim(PrimNot.ComboBox3.Text) + "  -  tessera n° : " + PrimNot.TextBox20.Text
             ElencoDescrizioni(12) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + PrimNot.TextBox13.Text
             ElencoDescrizioni(13) = " - Come  " + PrimNot.TextBox10.Text + " - emessa per partecipare all 'attività :"

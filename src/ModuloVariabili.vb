@@ -23,11 +23,12 @@ Module ModuloVariabili
     ''' changes to the current directory do not update these three values.
     ''' </summary>
     Public indirizzo As String = My.Computer.FileSystem.CurrentDirectory
-    Public indirizzo1() As String = indirizzo.Split("\")
+    Public indirizzo1() As String = indirizzo.Split("\"c, "/"c)
     ''' <summary>
     ''' percorso keeps only the drive and the first folder of the start directory. For example,
     ''' "C:\Programmi\Gestione\bin" splits into "C:", "Programmi", "Gestione", "bin" and gives
     ''' "C:\Programmi". Started from "C:\", the split gives "C:" and "", so percorso becomes "C:\".
+    ''' Under Mono "/" separates too: "/elsavo/bin" gives "\elsavo", which MONO_IOMAP maps to "/elsavo".
     ''' </summary>
     Public percorso As String = indirizzo1(0) & "\" & indirizzo1(1)
     ''' <summary>
@@ -103,6 +104,7 @@ Module ModuloVariabili
     Public CODICE As String
     Public MESSAGGIO As String
     Public datacontrll As String
+    Public cmov, ngruppo As String
     Public User, Pass, Avvio, Ruolo, Extention, FExtension, strPath
     Public dataoggo
     Public ImpPremio
@@ -196,9 +198,9 @@ Module ModuloVariabili
     Public lett As String
     Public kz, kj As Integer
     ''' <summary>
-    ''' letc has 5 slots (0 to 4) and letn has 21 slots (0 to 20).
+    ''' letc has 6 slots (0 to 5) and letn has 21 slots (0 to 20).
     ''' </summary>
-    Public letc(4), letn(20) As String
+    Public letc(5), letn(20) As String
     ''' <summary>
     ''' Single keeps about 7 significant digits. Larger values or long fractions are rounded when
     ''' stored here.

@@ -40,6 +40,13 @@ Partial Public Class Paginiz
         ' Returning here skips the licence check and the lines that disable the section buttons,
         ' so those buttons keep whatever state they already had.
         If Azione = "PERSONALIZZA" Then Exit Sub    ' Se arriva da menu riserv del Programma Uscita
+        ContinuaAvvio()
+    End Sub
+    ''' <summary>
+    ''' The rest of the start: licence check, users, sections disabled until login. Personaliz runs
+    ''' it when it closes after the first-start setup.
+    ''' </summary>
+    Public Sub ContinuaAvvio()
         ControlloStatoLicenza()
         TextBox16.Select()
         TextBox16.Focus()
@@ -110,37 +117,37 @@ Partial Public Class Paginiz
         End If
         Cartelpdf = Label48.Text
         lung = Len(Cartelpdf)
-        MioB = Mid(Cartelpdf, lung - 1, 2)
+        MioB = Mid(Cartelpdf, lung - 1, 1)
         If MioB = "$" Then
             Cartelpdf = Mid(Cartelpdf, 1, lung - 7)
         End If
         CartelFoto = Label50.Text
         lung = Len(CartelFoto)
-        MioB = Mid(CartelFoto, lung - 1, 2)
+        MioB = Mid(CartelFoto, lung - 1, 1)
         If MioB = "$" Then
             CartelFoto = Mid(CartelFoto, 1, lung - 7)
         End If
         CartelProt = Label52.Text
         lung = Len(CartelProt)
-        MioB = Mid(CartelProt, lung - 1, 2)
+        MioB = Mid(CartelProt, lung - 1, 1)
         If MioB = "$" Then
             CartelProt = Mid(CartelProt, 1, lung - 7)
         End If
         CartelVerb = Label61.Text
         lung = Len(CartelVerb)
-        MioB = Mid(CartelVerb, lung - 1, 2)
+        MioB = Mid(CartelVerb, lung - 1, 1)
         If MioB = "$" Then
             CartelVerb = Mid(CartelVerb, 1, lung - 7)
         End If
         CartelBil = Label66.Text
         lung = Len(CartelBil)
-        MioB = Mid(CartelBil, lung - 1, 2)
+        MioB = Mid(CartelBil, lung - 1, 1)
         If MioB = "$" Then
             CartelBil = Mid(CartelBil, 1, lung - 7)
         End If
         CartelCom = Label92.Text
         lung = Len(CartelCom)
-        MioB = Mid(CartelCom, lung - 1, 2)
+        MioB = Mid(CartelCom, lung - 1, 1)
         If MioB = "$" Then
             CartelCom = Mid(CartelCom, 1, lung - 7)
         End If
@@ -289,8 +296,8 @@ Partial Public Class Paginiz
         Logo3.Image = My.Resources.Logo_Pelvebex
         Exit Sub
 7:
-        If Dir(cartelloghi & "FotoEve.jpg") = "" Then copiaeventi()
-        PercorsoFile = cartelloghi & "FotoEve.jpg"
+        If Dir(cartelloghi & "\FotoEve.jpg") = "" Then copiaeventi()
+        PercorsoFile = cartelloghi & "\FotoEve.jpg"
         EventoPross.Image = Image.FromFile(PercorsoFile)
     End Sub
     Public Sub copiaeventi()
@@ -298,9 +305,9 @@ Partial Public Class Paginiz
         On Error GoTo 1
 2:
         FileName = Cartella & "eventi.jpg"
-        FileFinale = cartelloghi & "FotoEve.jpg"
+        FileFinale = cartelloghi & "\FotoEve.jpg"
         FileCopy(FileName, FileFinale)
-        PercorsoFile = cartelloghi & "FotoEve.jpg"
+        PercorsoFile = cartelloghi & "\FotoEve.jpg"
         EventoPross.Image = Image.FromFile(PercorsoFile)
         Exit Sub
 1:
@@ -376,7 +383,7 @@ Partial Public Class Paginiz
         If AttivoFlag11 <> "SI" Then NoAutorizzazione() : Exit Sub
         ' If the logo file cannot be loaded, the customisation form still opens.
         On Error GoTo 1
-        PercorsoFile = cartelloghi & "iconabase2.jpg"
+        PercorsoFile = cartelloghi & "\iconabase2.jpg"
         Logo3.Image = Image.FromFile(PercorsoFile)
 1:
         Personaliz.Show()

@@ -215,10 +215,10 @@ Partial Public Class Paginiz
                         ' The print date is rebuilt as yyyy/mm/dd, e.g. 7 March 2015 becomes
                         ' "2015/03/07"; the second loop cuts it at positions 1, 6 and 9, so both
                         ' layouts must change together.
-                        d = DataStamp
-                        gin = d.Day
-                        men = d.Month
-                        anna = d.Year
+                        Dim dl As Date = DataStamp
+                        gin = dl.Day
+                        men = dl.Month
+                        anna = dl.Year
                         While Len(Trim(gin)) < 2
                             gin = "0" & gin
                         End While
@@ -340,7 +340,7 @@ tappo:
         provenienza = ""
         TITOLO.Text = "Prossimi Compleanni"
         controllo_compleanni()
-        Logo3.Image = Image.FromFile(cartelloghi & "iconabase.jpg")
+        Logo3.Image = Image.FromFile(cartelloghi & "\iconabase.jpg")
         Exit Sub
 errore:
 

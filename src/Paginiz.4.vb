@@ -544,10 +544,10 @@ L0:
     Private Sub EventoPross_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EventoPross.Click
         Dim appShell
         ' Shell.Application is late-bound through COM. ShellExecute opens the image with its
-        ' associated program. cartelloghi must end with a path separator.
+        ' associated program.
         appShell = CreateObject("Shell.Application")
         Dim pathname
-        pathname = cartelloghi & "FotoEve.jpg"
+        pathname = cartelloghi & "\FotoEve.jpg"
 
         appShell.ShellExecute(pathname)
     End Sub

@@ -20,7 +20,7 @@ Partial Public Class PrimNot
     Friend WithEvents TextBox32 As System.Windows.Forms.TextBox
     Friend WithEvents ListBox5 As System.Windows.Forms.ListBox
 
-    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
         Dim numma As Object = Nothing
         Button8.Visible = False
         ListBox2.Visible = False
@@ -95,7 +95,7 @@ Partial Public Class PrimNot
         TextBox20.Text = CodSocMov
 
         TextBox21.Text = DaMov
-        TextBox22.Enabled = Movim
+        TextBox22.Text = Movim
 
         ' A blank document description is stored as "-", and only a real description triggers the
         ' invoice lookup.
@@ -211,13 +211,13 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub ListBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox3.Click
 
         ListBox3.Visible = False
 
     End Sub
 
-    Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
         MioDato = ListBox4.SelectedItem
         elem = Split(MioDato, "*")
         NumElem = UBound(elem)
@@ -267,14 +267,14 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub ListBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox5.SelectedIndexChanged
         TextBox34.Text = ListBox5.SelectedItem
         ' The list is emptied after the pick; it must be refilled before it is shown again.
         ListBox5.Items.Clear()
         ListBox5.Visible = False
     End Sub
 
-    Private Sub ModiDM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ModiDM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModiDM.Click
         ' The movement code and description are cleared so ComboBox1 can supply a new one.
         TextBox9.Text = ""
         TextBox10.Text = ""
@@ -282,7 +282,7 @@ Partial Public Class PrimNot
         ComboBox1.Visible = True
     End Sub
 
-    Private Sub ModiGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ModiGM_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModiGM.Click
 
         ' The group code and description are cleared so ComboBox2 can supply a new one.
         TextBox15.Text = ""
@@ -291,7 +291,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
         If RadioButton1.Checked = True Then
 
             Scontrino.Visible = False
@@ -308,7 +308,7 @@ Partial Public Class PrimNot
         End If
     End Sub
 
-    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click
         If RadioButton2.Checked = True Then
             ' For expenses the receipt group shows unless the movement code is "RS03" or
             ' RadioButton7 or RadioButton6 is chosen.
@@ -331,7 +331,7 @@ Partial Public Class PrimNot
         End If
     End Sub
 
-    Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.Click
         ' NumePre "D001"/"D002" locks the payment on RadioButton7 and "PR01"/"PR02" locks it on
         ' RadioButton6, whatever button was clicked.
         If NumePre = "D001" Or NumePre = "D002" Then
@@ -363,7 +363,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub RadioButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click
         If NumePre = "D001" Or NumePre = "D002" Then
             RadioButton7.Checked = True
             RadioButton4.Checked = False
@@ -396,7 +396,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub RadioButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.Click
         If NumePre = "D001" Or NumePre = "D002" Then
             RadioButton7.Checked = True
             RadioButton5.Checked = False
@@ -426,7 +426,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub RadioButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.Click
         ' Only the D codes need checking here; the PR codes already lead to this button.
         If NumePre = "D001" Or NumePre = "D002" Then
             RadioButton7.Checked = True
@@ -449,7 +449,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub RadioButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.Click
         ' Only the PR codes need checking here; the D codes already lead to this button.
         If NumePre = "PR01" Or NumePre = "PR02" Then
             RadioButton6.Checked = True
@@ -470,7 +470,7 @@ Partial Public Class PrimNot
         End If
     End Sub
 
-    Private Sub RadioButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RadioButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.Click
         If NumePre = "D001" Or NumePre = "D002" Then
             RadioButton7.Checked = True
             RadioButton8.Checked = False

@@ -11,7 +11,7 @@ Partial Public Class PrimNot
     Friend WithEvents TextBox35 As System.Windows.Forms.TextBox
 
 #Region "OK"
-    Private Sub Salvacli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Salvacli_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Salvacli.Click
         DescrizDoc = "-"
         Dim ua As Integer
         If Val(TextBox20.Text) > 0 Then
@@ -84,8 +84,8 @@ Partial Public Class PrimNot
             End If
             If RadioButton7.Checked Then docMov = "Vers.Cont."
             If RadioButton8.Checked Then docMov = "Carta Credito"
-            MovimR = TextBox22
-            DaMovR = TextBox21
+            MovimR = TextBox22.Text
+            DaMovR = TextBox21.Text
             ' Label6 decides the mode: PRIMANOTA inserts and MODIFICA updates. An amount of a
             ' single space writes no cash-book row.
             If Azione = "PRIMANOTA" Then
@@ -223,27 +223,27 @@ Partial Public Class PrimNot
 #End Region
 
 #Region "IN FASE DI VERIFICA"
-    Private Sub STAMPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub STAMPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STAMPA.Click
         stampaconti()
     End Sub
 #End Region
 
 #Region "DA FINIRE"
-    Private Sub TextBox10_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox10_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox10.DoubleClick
         TextBox10.Text = ""
         TextBox10.Visible = False
         TextBox9.Text = ""
         ComboBox1.Text = ""
         ComboBox1.Visible = True
     End Sub
-    Private Sub TextBox10_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox10_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox10.Validated
         If TextBox10.Text = "" Then Exit Sub
         ' passag = 1 skips the description check.
         If passag = 1 Then Exit Sub
         ControllaDescr()
     End Sub
 
-    Private Sub TextBox12_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox12_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox12.Validated
         '--------------------CONTROLLO NUMERO DI ASSEGNO -----------------------
         If RadioButton4.Checked Then
             NumAss = TextBox12.Text
@@ -270,7 +270,7 @@ Partial Public Class PrimNot
         End If
     End Sub
 
-    Private Sub TextBox13_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox13_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox13.Validated
         Dim lunTesto As Integer
         Dim lunghezza As Integer
         If TextBox13.Text = "" Then Exit Sub
@@ -291,7 +291,7 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub TextBox20_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox20_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox20.DoubleClick
         ricerca = "NOME"
         TextBox20.Text = ""
         ComboBox3.Items.Clear()
@@ -302,7 +302,7 @@ Partial Public Class PrimNot
         ListBox5.Visible = False
     End Sub
 
-    Private Sub TextBox28_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox28_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox28.Validated
         ' Codes are padded to four digits, e.g. "7" becomes "0007", before the lookup.
         Do While Len(TextBox28.Text) < 4
             TextBox28.Text = "0" & TextBox28.Text
@@ -311,17 +311,17 @@ Partial Public Class PrimNot
 
     End Sub
 
-    Private Sub TextBox30_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox30_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox30.TextChanged
         ListBox3.Visible = True
     End Sub
 
-    Private Sub TextBox32_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox32_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox32.Validated
         If TextBox32.Text = "" Then Exit Sub
         cifra = TextBox32.Text
         TextBox32.Text = Format(cifra, "##,##0.00")
     End Sub
 
-    Private Sub TextBox34_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox34_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox34.TextChanged
         ListBox5.Items.Clear()
         X = 0
         fornit = UCase(TextBox34.Text)
@@ -331,8 +331,7 @@ Partial Public Class PrimNot
         Connessione.Open() : cm.Connection = Connessione : rst1 = cm.ExecuteReader
         Do While rst1.Read
             NomFornitore = rst1("NomeFornitore")
-            CodFornitore = rst1("CodiceFornitore")
-            xfornit = CodFornitore
+            xfornit = rst1("CodiceFornitore")
             lunFor = Len(NomFornitore)
             ' Every start position is tried, so the typed text matches anywhere in the name. The
             ' input is uppercased but stored names are not, so a lowercase name only matches
@@ -341,6 +340,7 @@ Partial Public Class PrimNot
                 If Mid(NomFornitore, nf, lunfo) = fornit Then
                     ListBox5.Items.Add(NomFornitore)
                     Fornitor = NomFornitore
+                    CodFornitore = xfornit
                     X = X + 1
                     Exit For
                 End If
@@ -378,5 +378,216 @@ Partial Public Class PrimNot
         End If
     End Sub
 
+#End Region
+
+#Region "USCITA, NUOVA DESCRIZIONE, SCELTE DI VISUALIZZAZIONE, PERIODO ATTIVITA'"
+    Private Sub USCITA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USCITA.Click
+        Paginiz.Show()
+        Me.Hide()
+    End Sub
+
+    ''''NUOVA DESCRIZIONE: SE NON ESISTE APRE L'INSERIMENTO NOTE
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        TextBox10.Text = ComboBox1.Text
+        ControllaDescr()
+    End Sub
+
+    ''''SOLO CONTANTI / SOLO VERSAMENTI: L'UNA ESCLUDE L'ALTRA, L'ELENCO APERTO VIENE RIFATTO
+    Private Sub CheckBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.Click, CheckBox4.Click
+        If sender Is CheckBox3 And CheckBox3.Checked Then CheckBox4.Checked = False
+        If sender Is CheckBox4 And CheckBox4.Checked Then CheckBox3.Checked = False
+        If ListBox2.Visible Then controlla_conti()
+    End Sub
+
+    ''''GRUPPO 074: ATTIVITA' (ListBox6) E MESE (ListBox7) DANNO IL PERIODO IN TextBox40
+    Private Sub ListBox6_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox6.SelectedIndexChanged, ListBox7.SelectedIndexChanged
+        If ListBox6.SelectedIndex < 1 Or ListBox7.SelectedIndex < 1 Then Exit Sub
+        TextBox40.Text = Split(ListBox6.SelectedItem, "-")(0) & "-" & Mid(ListBox7.SelectedItem, 1, 3)
+        Label30.Visible = True
+        TextBox40.Visible = True
+        GroupBox6.Visible = False
+    End Sub
+#End Region
+
+#Region "PROCEDURE DEL MOVIMENTO"
+    ''''RIPORTA LA MASCHERA IN INSERIMENTO E CARICA I CONTATORI DI PRIMA NOTA E CONTO CORRENTE
+    Public Sub NUOVO()
+        Dim n As Integer = 0
+        ComboBox1.SelectedIndex = -1
+        ComboBox2.SelectedIndex = -1
+        Azione = "PRIMANOTA"
+        Label6.Text = Azione
+        TextBox8.Text = d.Date
+        TextBox14.Text = d.Year
+        RemoveHandler TextBox34.TextChanged, AddressOf TextBox34_TextChanged
+        TextBox34.Text = ""
+        AddHandler TextBox34.TextChanged, AddressOf TextBox34_TextChanged
+        TextBox9.Text = "" : TextBox10.Text = "" : TextBox12.Text = "" : TextBox13.Text = ""
+        TextBox15.Text = "" : TextBox16.Text = "" : TextBox20.Text = "0000" : TextBox24.Text = ""
+        TextBox27.Text = "" : TextBox32.Text = "" : TextBox35.Text = " " : TextBox37.Text = "" : TextBox38.Text = ""
+        Label19.Text = ""
+        ComboBox1.Visible = True : TextBox10.Visible = False
+        ComboBox2.Visible = True : TextBox16.Visible = False : ComboBox3.Visible = False
+        RadioButton1.Checked = False : RadioButton2.Checked = False : RadioButton3.Checked = False : RadioButton4.Checked = False
+        RadioButton5.Checked = False : RadioButton6.Checked = False : RadioButton7.Checked = False : RadioButton8.Checked = False
+        Assegno.Visible = False : Bonifico.Visible = False : Scontrino.Visible = False
+        ModiGM.Visible = False : ModiDM.Visible = False
+        ListBox2.Visible = False : ListBox4.Visible = False : ListBox5.Visible = False
+        IMPSEL.Visible = False : EventoStra.Visible = False : GroupBox6.Visible = False
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("SELECT * From PrimaNota")
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst = cmd.ExecuteReader
+        While rst.Read
+            n = n + 1
+        End While
+        Connessione.Close()
+        TextBox1.Text = n
+        n = 0
+        Dim cmd1 As New OleDbCommand("SELECT * From ContoCorrente")
+        Connessione.Open()
+        cmd1.Connection = Connessione
+        rst = cmd1.ExecuteReader
+        While rst.Read
+            n = n + 1
+        End While
+        Connessione.Close()
+        TextBox3.Text = n
+    End Sub
+
+    ''''MOSTRA IL DOCUMENTO DEL MOVIMENTO: "-socio-RIC", "scontrino-fornitore-SC" O FATTURA DELLO SCADENZARIO
+    Sub TrovaFattura()
+        elem = Split(DescrizDoc, "-")
+        NumElem = UBound(elem)
+        If elem(NumElem) = "RIC" Then Exit Sub
+        Connessione.Close()
+        If elem(NumElem) = "SC" Then
+            TextBox35.Text = elem(0)
+            TextBox36.Text = elem(1)
+            Dim cmd As New OleDbCommand("SELECT * From fornitori Where fornitori.CodiceFornitore=?")
+            cmd.Parameters.AddWithValue("?", Trim(elem(1)))
+            Connessione.Open()
+            cmd.Connection = Connessione
+            rst1 = cmd.ExecuteReader
+            While rst1.Read
+                TextBox34.Text = rst1("NomeFornitore")
+            End While
+            Connessione.Close()
+            Scontrino.Visible = True
+            Exit Sub
+        End If
+        Dim cmd1 As New OleDbCommand("SELECT * From scadenzario Where scadenzario.NumeroDocumento=?")
+        cmd1.Parameters.AddWithValue("?", Trim(elem(NumElem)))
+        Connessione.Open()
+        cmd1.Connection = Connessione
+        rst1 = cmd1.ExecuteReader
+        While rst1.Read
+            Label19.Text = "Fattura n. " & rst1("NumeroDocumento") & " del " & rst1("DataFattura") & " - " & rst1("NomeFornitore") & " - € " & rst1("ImportoFattura")
+        End While
+        Connessione.Close()
+        GroupBox3.Visible = True
+        EventoStra.Visible = True
+    End Sub
+
+    ''''REGISTRA L'ASSEGNO EMESSO IN MovimentiAssegni
+    Sub ScriviMovAss()
+        NumBloc = TextBox24.Text
+        NumeAss = TextBox12.Text
+        DEmis = TextBox8.Text
+        Benef = TextBox10.Text
+        If Trim(TextBox34.Text) <> "" Then Benef = TextBox34.Text
+        ImpAss = TextBox13.Text
+        NCCorr = TextBox27.Text
+        ScriviMovAssegni()
+    End Sub
+
+    ''''COSTO DEL BONIFICO (TextBox32) COME MOVIMENTO 0043 / A043 DEL GRUPPO 001, IN PRIMA NOTA E IN CONTO CORRENTE
+    Sub PagaBonificoPN()
+        CodSocMov = "0000"
+        Movim = "0043"
+        ImMov = TextBox32.Text
+        MotMov = "Bonifici"
+        DaMov = TextBox8.Text
+        docMov = "Bonifico"
+        TipMov = TextBox37.Text
+        NumAss = "-"
+        AnnoGest = TextBox14.Text
+        If AnnoGest < Year(DaMov) Then Movim = "A043"
+        CodGrup = "001"
+        DescrizDoc = "-"
+        NRicevStra = "-"
+        ScriviPrimaNota()
+        DaMovCont = TextBox8.Text
+        MovimCont = Movim
+        cifra = ImMov * -1
+        ImMovCont = Format(cifra, "##,##0.00")
+        NumAssCont = "-"
+        AnnoGestCont = TextBox14.Text
+        ScriviContoCorrente()
+    End Sub
+
+    ''''LEGGE LA PRENOTAZIONE DEL SOCIO NELL'ARCHIVIO DELL'EVENTO E TOGLIE IL RIMBORSO DALL'IMPORTO VERSATO
+    Sub ControlloInserStra()
+        evento = Replace(evento, "/", "-")
+        Archivio = evento & ".mdb"
+        apreconnessioneE()
+        Dim cmd As New OleDbCommand("SELECT * From MovimentiEV Where MovimentiEV.CodiceSocioEV=?")
+        cmd.Parameters.AddWithValue("?", Trim(TextBox20.Text))
+        ConnessioneE.Open()
+        cmd.Connection = ConnessioneE
+        rst = cmd.ExecuteReader
+        While rst.Read
+            numprenot = rst("Prenotazione")
+            DatVersEve = rst("DataVersamentoEV")
+            CodClieEve = rst("CodiceSocioEV")
+            CodMoviEve = rst("CodiveMovimentoEV")
+            ImpContEve = rst("ImportoVersatoEV")
+            MezzTraspEve = rst("MezzoTrasportoEV")
+            NumRegPriNot = rst("NumRegistroPrimanota")
+            NomeNonSoc = rst("NomeNonSocio")
+            TeleNonSoc = rst("TelefonoNonSocio")
+            StatoPrenot = rst("StatoPrenotazione")
+            NNonSocio = rst("NumNonSocio")
+            CameraSing = rst("CameraSingola")
+        End While
+        ConnessioneE.Close()
+        cifra = ImpContEve - TextBox13.Text
+        ImpContEve = Format(cifra, "##,##0.00")
+    End Sub
+
+    ''''DESCRIZIONE SCRITTA A MANO: SE ESISTE LA SCEGLIE IN ComboBox1, ALTRIMENTI APRE L'INSERIMENTO NOTE
+    Sub ControllaDescr()
+        ComboBox1.SelectedIndex = ComboBox1.FindStringExact(TextBox10.Text)
+        If ComboBox1.SelectedIndex >= 0 Then Exit Sub
+        TextBox30.Text = TextBox10.Text
+        ComboBox4.Items.Clear()
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("SELECT * From VoceMov")
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst = cmd.ExecuteReader
+        While rst.Read
+            ComboBox4.Items.Add(rst("VoceCostoMov"))
+        End While
+        Connessione.Close()
+        INSNOT.Top = 380
+        INSNOT.Visible = True
+    End Sub
+
+    ''''IL CODICE DELLA NUOVA NOTA NON DEVE ESISTERE IN noteprest
+    Sub ControlloCodiceSpese()
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("SELECT * From noteprest Where noteprest.CodicePrest=?")
+        cmd.Parameters.AddWithValue("?", Trim(TextBox28.Text))
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst = cmd.ExecuteReader
+        If rst.Read Then
+            MsgBox("CODICE " & TextBox28.Text & " GIA' ESISTENTE", , "CONTROLLO INSERIMENTO")
+            TextBox28.Text = ""
+        End If
+        Connessione.Close()
+    End Sub
 #End Region
 End Class

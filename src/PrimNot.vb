@@ -56,7 +56,7 @@ Partial Public Class PrimNot
     Friend WithEvents ListBox7 As System.Windows.Forms.ListBox
 
 
-    Private Sub PrimNot_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrimNot_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         d = Now.Date
         dd = d.Date
@@ -125,7 +125,7 @@ Partial Public Class PrimNot
 
 
     End Sub
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
 
         MioDato = ListBox1.SelectedItem
 
@@ -177,7 +177,7 @@ Partial Public Class PrimNot
         End If
 
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
         ' Closing first means the Open below does not fail if an earlier handler left the shared
         ' connection open. Close on a closed connection does nothing.
@@ -284,14 +284,14 @@ Partial Public Class PrimNot
         End If
 
     End Sub
-    Private Sub ComboBox1_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.Validated
 
         ListBox1.Visible = False
         ListBox2.Visible = False
         ListBox3.Visible = False
 
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
         MioDato = ComboBox2.SelectedItem
 
@@ -333,7 +333,7 @@ Partial Public Class PrimNot
 
 
     End Sub
-    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
 
         nome = ComboBox3.SelectedItem
         ComboBox1.Visible = True
@@ -359,12 +359,12 @@ Partial Public Class PrimNot
         ConnessioneS.Close()
 
     End Sub
-    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
 
         TextBox29.Text = ComboBox4.SelectedItem
 
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Azione = "VEDIMOVIM"
 
@@ -403,22 +403,22 @@ Partial Public Class PrimNot
         End If
 
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         ' Val turns non-numeric text into 0, so "abc" becomes -1, while "12abc" becomes 11.
         TextBox14.Text = Val(TextBox14.Text) - 1
 
     End Sub
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         TextBox14.Text = Val(TextBox14.Text) + 1
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         NUOVO()
 
     End Sub
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
         Azione = "PRIMANOTA"
 
@@ -467,7 +467,7 @@ Partial Public Class PrimNot
         End If  'If Button5.Text = "*" Then
 
     End Sub
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
 
 
         If CheckBox2.Checked = 1 Then CheckBox2.Checked = False
@@ -548,7 +548,7 @@ Partial Public Class PrimNot
         End If
 
     End Sub
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
 
         ' Movimento (TextBox31) is not checked and may be saved empty.
@@ -579,7 +579,7 @@ Partial Public Class PrimNot
         ListBox3.Visible = False
 
     End Sub
-    Private Sub Button72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button72.Click
 
         MANUALE.Show()
         MANUALE.Top = 0
@@ -587,7 +587,7 @@ Partial Public Class PrimNot
         MANUALE.Inserim_Movim()
 
     End Sub
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
 
         ' provenienza is set before inizia() runs. This form stays disabled until something sets
         ' Enabled back to True.
@@ -597,7 +597,7 @@ Partial Public Class PrimNot
         Me.Enabled = False
 
     End Sub
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
 
         ResocontBanc.inizia()
         ResocontBanc.Show()

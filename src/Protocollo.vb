@@ -487,6 +487,11 @@ L0:
         caricaelenco()
     End Sub
 
+    Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifica.Click
+        Azione = "MODIFICA"
+        Label10.Text = Azione
+    End Sub
+
     Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         ' The narrow picker works as a calendar button. TextBox12 holds the date that gets saved
         ' as DProt.

@@ -23,12 +23,14 @@ Partial Public Class Resocont
     Private Sub Chiudigestione_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chiudigestione.Click
         ' provenienza is set before the transfer screen is shown.
         provenienza = "RESOCONTO"
+        AnnoR = TextBox2.Text
+        leggi_primanota()
         TrasfPrimNota.Show()
         Me.Hide()
     End Sub
 
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' Only under action "SOTCONT" does a choice build the report. The list is hidden after any
         ' selection.
         If Azione = "SOTCONT" Then
@@ -304,10 +306,240 @@ Partial Public Class Resocont
     Private Sub ComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
         ' vocex must be set before resoconto_gruppi runs.
         vocex = ComboBox4.Text
+        TextBox7.Text = vocex
         RifAnno.Visible = True
         resoconto_gruppi()
         led.Hide()
     End Sub
 
+#Region "SCELTA DEL RESOCONTO E STAMPA"
+    Sub nascondi_scelte()
+        Scelta.Visible = False : Mese.Visible = False : TRIMESTR.Visible = False
+        voci.Visible = False : evento.Visible = False : ComboBox1.Visible = False
+        ListBox2.Visible = False : ListBox3.Visible = False : Command9.Visible = False
+        cancella_scelta()
+    End Sub
+
+    ''''RESOCONTO DI CASSA
+    Private Sub Command8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command8.Click
+        Azione = "CASSA"
+        nascondi_scelte()
+        iniziacons()
+        resoconto()
+    End Sub
+
+    ''''RESOCONTO PER GRUPPI; SCEGLIENDO UN GRUPPO, "Dettaglio" NE MOSTRA I MOVIMENTI
+    Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
+        Azione = "GRUPPI"
+        Label7.Text = Azione
+        nascondi_scelte()
+        carica_gruppi()
+        evento.Visible = True
+        Scelta.Visible = True
+        ResocGruppiLineare()
+    End Sub
+
+    ''''RESOCONTO DI UN SOLO GRUPPO, SCELTO IN ComboBox4
+    Private Sub Command11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command11.Click
+        Azione = "SINGOLO GRUPPO"
+        Label7.Text = Azione
+        nascondi_scelte()
+        carica_gruppi()
+        evento.Visible = True
+    End Sub
+
+    ''''MOVIMENTI DI TUTTI I GRUPPI
+    Private Sub Command10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command10.Click
+        Azione = "GRUPPI-Movimenti"
+        Label7.Text = Azione
+        nascondi_scelte()
+        resoconto_gruppi()
+    End Sub
+
+    Sub carica_gruppi()
+        ComboBox4.Items.Clear()
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("SELECT * From GruppoMov")
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        While rst1.Read
+            ComboBox4.Items.Add(rst1("CodiceGruppo") & " - " & rst1("DescrizioneGruppo"))
+        End While
+        Connessione.Close()
+    End Sub
+
+    ''''RESOCONTO MENSILE; IL MESE IN TextBox6 ("MM - Mese") SERVE AI MOVIMENTI DEL MESE
+    Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command4.Click
+        Azione = "MENSILE"
+        Label7.Text = Azione
+        nascondi_scelte()
+        Scelta.Visible = True
+        Mese.Visible = True
+        caricamesi()
+        TextBox6.Text = Format(d.Month, "00") & " - " & nmese(d.Month)
+        resoconto_mese()
+    End Sub
+
+    ''''MESE - / +
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click, Button16.Click
+        Dim m As Integer = Val(Mid(TextBox6.Text, 1, 2)) + IIf(sender Is Button16, 1, -1)
+        If m < 1 Or m > 12 Then Exit Sub
+        caricamesi()
+        TextBox6.Text = Format(m, "00") & " - " & nmese(m)
+        Label7.Text = "MENSILE-MovMese"
+        If RadioButton2.Checked Then MovimentiMeseX() Else MovimentiMese()
+    End Sub
+
+    ''''MOVIMENTI DEL MESE: SOLO ENTRATE (RIEPILOGO PER CAUSALE) / SOLO USCITE
+    Private Sub RadioButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.Click, RadioButton3.Click
+        If sender.Checked = False Then Exit Sub
+        ListBox2.Items.Clear()
+        ListBox2.Visible = False
+        Label7.Text = "MENSILE-MovMese"
+        If sender Is RadioButton2 Then MovimentiMeseX() Else MovimentiMese()
+    End Sub
+
+    ''''RESOCONTO TRIMESTRALE
+    Private Sub Command5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command5.Click
+        Azione = "TRIMESTRE"
+        Label7.Text = Azione
+        nascondi_scelte()
+        TRIMESTR.Visible = True
+    End Sub
+
+    Private Sub RadioButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.Click, RadioButton9.Click, RadioButton10.Click, RadioButton11.Click
+        ListBox1.Items.Clear()
+        Connessione.Close()
+        ResocontoTrim()
+    End Sub
+
+    ''''RESOCONTO DI UNA NOTA (SOTTOCONTO) SCELTA IN ComboBox1
+    Private Sub Command6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command6.Click
+        Azione = "SOTCONT"
+        Label7.Text = Azione
+        nascondi_scelte()
+        ComboBox1.Items.Clear()
+        Connessione.Close()
+        carica_combonote()
+        ComboBox1.Visible = True
+    End Sub
+
+    ''''RESOCONTO DI UNA SOLA VOCE (TextBox9 = NUMERO DELLA VOCE IN VoceMov)
+    Private Sub Command14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command14.Click
+        Azione = "VOCE"
+        Label7.Text = Azione
+        nascondi_scelte()
+        voci.Visible = True
+        TextBox9.Text = 1
+        cambia_voce(0)
+    End Sub
+
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click, Button20.Click
+        cambia_voce(IIf(sender Is Button20, 1, -1))
+    End Sub
+
+    Sub cambia_voce(ByVal passo As Integer)
+        Dim n As Integer = 0
+        If Val(TextBox9.Text) + passo < 1 Then Exit Sub
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("SELECT * From VoceMov")
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        While rst1.Read
+            n = n + 1
+            If n = Val(TextBox9.Text) + passo Then vocex = rst1("VoceCostoMov")
+        End While
+        Connessione.Close()
+        If Val(TextBox9.Text) + passo > n Then Exit Sub
+        TextBox9.Text = Val(TextBox9.Text) + passo
+        TextBox8.Text = vocex
+        resoconto()
+    End Sub
+
+    ''''RESIDUO DEGLI ANNI PRECEDENTI IN TextBox15
+    Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
+        TextBox15.Text = ""
+        If CheckBox2.Checked = False Then Exit Sub
+        ANNOCORR = TextBox2.Text
+        ResiduoAnniPrec()
+        TextBox15.Text = Format(ResiduoPrecp, "##,##0.00")
+    End Sub
+
+    ''''CHIUDE IL DETTAGLIO
+    Private Sub Command9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command9.Click, ListBox2.Click
+        ListBox2.Visible = False
+        ListBox3.Visible = False
+        Command9.Visible = False
+    End Sub
+
+    ''''RIGA SCELTA: CANCELLAZIONE NEL GIORNALIERO, DETTAGLIO DELLA NOTA NEL RESOCONTO DI CASSA, DEL MESE NEL MENSILE
+    Private Sub ListBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.Click
+        If ListBox1.SelectedIndex < 0 Then Exit Sub
+        MioDato = ListBox1.SelectedItem
+        If Label7.Text = "-Giorno" And provenienza = "CANCELLA" Then
+            elem = Split(MioDato, "|")
+            If UBound(elem) < 5 Then Exit Sub
+            datacontrll = Trim(elem(2))
+            cmov = ""
+            Connessione.Close()
+            Dim cmd As New OleDbCommand("SELECT * From PrimaNota Where PrimaNota.DataMov=?")
+            cmd.Parameters.AddWithValue("?", datacontrll)
+            Connessione.Open()
+            cmd.Connection = Connessione
+            rst = cmd.ExecuteReader
+            While rst.Read
+                cifra = rst("ImportoMov")
+                If Mid(Trim(elem(1)), 1, 30) = Mid(rst("MotivoMov"), 1, 30) And (Trim(elem(3)) = Format(cifra, "##,##0.00") Or Trim(elem(4)) = Format(cifra, "##,##0.00")) Then
+                    Socio = rst("CodiceSocioMov")
+                    cmov = rst("Movimento")
+                    ngruppo = rst("CodiceGruppo")
+                End If
+            End While
+            Connessione.Close()
+            If cmov = "" Then Exit Sub
+            risposta = MsgBox("CANCELLO IL MOVIMENTO ? " & vbCr & Trim(elem(1)), 4, "CANCELLAZIONE MOVIMENTO")
+            If risposta <> 6 Then Exit Sub
+            cercamovimentogiorno()
+            CancellaRecord()
+            MovGiorno()
+        ElseIf Label7.Text = "CASSA" Then
+            elem = Split(MioDato, "*")
+            If UBound(elem) < 1 Then Exit Sub
+            vocex = Trim(elem(1))
+            ResocontoVoce()
+        ElseIf Label7.Text = "MENSILE" Then
+            singolo_mese()
+        End If
+    End Sub
+
+    Private Sub STAMPA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STAMPA.Click
+        SCEGLI.Visible = True
+    End Sub
+
+    ''''STAMPA DEL RESOCONTO A VIDEO SU EXCEL / PDF / STAMPANTE
+    Private Sub RadioButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.Click, RadioButton5.Click, RadioButton6.Click
+        If RadioButton4.Checked Then provenienza = "EXCEL"
+        If RadioButton5.Checked Then provenienza = "PDF"
+        If RadioButton6.Checked Then provenienza = "STAMPA"
+        If Label7.Text = "CASSA" Then
+            RendicontodiCassa_no()
+        ElseIf Label7.Text = "GRUPPI" Then
+            pdf_TotaliGruppi()
+        ElseIf Label7.Text = "SINGOLO GRUPPO" Or Label7.Text = "GRUPPI-Movimenti" Then
+            pdf_GruppoSingolo()
+        ElseIf Label7.Text = "MENSILE" Then
+            StampaMovimMese()
+        ElseIf Label7.Text = "SOTCONT" Then
+            Stampa_ResocNote()
+        ElseIf Label7.Text = "-Giorno" Or Label7.Text = "MENSILE-MovMese" Then
+            pdf_resoconto()
+        Else
+            stampa_resoconto()
+        End If
+        cancella_scelta()
+    End Sub
+#End Region
 
 End Class

@@ -404,4 +404,26 @@ uscirizz:
 
     End Sub
 
+    ''''MOVIMENTI DEL GRUPPO SCELTO (vocex "codice - descrizione") NELL'ANNO
+    Sub dettagli_movimenti()
+        ListBox2.Items.Clear()
+        ListBox2.Width = 660
+        ListBox2.Height = 370
+        ListBox2.Location = New System.Drawing.Point(240, 40)
+        ListBox2.Visible = True
+        ListBox2.Items.Add(vocex)
+        Connessione.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From PrimaNota Where PrimaNota.CodiceGruppo=? and PrimaNota.AnnoGestione=?")
+        cmd.Parameters.AddWithValue("?", Trim(Mid(vocex, 1, 3)))
+        cmd.Parameters.AddWithValue("?", Trim(TextBox2.Text))
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        While rst1.Read
+            w = rst1("DataMov") & " | " & rst1("Movimento") & " | " & Mid(rst1("MotivoMov") & Space(40), 1, 40) & " | " & Mid(rst1("DocumentoMov") & Space(12), 1, 12) & " | " & rst1("TipoMov") & " | " & rst1("ImportoMov")
+            ListBox2.Items.Add(w)
+        End While
+        Connessione.Close()
+    End Sub
+
 End Class

@@ -225,9 +225,9 @@ Partial Public Class SITUBAR
             elem = Split(MioDato, "-")
             NumElem = UBound(elem)
             ' A period without "-" stops the whole check at this row, so later rows are not
-            ' examined. Every Exit Sub in this loop returns before the Close at the end.
+            ' examined. Every Exit Do in this loop still reaches the Close at the end.
             If NumElem <= 0 Then
-                Exit Sub
+                Exit Do
             End If
             QuindR = Trim(elem(0))
             MeseR = Trim(elem(1))
@@ -238,7 +238,7 @@ Partial Public Class SITUBAR
                 RadioButton2.Enabled = False
                 RadioButton3.Enabled = False
                 RadioButton1.Enabled = False
-                Exit Sub
+                Exit Do
             End If
             ' Any "Mensile" row for the year disables all choices, whatever its month.
             If QuindR = "Mensile" Then
@@ -247,7 +247,7 @@ Partial Public Class SITUBAR
                 RadioButton2.Enabled = False
                 RadioButton3.Enabled = False
                 RadioButton1.Enabled = False
-                Exit Sub
+                Exit Do
             End If
             ' Any refund row for the year disables RadioButton4. The year is compared as text with
             ' TextBox2.
@@ -274,5 +274,73 @@ Partial Public Class SITUBAR
             End If
         Loop
         Connessione.Close()
+    End Sub
+
+    Sub Carica_ComboSoci()
+        CaricaComboSoci()
+    End Sub
+
+    ''''FATTURE DA PAGARE (Pagato="0"): ELENCO IN ListBox3, TOTALE DEL MESE IN TextBox22 E DELL'ANNO IN TextBox23
+    Sub ControlloInsoluto()
+        Dim totm As Double = 0, tota As Double = 0
+        ListBox3.Items.Clear()
+        Connessione.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From scadenzario Where scadenzario.Pagato=?")
+        cmd.Parameters.AddWithValue("?", "0")
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        Do While rst1.Read
+            Dm = rst1("DataScadenza")
+            ListBox3.Items.Add(rst1("DataScadenza") & " * " & Mid(rst1("NomeFornitore") & Space(30), 1, 30) & " * " & rst1("NumeroDocumento") & " * " & rst1("ImportoFattura"))
+            If Dm.Year = Val(TextBox2.Text) Then tota = tota + rst1("ImportoFattura")
+            If Dm.Year = Val(TextBox2.Text) And Dm.Month = Val(Label5.Text) Then totm = totm + rst1("ImportoFattura")
+        Loop
+        Connessione.Close()
+        TextBox22.Text = Format(totm, "##,##0.00")
+        TextBox23.Text = Format(tota, "##,##0.00")
+    End Sub
+
+    ''''SPETTANZE DEL PERIODO dataini-datafin: INCASSO BAR (GRUPPO 019, "E"), NON DOVUTO DEI GIORNI DA DECURTARE, CONTRIBUTO AL TextBox12 %
+    Sub CalcolaProvv()
+        Dim incasso As Double = 0, nondovuto As Double = 0
+        If Val(PercServBar) > 0 Then TextBox12.Text = PercServBar
+        Label28.Visible = (Val(PercServBar) = 0)
+        Connessione.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From PrimaNota Where PrimaNota.CodiceGruppo=? and PrimaNota.AnnoGestione=?")
+        cmd.Parameters.AddWithValue("?", "019")
+        cmd.Parameters.AddWithValue("?", Trim(TextBox2.Text))
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        Do While rst1.Read
+            TipMov = rst1("TipoMov")
+            DaMov = rst1("DataMov")
+            ImMov = rst1("ImportoMov")
+            If Mid(TipMov, Len(TipMov), 1) = "E" And CDate(DaMov) >= CDate(dataini) And CDate(DaMov) <= CDate(datafin) Then
+                incasso = incasso + ImMov
+                If ListBox1.Items.Contains(Format(CDate(DaMov), "dd/MM/yyyy")) Then nondovuto = nondovuto + ImMov
+            End If
+        Loop
+        Connessione.Close()
+        TextBox11.Text = Format(incasso, "##,##0.00")
+        TextBox14.Text = Format(nondovuto, "##,##0.00")
+        TextBox13.Text = Format((incasso - nondovuto) * Val(TextBox12.Text) / 100, "##,##0.00")
+    End Sub
+
+    ''''RICALCOLA PER L'ANNO (E IL MESE) IN TextBox2 / Label5, COME Inizio SENZA L'AZZERAMENTO
+    Sub CambiaAnno()
+        TextBox4.Text = nmese(Val(Label5.Text))
+        GroupBox4.Text = "Situazione mese " & TextBox4.Text
+        LannoA = "NO"
+        If Val(TextBox2.Text) <> d.Year Then
+            Archivio = "ArchivioConteggi" & TextBox2.Text & ".mdb"
+            controllofile()
+            If messag_ = "OK" Then LannoA = "SI"
+        End If
+        pulisci()
+        ControlloMovimenti()
+        ControlloRimborsi()
+        ControlloInsoluto()
     End Sub
 End Class

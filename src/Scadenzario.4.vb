@@ -211,7 +211,22 @@ fineTrovaDoc:
     End Sub
 
     Private Sub Cestino_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cestino.Click
-
+        If TextBox1.Text = "" Then
+            MsgBox("NESSUN DOCUMENTO SELEZIONATO")
+            Exit Sub
+        End If
+        risposta = MsgBox("CANCELLO IL DOCUMENTO " & Documentom & " ?", vbYesNo)
+        If risposta = 7 Then Exit Sub
+        ' The row is keyed as in ModificaScadensario, by the number and date read by the search.
+        Connessione.Close()
+        Dim cmd As New OleDbCommand("DELETE FROM scadenzario WHERE scadenzario.NumeroDocumento=? And scadenzario.Datafattura=?")
+        cmd.Parameters.AddWithValue("?", "" & Documentom)
+        cmd.Parameters.AddWithValue("?", "" & DataDocumentom)
+        Connessione.Open()
+        cmd.Connection = Connessione
+        cmd.ExecuteNonQuery()
+        Connessione.Close()
+        StopPag_Click(sender, e)
     End Sub
 
 
@@ -455,7 +470,13 @@ fineTrovaDoc:
     End Sub
 
     Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifica.Click
+        MODDOC_Click(sender, e)
+    End Sub
 
+    Private Sub Command72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command72.Click
+        MANUALE.Show()
+        MANUALE.Top = 0
+        MANUALE.Istr_Contabilità()
     End Sub
 
     Private Sub SalvaPag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaPag.Click

@@ -62,7 +62,7 @@ Partial Public Class Scadenzario
                 AnnoGestSpesa = rst1.Item("AnnoSpesa")
 
 
-                TextBox21.Text = Scadenza
+                TextBox20.Text = Scadenza
                 TextBox1.Text = Documento
                 TextBox9.Text = NomFornitor
                 ComboBox1.Visible = False
@@ -72,7 +72,7 @@ Partial Public Class Scadenzario
 
                 TextBox2.Text = importo
                 TextBox14.Text = AnnoGestSpesa
-                TextBox20.Text = DataDocumento
+                TextBox21.Text = DataDocumento
                 decisione = "SI"
 
                 ' This is the column count of the result, not the number of rows found.

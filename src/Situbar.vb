@@ -65,7 +65,7 @@ Partial Public Class SITUBAR
     ''' nmese is filled from index 1 to 12 so a month number can be used directly as the index.
     ''' Index 0 is left empty.
     ''' </summary>
-    Dim nmese(), nome, PercVec, mese
+    Dim nome, PercVec, mese
 
     Public Sub Inizio()
         TextBox2.Text = d.Year
@@ -276,6 +276,158 @@ Partial Public Class SITUBAR
         ' CambiaAnno runs only after the year has passed the archive check.
         CambiaAnno()
 
+    End Sub
+
+    Private Sub USCITA_Click(sender As System.Object, e As System.EventArgs) Handles USCITA.Click
+        Paginiz.Show()
+        Me.Hide()
+    End Sub
+
+    Private Sub Command2_Click(sender As System.Object, e As System.EventArgs) Handles Command2.Click
+        TextBox2.Text = Val(TextBox2.Text) - 1
+        GroupBox1.Text = "Situazione anno " & TextBox2.Text
+        CambiaAnno()
+    End Sub
+
+    ''''MESE - / +
+    Private Sub Command3_Click(sender As System.Object, e As System.EventArgs) Handles Command3.Click, Command4.Click
+        Dim m As Integer = Val(Label5.Text) + IIf(sender Is Command4, 1, -1)
+        If m < 1 Or m > 12 Then Exit Sub
+        Label5.Text = m
+        CambiaAnno()
+    End Sub
+
+    ''''SPETTANZE DELLA SECONDA QUINDICINA, DEL MESE O DELL'ANNO
+    Private Sub RadioButton2_Click(sender As System.Object, e As System.EventArgs) Handles RadioButton2.Click, RadioButton4.Click, RadioButton5.Click
+        mese = Format(Val(Label5.Text), "00")
+        Dim fine As String = Date.DaysInMonth(Val(TextBox2.Text), Val(Label5.Text)) & "/" & mese & "/" & TextBox2.Text
+        If sender Is RadioButton2 Then Spettanze_periodo("Seconda Quindicina - " & TextBox4.Text & " - " & TextBox2.Text, "16/" & mese & "/" & TextBox2.Text, fine)
+        If sender Is RadioButton5 Then Spettanze_periodo("Mensile - " & TextBox4.Text & " - " & TextBox2.Text, "01/" & mese & "/" & TextBox2.Text, fine)
+        If sender Is RadioButton4 Then Spettanze_periodo("Annuale - " & TextBox2.Text, "01/01/" & TextBox2.Text, "31/12/" & TextBox2.Text)
+    End Sub
+
+    ''''SPETTANZE GIORNALIERE: IL GIORNO SI SCEGLIE CON DateTimePicker2 O SI SCRIVE IN TextBox30
+    Private Sub RadioButton3_Click(sender As System.Object, e As System.EventArgs) Handles RadioButton3.Click
+        TextBox30.Visible = True
+        DateTimePicker2.Visible = True
+        TextBox30.Text = d.Date
+    End Sub
+
+    Private Sub DateTimePicker2_ValueChanged(sender As System.Object, e As System.EventArgs) Handles DateTimePicker2.ValueChanged
+        TextBox30.Text = DateTimePicker2.Value.Date
+    End Sub
+
+    Private Sub TextBox30_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox30.TextChanged
+        If Not IsDate(TextBox30.Text) Then Exit Sub
+        Spettanze_periodo("Giornaliero - " & TextBox30.Text, TextBox30.Text, TextBox30.Text)
+    End Sub
+
+    Sub Spettanze_periodo(ByVal periodo As String, ByVal ini As String, ByVal fin As String)
+        pulisci1()
+        SituFatt.Visible = False
+        Spettanze.Visible = True
+        CheckBox1.Checked = False
+        CheckBox1.Visible = True
+        Azione = Trim(Split(periodo, "-")(0))
+        Label2.Text = Azione
+        Label11.Text = periodo
+        Label20.Text = fin
+        dataini = ini
+        datafin = fin
+        CalcolaProvv()
+        Button5.Visible = False
+        VediElenco.Enabled = False
+    End Sub
+
+    ''''GIORNI DA DECURTARE: SI SCELGONO CON DateTimePicker1, UN CLIC SULLA LISTA LI TOGLIE
+    Private Sub CheckBox1_Click(sender As System.Object, e As System.EventArgs) Handles CheckBox1.Click
+        DateDecurt.Visible = CheckBox1.Checked
+    End Sub
+
+    Private Sub DateTimePicker1_ValueChanged(sender As System.Object, e As System.EventArgs) Handles DateTimePicker1.ValueChanged
+        TextBox31.Text = Format(DateTimePicker1.Value, "dd/MM/yyyy")
+        If Not ListBox1.Items.Contains(TextBox31.Text) Then ListBox1.Items.Add(TextBox31.Text)
+        CalcolaProvv()
+    End Sub
+
+    Private Sub ListBox1_Click(sender As System.Object, e As System.EventArgs) Handles ListBox1.Click
+        If ListBox1.SelectedIndex < 0 Then Exit Sub
+        ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
+        CalcolaProvv()
+    End Sub
+
+    ''''PERCENTUALE DEL SERVIZIO BAR
+    Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
+        PercServBar = TextBox12.Text
+        CalcolaProvv()
+    End Sub
+
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+        If ComboBox1.SelectedIndex < 0 Then Exit Sub
+        nome = ComboBox1.SelectedItem
+        trovanomesocio()
+    End Sub
+
+    ''''REGISTRA IL RIMBORSO (RS03) DEL PERIODO AL SOCIO
+    Private Sub SalvaRim_Click(sender As System.Object, e As System.EventArgs) Handles SalvaRim.Click
+        AnnoRimb = TextBox2.Text
+        GiornoRimb = d.Date
+        CodiceRimb = "RS03"
+        InportoRimb = TextBox13.Text
+        InportoNRimb = TextBox14.Text
+        PeriodoRimb = Label11.Text
+        PeriodoNRimb = "-"
+        SocioRimb = TextBox15.Text
+        ScriviRimborsi()
+        SalvaRim.Visible = False
+        Button5.Visible = True
+        VediElenco.Enabled = True
+        ControlloRimborsi()
+    End Sub
+
+    Private Sub Stampa_Click(sender As System.Object, e As System.EventArgs) Handles Stampa.Click
+        provenienza = "BAR"
+        Stampa_RicRimb()
+    End Sub
+
+    ''''ELENCO DEI RIMBORSI DELL'ANNO (RadioButton7) O DEL MESE CORRENTE (RadioButton6)
+    Private Sub VediElenco_Click(sender As System.Object, e As System.EventArgs) Handles VediElenco.Click, RadioButton6.Click, RadioButton7.Click
+        Dim tot As Double = 0
+        VisuRimb.Visible = True
+        SituFatt.Visible = False
+        Button5.Visible = True
+        ListBox2.Items.Clear()
+        Connessione.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From Rimborsi Where Rimborsi.annorimborso=?")
+        cmd.Parameters.AddWithValue("?", Trim(TextBox2.Text))
+        Connessione.Open()
+        cmd.Connection = Connessione
+        rst1 = cmd.ExecuteReader
+        Do While rst1.Read
+            If RadioButton6.Checked And Month(rst1("giornorimborso")) <> Val(Label5.Text) Then Continue Do
+            ListBox2.Items.Add(rst1("giornorimborso") & " * " & Mid(rst1("periodorimborso") & Space(40), 1, 40) & " * " & rst1("inportorimborso") & " * " & rst1("sociorimborso"))
+            tot = tot + rst1("inportorimborso")
+        Loop
+        Connessione.Close()
+        TextBox17.Text = Format(tot, "##,##0.00")
+    End Sub
+
+    ''''ANNULLA: TORNA ALLA SITUAZIONE INIZIALE DEL PERIODO
+    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
+        pulisci1()
+        pulisci()
+        ControlloRimborsi()
+        Spettanze.Visible = False
+        VisuRimb.Visible = False
+        SituFatt.Visible = True
+        Button5.Visible = False
+        VediElenco.Enabled = True
+    End Sub
+
+    Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
+        MANUALE.Show()
+        MANUALE.Top = 0
+        MANUALE.SituazioneBar()
     End Sub
 
 End Class

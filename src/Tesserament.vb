@@ -131,6 +131,7 @@ Partial Public Class Tesserament
             Modifica.Visible = True
 
         Loop
+        ConnessioneS.Close()
 
         ' LBA records which outcome was shown: 1 for already renewed, 2 for not renewed.
         If Tesseram = "OK" Then
@@ -214,7 +215,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         ListBox1.Visible = False
         nome = ListBox1.SelectedItem
         ComboBox1.Visible = False
@@ -228,7 +229,7 @@ Partial Public Class Tesserament
     ''' This prepares a new card dated today. Unticking CheckBox4 and setting Azione to NUOVO let
     ''' SALVACLI save it.
     ''' </summary>
-    Private Sub RegTess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RegTess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegTess.Click
         TextBox15.Enabled = True
         Label1.ForeColor = Color.Blue
         Timer1.Stop()
@@ -250,7 +251,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub SALVACLI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SALVACLI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SALVACLI.Click
 
         Label34.Visible = True
 
@@ -429,7 +430,7 @@ Partial Public Class Tesserament
     End Sub
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' Opening the affiliation screen requires AttivoFlag10 to be SI.
         If AttivoFlag10 <> "SI" Then NoAutorizzazione() : Exit Sub
         provenienza = "TESSERAMENTO"
@@ -439,14 +440,14 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub DateTimePicker1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DateTimePicker1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged
         ' The fee is recomputed every time the renewal date changes.
         TextBox8.Text = CDate(DateTimePicker1.Text)
         ControlloCostoTessera()
 
     End Sub
 
-    Private Sub CheckBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
 
         If CheckBox1.Checked = False Then CheckBox5.Checked = False
 
@@ -455,7 +456,7 @@ Partial Public Class Tesserament
     ''' <summary>
     ''' Ticking CheckBox10 zeroes the fee; unticking restores CostoTotaleTessera.
     ''' </summary>
-    Private Sub CheckBox10_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox10.Click
         If CheckBox10.Checked = True Then cifra = "0" : Label11.Text = Format(cifra, "##,##0.00")
         If CheckBox10.Checked = False Then cifra = CostoTotaleTessera : Label11.Text = Format(cifra, "##,##0.00")
     End Sub
@@ -464,7 +465,7 @@ Partial Public Class Tesserament
     ''' At most one second-level box (5, 6, 7, 9, 11) can be ticked, and only while its own activity
     ''' box is ticked. ConAtt is shown only while one of them is on.
     ''' </summary>
-    Private Sub CheckBox11_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox11.Click
 
         If CheckBox12.Checked = False Then
             CheckBox11.Checked = False
@@ -487,24 +488,24 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub CheckBox12_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox12.Click
 
         If CheckBox12.Checked = False Then CheckBox11.Checked = False
     End Sub
 
-    Private Sub CheckBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
 
         If CheckBox2.Checked = False Then CheckBox6.Checked = False
 
     End Sub
 
-    Private Sub CheckBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.Click
 
         If CheckBox3.Checked = False Then CheckBox7.Checked = False
 
     End Sub
 
-    Private Sub CheckBox5_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox5.Click
 
         If CheckBox1.Checked = False Then
             CheckBox5.Checked = False
@@ -527,7 +528,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub CheckBox6_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6.Click
 
         If CheckBox2.Checked = False Then
             CheckBox6.Checked = False
@@ -549,7 +550,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub CheckBox7_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox7_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox7.Click
 
         If CheckBox3.Checked = False Then
             CheckBox7.Checked = False
@@ -571,12 +572,12 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub CheckBox8_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox8_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox8.Click
 
         If CheckBox8.Checked = False Then CheckBox9.Checked = False
     End Sub
 
-    Private Sub CheckBox9_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox9_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox9.Click
 
         If CheckBox8.Checked = False Then
             CheckBox9.Checked = False
@@ -598,7 +599,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Modifica.Visible = False
         Label1.ForeColor = Color.Blue
@@ -614,13 +615,13 @@ Partial Public Class Tesserament
         ' An existing card for that year ends here, before any fee calculation.
         If Tesseram = "OK" Then Exit Sub
 
-        Pocedura = ""
+        Procedura = ""
         ControlloCostoTessera()
         If Procedura = "STOP" Then nuovosoc()
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         nuovosoc()
 
     End Sub

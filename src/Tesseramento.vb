@@ -73,7 +73,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Timer1.Stop()
         Modifica.Visible = False
 
@@ -92,7 +92,7 @@ Partial Public Class Tesserament
         If Tesseram = "OK" Then
             Exit Sub
         Else
-            Pocedura = ""
+            Procedura = ""
             ControlloCostoTessera() ' calcola il costo della tessera per la data in esame
             ' "STOP" from the zero-cost prompt resets the form for a new member.
             If Procedura = "STOP" Then
@@ -102,7 +102,7 @@ Partial Public Class Tesserament
         
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         provenienza = "TESSERAMENTO"
         Label34.Visible = True
         ElencoTessere.inizio()
@@ -111,7 +111,7 @@ Partial Public Class Tesserament
     End Sub
 
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
        
         cercaxtessera()
     End Sub
@@ -132,6 +132,7 @@ Partial Public Class Tesserament
         cmdS.Parameters.AddWithValue("TesseraAff", Trim(TextBox15.Text))
         cmdS.Parameters.AddWithValue("AnnoTessera", CStr(AnnoR))
 
+        ConnessioneS.Close()
         ConnessioneS.Open()
         cmdS.Connection = ConnessioneS
         rst = cmdS.ExecuteReader()
@@ -149,7 +150,6 @@ Partial Public Class Tesserament
             Tesseram = "OK"
         End While
         rst.Close()
-        rst1.Close()
         ConnessioneS.Close()
         ' On "KO" the form keeps what it showed and Button5 stays disabled.
         If Tesseram = "KO" Then Exit Sub
@@ -194,7 +194,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Modifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Modifica.Click
         Azione = "MODIFICA"
         ' Unchecking runs CheckBox13_CheckedChanged, which puts back the standard card type and
         ' clears the amounts.
@@ -210,7 +210,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub STASCHE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub STASCHE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STASCHE.Click
         provenienza = "RINNOVO"
         Label34.Visible = True
         Label1.ForeColor = Color.Blue
@@ -219,7 +219,7 @@ Partial Public Class Tesserament
         ModuloStampe.stampa_sheda_TesseraANCE()
     End Sub
 
-    Private Sub TextBox15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBox15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox15.Click
         ' Red means a member is already loaded from a lookup; the button is re-enabled only
         ' otherwise.
         If Not TextBox1.Text = "" And Button5.BackColor = Color.Red Then Exit Sub
@@ -229,7 +229,7 @@ Partial Public Class Tesserament
     End Sub
 
 
-    Private Sub TextBox15_Validated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox15_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox15.Validated
 
 
         Dim TessUSc As Double = 0
@@ -404,6 +404,7 @@ Partial Public Class Tesserament
         Label21.Text = Format(cifra, "##,##0.00")
 
         controllo_anno_precedente()
+        If TextBox8.Text = "" Then TextBox8.Text = "00:00:00"
 
         ' With Tessera "SI", the ImpPremio deduction from TextBox18 applies only before
         ' DatMagCost, e.g. 40,00 - 5,00 = 35,00; on or after that date the full CostoEffetivo is
@@ -457,7 +458,7 @@ Partial Public Class Tesserament
     End Sub
 
    
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Label33.Text = Val(Label33.Text) + 1
         Dim Conteggio As Integer = Label33.Text
 
@@ -471,7 +472,7 @@ Partial Public Class Tesserament
     End Sub
 
    
-    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox13.CheckedChanged
         ' TP01 is the proposal card type; unchecking goes back to the standard CodTesAFF type and
         ' clears the number.
         If CheckBox13.Checked = True Then
@@ -526,5 +527,61 @@ Partial Public Class Tesserament
 
     End Sub
 
+    Public Sub inizia()
+        TextBox9.Text = Now.Year
+        CODICE = CodAddTess : trovadescrizioni() : TextBox19.Text = TipoPre
+        CODICE = CodTesAFF : trovadescrizioni() : TextBox20.Text = TipoPre
+        ListBox1.Items.Clear()
+        ConnessioneS.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From Soci")
+        ConnessioneS.Open()
+        cmd.Connection = ConnessioneS
+        rst = cmd.ExecuteReader
+        Do While rst.Read
+            ListBox1.Items.Add(rst("NomeSocio"))
+        Loop
+        ConnessioneS.Close()
+        nuovosoc()
+    End Sub
+
+    Sub pulisci_text()
+        For Each t As TextBox In New TextBox() {TextBox1, TextBox2, TextBox3, TextBox4, TextBox5, TextBox6, TextBox7, TextBox10, TextBox11, TextBox13, TextBox14, TextBox15, TextBox18, TextBox26, TextBox27}
+            t.Text = ""
+        Next
+        For Each c As CheckBox In New CheckBox() {CheckBox1, CheckBox2, CheckBox3, CheckBox4, CheckBox5, CheckBox6, CheckBox7, CheckBox8, CheckBox9, CheckBox10, CheckBox11, CheckBox12, CheckBox13}
+            c.Checked = False
+        Next
+        Label11.Text = "" : Label21.Text = "" : Label32.Text = "" : Label26.Text = ""
+        NTA = "" : NumTessAff = "" : TextBox8.Text = Now.Date
+        AffDive.Visible = False : ConAtt.Visible = False : CheckBox13.Visible = True
+        RegTess.Visible = False : SALVACLI.Visible = True
+        ListBox1.Visible = True
+    End Sub
+
+    ' Prices a card that has no affiliation number yet: a booking ("PROPOSTA"), or "NO" for a
+    ' card of another municipality, which carries no affiliation fee.
+    Sub CostoPrenot()
+        NTA = ""
+        ControlloCostoTessera()
+        If TextBox15.Text = "NO" Then Label21.Text = Format(0, "##,##0.00")
+    End Sub
+
+    Sub controllo_anno_precedente()
+        Tessera = "NO"
+        ConnessioneS.Close()
+        Dim cmd As New OleDb.OleDbCommand("SELECT * From tessere Where tessere.CodiceTesSocio=? and  tessere.AnnoTessera=?")
+        cmd.Parameters.AddWithValue("?", TextBox7.Text)
+        cmd.Parameters.AddWithValue("?", CStr(Val(TextBox9.Text) - 1))
+        ConnessioneS.Open()
+        cmd.Connection = ConnessioneS
+        rst1 = cmd.ExecuteReader
+        If rst1.Read Then Tessera = "SI"
+        rst1.Close()
+        ConnessioneS.Close()
+    End Sub
+
+    Sub Vedi_elencoTessere()
+        TextBox15.Focus()
+    End Sub
 
 End Class

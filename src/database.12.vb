@@ -109,7 +109,8 @@ i01:
                 DataN(kz) = arrFlds(6)
                 ProvN(kz) = arrFlds(7)
                 Resin(kz) = arrFlds(8)
-                CODFIS.ComboBox1.Items.Add(prcomauto(kz))
+                ' Only the full-list load fills the picker; single lookups would add duplicates.
+                If ParoladiRicerca = "http://www.comuni-italiani.it" Then CODFIS.ComboBox1.Items.Add(prcomauto(kz))
 
             End If
 

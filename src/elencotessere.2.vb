@@ -143,7 +143,7 @@ Partial Public Class ElencoTessere
         End If
         'se ho scelto l'elenco visualizzato name e codice  altrimenti name e num tessera
         If RadioButton10.Checked = True Then
-            nome = Trim(elem(0))
+            nome = Trim(Replace(elem(0), "(N)", ""))
             CODICE = Trim(elem(1))
         End If
         ' In this view field 3 is read, so each item needs at least four dash-separated fields.
@@ -637,6 +637,90 @@ Partial Public Class ElencoTessere
             TESS_TO = "OK"
 
         Loop
+    End Sub
+
+    Dim punto As Integer
+
+    ''' <summary>
+    ''' Lists the members for year TextBox1 with the filters Tesseram, AttivitaTes, AttivitaAff and
+    ''' the ranges TextBox2/3 (initials), TextBox4/5 (renewal dates), TextBox7/6 (card numbers).
+    ''' ListBox1 (RadioButton10): "name [(N) ]- code - year - date - card", or
+    ''' "name - code - * Tessera ancora non Rinnovata *". ListBox2: "key - name - code - year - date -
+    ''' card - gym - dance" with key yyyymmdd (RadioButton11) or the card (RadioButton18); bookings
+    ''' (RadioButton19): "yyyymmdd - name - code - card".
+    ''' </summary>
+    Public Sub carica_lista()
+        Dim tes As New Dictionary(Of String, Object())
+        Dim t As Object() = Nothing
+        Dim rinn As Boolean
+        Dim nuovo As String
+        ListBox1.Items.Clear()
+        ListBox2.Items.Clear()
+        ConnessioneS.Close()
+        Dim cmd As New OleDbCommand("SELECT * From tessere Where tessere.AnnoTessera=?")
+        cmd.Parameters.AddWithValue("@AnnoTessera", Trim(TextBox1.Text))
+        ConnessioneS.Open()
+        cmd.Connection = ConnessioneS
+        rst = cmd.ExecuteReader
+        Do While rst.Read
+            tes(Trim(rst("CodiceTesSocio"))) = New Object() {rst("DataRinnovoTes"), Trim(rst("TesseraAff")), rst("AttPiscina"), rst("AttPalestra"), rst("AttBallo"), rst("AttBalliGru")}
+        Loop
+        rst.Close()
+        Dim cmd1 As New OleDbCommand("SELECT * From Soci")
+        cmd1.Connection = ConnessioneS
+        rst = cmd1.ExecuteReader
+        Do While rst.Read
+            nome = rst("NomeSocio")
+            CODICE = Trim(rst("CodiceSocio"))
+            rinn = tes.TryGetValue(CODICE, t)
+            ' A booking is listed only under PROPOSTA and otherwise counts as not renewed.
+            If Tesseram = "PROPOSTA" Then
+                If Not rinn OrElse t(1) <> "PROPOSTA" Then Continue Do
+            Else
+                If rinn AndAlso t(1) = "PROPOSTA" Then rinn = False
+                If Tesseram = "NON RINNOVATE" And rinn Then Continue Do
+                If (Tesseram = "RINNOVATE" Or Tesseram = "NUOVE") And Not rinn Then Continue Do
+                If Tesseram = "NUOVE" And Trim(rst("AnnoTessera")) <> Trim(TextBox1.Text) Then Continue Do
+            End If
+            If rinn Then
+                If AttivitaTes = "PISCINA" And Strings.Left(t(2), 2) <> "SI" Then Continue Do
+                If AttivitaTes = "PALESTRA" And Strings.Left(t(3), 2) <> "SI" Then Continue Do
+                If AttivitaTes = "BALLO" And Strings.Left(t(4), 2) <> "SI" Then Continue Do
+                If AttivitaTes = "BALLI GRUPPO" And Strings.Left(t(5), 2) <> "SI" Then Continue Do
+                If AttivitaTes = "NESSUNA" And (Strings.Left(t(2), 2) = "SI" Or Strings.Left(t(3), 2) = "SI" Or Strings.Left(t(4), 2) = "SI" Or Strings.Left(t(5), 2) = "SI") Then Continue Do
+                If AttivitaAff = "AFFIGLIAZIONESI" And t(1) = "NO" Then Continue Do
+                If AttivitaAff = "AFFIGLIAZIONENO" And t(1) <> "NO" Then Continue Do
+                If IsDate(TextBox4.Text) And IsDate(TextBox5.Text) Then
+                    If CDate(t(0)) < CDate(TextBox4.Text) Or CDate(t(0)) > CDate(TextBox5.Text) Then Continue Do
+                End If
+                If TextBox6.Text <> "" And TextBox7.Text <> "" Then
+                    If Val(t(1)) < Val(TextBox7.Text) Or Val(t(1)) > Val(TextBox6.Text) Then Continue Do
+                End If
+            End If
+            If AttivitaTes = "SOLO RESIDENTI" And UCase(Trim(rst("CittaSocio"))) <> UCase(Trim(Citta_Ce)) Then Continue Do
+            If TextBox2.Text <> "" And TextBox3.Text <> "" Then
+                If UCase(Strings.Left(Trim(nome), 1)) < Strings.Left(TextBox2.Text, 1) Or UCase(Strings.Left(Trim(nome), 1)) > Strings.Left(TextBox3.Text, 1) Then Continue Do
+            End If
+            If RadioButton19.Checked Then
+                ListBox2.Items.Add(Format(CDate(t(0)), "yyyyMMdd") & " - " & nome & " - " & CODICE & " - " & t(1))
+            ElseIf Not rinn Then
+                ListBox1.Items.Add(nome & " - " & CODICE & " - * Tessera ancora non Rinnovata *")
+            ElseIf RadioButton10.Checked Then
+                nuovo = ""
+                If Trim(rst("AnnoTessera")) = Trim(TextBox1.Text) Then nuovo = " (N)"
+                ListBox1.Items.Add(nome & nuovo & " - " & CODICE & " - " & TextBox1.Text & " - " & t(0) & " - " & t(1))
+            ElseIf RadioButton18.Checked Then
+                ListBox2.Items.Add(Strings.Right(Space(6) & t(1), 6) & " - " & nome & " - " & CODICE & " - " & TextBox1.Text & " - " & t(0) & " - " & t(1) & " - " & t(3) & " - " & t(4))
+            Else
+                ListBox2.Items.Add(Format(CDate(t(0)), "yyyyMMdd") & " - " & nome & " - " & CODICE & " - " & TextBox1.Text & " - " & t(0) & " - " & t(1) & " - " & t(3) & " - " & t(4))
+            End If
+        Loop
+        ConnessioneS.Close()
+        ListBox2.Visible = ListBox2.Items.Count > 0
+        ListBox1.Visible = Not ListBox2.Visible
+        Label5.Text = ListBox1.Items.Count + ListBox2.Items.Count
+        Label6.Text = "SOCI CON TESSERE " & Tesseram & " ANNO " & TextBox1.Text & " - ATTIVITA' " & AttivitaTes
+        Timer1.Start()
     End Sub
 
 End Class

@@ -1,0 +1,2 @@
+Public Class ANNOPRE
+End Class

@@ -1,0 +1,2 @@
+Public Class AnnoQue
+End Class

@@ -1,0 +1,2 @@
+Public Class Riordin
+End Class

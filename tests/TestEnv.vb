@@ -1,0 +1,52 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests start from: a new data folder under the program's own start (Paginiz shown as the
+''' program shows it), with the message boxes it raises answered and their texts kept.
+''' </summary>
+Friend Module TestEnv
+    ''' <summary>Answers for the next message boxes, in order; with none queued a box gets its first button.</summary>
+    Public ReadOnly Risposte As New Queue(Of DialogResult)
+    ''' <summary>The texts of the message boxes shown since the last Avvia.</summary>
+    Public ReadOnly Messaggi As New List(Of String)
+    Private WithEvents Risponditore As Timer
+
+    ''' <summary>Starts the program on a new, empty folder, as a new user would.</summary>
+    Public Function Avvia() As String
+        Dim cartella = Path.Combine(Path.GetTempPath(), "elsavo-test-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(cartella)
+        Messaggi.Clear()
+        Risposte.Clear()
+        If Risponditore Is Nothing Then Risponditore = New Timer With {.Interval = 20, .Enabled = True}
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        My.MyProject.Forms.Paginiz = Nothing
+        percorso = cartella
+        fullPath = ""
+        My.MyProject.Forms.Paginiz.Show()
+        Return cartella
+    End Function
+
+    Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name <> "MessageBoxForm" OrElse Not f.Visible Then Continue For
+            Dim testi = f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+                Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f)))
+            Messaggi.Add(testi.OrderByDescending(Function(t) If(t, "").Length).First())
+            f.DialogResult = If(Risposte.Count > 0, Risposte.Dequeue(), PrimoBottone(f))
+        Next
+    End Sub
+
+    Private Function PrimoBottone(f As Form) As DialogResult
+        Dim b = f.Controls.OfType(Of Button)().OrderBy(Function(c) c.Left).First()
+        Select Case b.Text.Replace("&", "")
+            Case "Yes" : Return DialogResult.Yes
+            Case "No" : Return DialogResult.No
+            Case "Cancel" : Return DialogResult.Cancel
+            Case "Retry" : Return DialogResult.Retry
+            Case "Abort" : Return DialogResult.Abort
+            Case Else : Return DialogResult.OK
+        End Select
+    End Function
+End Module
