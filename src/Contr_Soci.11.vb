@@ -4,8 +4,8 @@ Partial Public Class Contr_Soci
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Clears the booking entry (name, registry, amounts) for the next person. The date of entry
-    ''' goes back to today.
+    ''' Clears the booking entry (name, registry, earlier payment) for the next person. The date of
+    ''' entry goes back to today; the amount (TextBox13) is left to the callers.
     ''' </summary>
     Sub pulisci_text()
         provenienza = "PulisciText"
@@ -13,8 +13,8 @@ Partial Public Class Contr_Soci
         TextBox5.Text = "" : TextBox6.Text = "" : TextBox7.Text = "" : TextBox21.Text = ""
         TextBox29.Text = "" : TextBox31.Text = "" : TextBox35.Text = ""
         TextBox8.Text = Now.Date
-        TextBox13.Text = "" : TextBox15.Text = "" : TextBox18.Text = "" : TextBox19.Text = "" : TextBox22.Text = ""
-        Label13.Text = "" : Label36.Text = "" : Label37.Text = "" : Label44.Text = "" : Label45.Text = "" : Label47.Text = ""
+        TextBox15.Text = "" : TextBox18.Text = "" : TextBox19.Text = "" : TextBox22.Text = ""
+        Label36.Text = "" : Label37.Text = "" : Label44.Text = "" : Label45.Text = "" : Label47.Text = ""
         AccVers.Visible = False
         Revoc.Visible = False
         Compagno.Visible = False
@@ -113,8 +113,8 @@ Partial Public Class Contr_Soci
     End Sub
 
     ''' <summary>
-    ''' Reads the movement code in TextBox9 (RP01/RP02 after a revoke) and shows its description in
-    ''' TextBox10.
+    ''' Shows in TextBox10 the description of the movement code in TextBox9 (RP01/RP02 after a
+    ''' revoke). NumePre/NotaPre keep the event's own code, which "Nuovo Soc" puts back.
     ''' </summary>
     Sub CercaNota()
         Connessione.Close()
@@ -124,13 +124,9 @@ Partial Public Class Contr_Soci
         cmd.Connection = Connessione
         rst = cmd.ExecuteReader
         Do While rst.Read
-            NumePre = rst("CodicePrest")
-            NotaPre = rst("Notaprest")
-            VoceCosti = rst("VoceCostoPrest")
-            TipoPre = rst("Movimento")
+            TextBox10.Text = rst("Notaprest")
         Loop
         Connessione.Close()
-        TextBox10.Text = NotaPre
     End Sub
 
     ''' <summary>

@@ -82,7 +82,7 @@ Partial Module Module1
         ' TipoPre is "E" or "U".
         NumePre = "RGP1"
         NotaPre = "Residuo Gestione Precedente (Gest CC)"
-        VoceCosti = "Gestione conto banca "
+        VoceCosti = "Gestione conto banca"
         TipoPre = "E"
         RegistraNote()
         NumePre = "RGP2"
@@ -153,7 +153,7 @@ Partial Module Module1
         RegistraNote()
         NumePre = "RP01"
         NotaPre = "Rimborso Contributo x Revoca prenotazione "
-        VoceCosti = "Attivita interne"
+        VoceCosti = "Attività interne"
         TipoPre = "U"
         RegistraNote()
         NumePre = "RP02"
@@ -258,7 +258,7 @@ Partial Module Module1
         VoceCosti = "Attività sportive"
         TipoPre = "U"
         RegistraNote()
-        NumePre = "CS24"
+        NumePre = "CS40"
         NotaPre = "Contributo soci per ginnastica"
         VoceCosti = "Attività sportive"
         TipoPre = "E"

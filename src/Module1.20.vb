@@ -136,7 +136,7 @@ Fine:
                     MotMov = Left(MotMov, 45)
                 End If
                 CittaNCli = " "
-                w = DaMovi & "*" & CodSocMov & "*" & Movim & "*" & TipMov & "*" & ImMov & "*" & MotMov & "*" & docMov & "*" & CittaNCli
+                w = DaMovi & "*" & CodSocMov & "*" & Movim & "*" & TipMov & "*" & ImMov & "*" & MotMov & "*" & docMov & "*" & CittaNCli & "*" & NRicevStra
                 Riordin.ListBox1.Items.Add(w)
                 RigA = RigA + 1
                 Riordin.TextBox1.Text = RigA
@@ -162,6 +162,7 @@ Ciccio:
         MotMov = elem(5)
         docMov = elem(6)
         CittaCl = elem(7)
+        NRicevStra = elem(8)
 
 
         While Len(TipMov) < 6
@@ -176,7 +177,7 @@ Ciccio:
         ' Restores dd/mm/yyyy for display.
         DaMov = Mid(DaMovi, 9, 2) & "/" & Mid(DaMovi, 6, 2) & "/" & Mid(DaMovi, 1, 4)
 
-        w = DaMov & "*" & Codsocmov & "*" & Movim & "*" & TipMov & "*" & ImMov & "*" & MotMov & "*" & docMov & "*" & CittaCl
+        w = DaMov & "*" & Codsocmov & "*" & Movim & "*" & TipMov & "*" & ImMov & "*" & MotMov & "*" & docMov & "*" & CittaCl & "*" & NRicevStra
         PrimNot.ListBox2.Items.Add(w)
         ' lineastampa is filled from index 1, and TextBox19 shows the last index used.
         lineastampa(ls) = DaMov & "*" & Codsocmov & "*" & Movim & "*" & TipMov & "*" & ImMov & "*" & MotMov & "*" & docMov & "*" & CittaCl

@@ -154,12 +154,12 @@ ribat:      vocal = letn(1) & ";" & letn(2) & ";" & letn(3)
 calcolo:
         riscog = Left(riscog & "XXX", 3) : risnom = Left(risnom & "XXX", 3)
         codpaese = CODFIS.Label2.Text
-        dd = CODFIS.TxtDT.Text
-        gg = dd.Day
+        Dim dn As Date = CODFIS.TxtDT.Text
+        gg = dn.Day
         If Len(gg) < 2 Then gg = "0" & gg
-        mm = dd.Month
+        mm = dn.Month
         If Len(mm) < 2 Then mm = "0" & mm
-        aaaa = dd.Year
+        aaaa = dn.Year
         If CODFIS.RadioButton1.Checked = True Then sesso = "M"
         If CODFIS.RadioButton2.Checked = True Then sesso = "F"
         ' Women's birth day is stored plus 40, so the 5th becomes 45; crea_datnascita reverses

@@ -29,7 +29,7 @@ Partial Module Module1
 
         ' A postal code ending in "xx" gets "00", e.g. "401xx" becomes "40100".
         If Mid(capcit, 4, 2) = "xx" Then capcit = Mid(capcit, 1, 3) + "00"
-        If Mid(capcit, 5, X) = "x" Then capcit = Mid(capcit, 1, 4) + "0"
+        If Mid(capcit, 5, 1) = "x" Then capcit = Mid(capcit, 1, 4) + "0"
         nomecitta = nomecitta
         provcitta = provcitta
         capcitta = capcit

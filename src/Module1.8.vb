@@ -188,7 +188,6 @@ Partial Module Module1
                         ImPentr(nmt) = ImMov
                         'importi svap si aggiungono al SALDO PREC
                         DifferenzaP(nvt) = DifferenzaP(nvt) + ImPentr(nmt)
-                        EntrTot(nvt, nvt) = EntrTot(nvt, nvt) + ImMov
                         TotaleEntrateP = TotaleEntrateP + ImMov
                     End If
                     If Mid(TipMov, lun, 1) = "U" Then
@@ -196,7 +195,6 @@ Partial Module Module1
                         ImpUscit(nmt) = ImMov
                         'importi svap si aggiungono al SALDO PREC
                         DifferenzaP(nvt) = DifferenzaP(nvt) - ImpUscit(nmt)
-                        UsciTot(nvt, nvt) = UsciTot(nvt, nvt) + ImMov
                         TotaleUsciteP = TotaleUsciteP + ImMov
                     End If
                     'siccome ci sono voci ci sono anche note perche non deve azzerare??

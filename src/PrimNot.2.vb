@@ -189,8 +189,9 @@ Partial Public Class PrimNot
         ' Setting Checked in code raises CheckedChanged, not Click, so the RadioButtonN_Click
         ' rules below do not run while an entry loads. An unmatched TipMov or docMov leaves the
         ' earlier choice checked.
-        If TipMov = "E" Then RadioButton1.Checked = True
-        If TipMov = "U" Then RadioButton2.Checked = True
+        TextBox37.Text = TipMov
+        If Mid(TipMov, Len(TipMov), 1) = "E" Then RadioButton1.Checked = True
+        If Mid(TipMov, Len(TipMov), 1) = "U" Then RadioButton2.Checked = True
         If docMov = "Contanti" Then RadioButton3.Checked = True
         If docMov = "Assegno" Then
             RadioButton4.Checked = True

@@ -2,6 +2,8 @@ Public Class Statistic
 
     Public Sub INIZIO()
         controlladate()
+        ' CONTANOSOCI leaves anno at "TUTTI"; the working year is put back.
+        anno = Paginiz.AnnGest.Text
     End Sub
 
     Public Sub puliscitext()

@@ -47,18 +47,16 @@ Public Class ExcelApplication
         End Get
     End Property
     Public Function Cells(r As Object, c As Object) As ExcelRange
-        Return New ExcelRange(ActiveSheet, CInt(r), CInt(c), CInt(r), CInt(c))
+        Return ActiveSheet.Cells(r, c)
     End Function
     Public Function Range(indirizzo As Object) As ExcelRange
-        Return New ExcelRange(ActiveSheet, 1, 1, 1, 1).Range(indirizzo)
+        Return ActiveSheet.Range(indirizzo)
     End Function
     Public Function Rows(righe As Object) As ExcelRange
-        Dim p As String() = CStr(righe).Split(":"c)
-        Return New ExcelRange(ActiveSheet, CInt(p(0)), 1, CInt(p(p.Length - 1)), 16384)
+        Return ActiveSheet.Rows(righe)
     End Function
     Public Function Columns(colonne As Object) As ExcelRange
-        Dim p As String() = CStr(colonne).Split(":"c)
-        Return New ExcelRange(ActiveSheet, 1, ExcelRange.Colonna(p(0)), 1048576, ExcelRange.Colonna(p(p.Length - 1)))
+        Return ActiveSheet.Columns(colonne)
     End Function
     Public Function InchesToPoints(pollici As Object) As Double
         Return CDbl(pollici) * 72
@@ -184,6 +182,20 @@ Public Class ExcelWorksheet
         PageSetup.Application = libro.App
         Sel = New ExcelRange(Me, 1, 1, 1, 1)
     End Sub
+    Public Function Cells(r As Object, c As Object) As ExcelRange
+        Return New ExcelRange(Me, CInt(r), CInt(c), CInt(r), CInt(c))
+    End Function
+    Public Function Range(indirizzo As Object) As ExcelRange
+        Return New ExcelRange(Me, 1, 1, 1, 1).Range(indirizzo)
+    End Function
+    Public Function Rows(righe As Object) As ExcelRange
+        Dim p As String() = CStr(righe).Split(":"c)
+        Return New ExcelRange(Me, CInt(p(0)), 1, CInt(p(p.Length - 1)), 16384)
+    End Function
+    Public Function Columns(colonne As Object) As ExcelRange
+        Dim p As String() = CStr(colonne).Split(":"c)
+        Return New ExcelRange(Me, 1, ExcelRange.Colonna(p(0)), 1048576, ExcelRange.Colonna(p(p.Length - 1)))
+    End Function
     Public Sub [Select](Optional Replace As Object = Nothing)
         Libro.ActiveSheet = Me
         Libro.App.ActiveWorkbook = Libro

@@ -12,7 +12,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
     Public MustInherit Class Shape
         Inherits System.ComponentModel.Component
         Private _visible As Boolean = True
-        Friend Container As ShapeContainer
+        Friend Holder As ShapeContainer
         Public Property Name As String
         Public Property BorderColor As Color = SystemColors.WindowText
         Public Property BorderWidth As Integer = 1
@@ -24,7 +24,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             End Get
             Set(value As Boolean)
                 _visible = value
-                If Container IsNot Nothing Then Container.Invalidate()
+                If Holder IsNot Nothing Then Holder.Invalidate()
             End Set
         End Property
 
@@ -80,7 +80,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
 
         Public Sub AddRange(shapes As Shape())
             For Each s In shapes
-                s.Container = _owner
+                s.Holder = _owner
                 Add(s)
             Next
             _owner.Invalidate()

@@ -21,11 +21,29 @@ Friend Module TestEnv
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        My.MyProject.Forms.Paginiz = Nothing
+        Global.ELSAVO.My.MyProject.Forms.Paginiz = Nothing
         percorso = cartella
         fullPath = ""
-        My.MyProject.Forms.Paginiz.Show()
+        Global.ELSAVO.My.MyProject.Forms.Paginiz.Show()
         Return cartella
+    End Function
+
+    ''' <summary>The values of the first column of a query on one of the data folder's databases.</summary>
+    Public Function Leggi(db As String, sql As String) As List(Of String)
+        Dim file = Path.Combine(CartelArchiv.Replace("\", "/"), db)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = sql
+                Dim valori As New List(Of String)
+                Using r = cmd.ExecuteReader()
+                    While r.Read()
+                        valori.Add(Convert.ToString(r.GetValue(0)))
+                    End While
+                End Using
+                Return valori
+            End Using
+        End Using
     End Function
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick

@@ -1,0 +1,150 @@
+''' <summary>
+''' The data jobs of DataBase*.vb, Database.7.vb, database.12.vb and Module1.10..26.vb, each run through the
+''' program's own procedures on the databases a new start creates.
+''' </summary>
+Public Class DataTests
+
+    ' Rows a query gives on one of the program's connections (a check of what the job stored).
+    Private Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Object)
+        Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
+        For Each v In valori
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        conn.Close()
+        conn.Open()
+        cmd.Connection = conn
+        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Object)
+        While r.Read()
+            l.Add(r)
+        End While
+        Return l
+    End Function
+
+    Private Sub NuovoSocio(codice As String, nominativo As String, nascita As String)
+        numcli = codice : nomecli = nominativo : viacli = "Via Roma 1" : capcli = "00100" : cittacli = "ROMA"
+        telecli = "-" : provcli = "RM" : CodFisCli = "-" : Emailcli = "-" : Annotess = anno : datnasccli = nascita
+        Pensione = "-" : Lavoro = "-" : Note = "-" : datrinnovo = "10/01/" & anno : cittanasc = "ROMA" : ProvNasc = "RM"
+        StatoAnag = "-" : CompagnoSoc = "-"
+        RegistraSoci()
+    End Sub
+
+    <Fact>
+    Public Sub NuovoAvvioCreaLeTabelleConIDatiFissi()
+        TestEnv.Avvia()
+        For Each t In {"DatiCentro", "Titoli", "VoceMov", "GruppoMov", "NotePrest", "CreditoSoci", "PrimaNota", "ContoCorrente",
+                       "Scadenzario", "Fornitori", "Rimborsi", "Protocolli", "RicevuteBolli", "ElencoBlocc", "MovimentiAssegni",
+                       "RegPagFattDiv", "TessereAffiliazione", "CodiCassa"}
+            Righe(Connessione, "SELECT * From " & t)
+        Next
+        For Each t In {"Soci", "Tessere", "FregAttivita", "Compleanni", "NonSoci", "CentriSoci", "Comunicazioni", "Attivita"}
+            Righe(ConnessioneS, "SELECT * From " & t)
+        Next
+        Righe(ConnessioneU, "SELECT * From Utenti")
+        LeggiTab_CodRendicCassa()
+        Assert.Equal(Righe(Connessione, "SELECT * From CodiCassa").Count, cgr)
+        Assert.True(cgr > 0)
+        Assert.NotEmpty(Righe(Connessione, "SELECT * From NotePrest"))
+        Assert.NotEmpty(Righe(Connessione, "SELECT * From GruppoMov"))
+        Assert.NotEmpty(Righe(Connessione, "SELECT * From VoceMov"))
+    End Sub
+
+    <Fact>
+    Public Sub SocioSalvatoSiRitrovaPerNomeConAltreMaiuscole()
+        TestEnv.Avvia()
+        NuovoSocio("0001", "Rossi Mario", "05/03/1950")
+        viacli = "Via Milano 2"
+        ModificaSoci()
+        numcli = "" : viacli = "" : ProvNasc = ""
+        nome = "ROSSI MARIO"
+        trovailnomesocio()
+        Assert.Equal("0001", numcli)
+        Assert.Equal("Via Milano 2", viacli)
+        Assert.Equal("RM", ProvNasc)
+    End Sub
+
+    <Fact>
+    Public Sub MovimentoDiCassaScrittoLettoModificatoECancellato()
+        TestEnv.Avvia()
+        Dim giorno = Format(Now, "dd/MM/yyyy")
+        CodSocMov = "0001" : Movim = "QS01" : ImMov = "25,00" : MotMov = "Quota sociale" : DaMov = giorno
+        docMov = "Contanti" : TipMov = "A1E" : NumAss = "-" : AnnoGest = anno : CodGrup = "001" : DescrizDoc = "-"
+        NRicevStra = "1" : OperatoreMov = "admin"
+        ScriviPrimaNota()
+        Resocont.TextBox5.Text = giorno
+        Resocont.TextBox2.Text = anno
+        LannoA = ""
+        MovGiorno()
+        Assert.Contains(Resocont.ListBox1.Items.Cast(Of String)(), Function(s) s.Contains("Quota sociale"))
+
+        MovimR = Movim : DaMovR = DaMov : ImMov = "30,00"
+        ModificaPrimaNota()
+        Dim righeMov = Righe(Connessione, "SELECT * From PrimaNota Where PrimaNota.Movimento=? and PrimaNota.AnnoGestione=?", "QS01", anno)
+        Assert.Equal("30,00", righeMov(0)("ImportoMov"))
+
+        NumeroDaCanc(1) = righeMov(0)("NumeroMov") : kz = 0
+        CancellaRecord()
+        Assert.Empty(Righe(Connessione, "SELECT * From PrimaNota Where PrimaNota.Movimento=?", "QS01"))
+    End Sub
+
+    <Fact>
+    Public Sub TesseraDellAnnoRegistrataERitrovata()
+        TestEnv.Avvia()
+        CodSoc = "0001" : DataRinn = "10/01/" & anno : annotessera = anno : NumTessAff = "123456" : AttivPisc = "-"
+        AttivPale = "-" : AttivBallo = "-" : AttivGinn = "-" : AttivBGrup = "SI" : ComunDive = "-" : NAffDive = "-"
+        RegistraTessere()
+        NumTessAff = "654321"
+        ModificaTessere()
+        Contr_Soci.TextBox7.Text = "0001"
+        Contr_Soci.TextBox34.Text = anno
+        Tesseram = ""
+        controllotessera()
+        Assert.Equal("654321", Contr_Soci.TextBox35.Text)
+        Assert.Equal("OK", Tesseram)
+        Assert.Equal("SI", Righe(ConnessioneS, "SELECT * From Tessere")(0)("attballigru"))
+    End Sub
+
+    <Fact>
+    Public Sub CreditiDelSocioElencatiEApertiOltreIlPrimo()
+        TestEnv.Avvia()
+        NuovoSocio("0007", "VERDI ANNA", "01/01/1945")
+        For Each importo In {"10", "20"}
+            AnnoCred = anno : CodCred = "NS01-001" : ImpCred = importo : datRimbCred = "-" : datCreaCred = "01/02/" & anno : SocCred = "0007"
+            scrivi_CreditoSoci()
+        Next
+        Paginiz.Label57.Text = ""
+        Leggi_CreditoSoci()
+        Assert.Equal(2, Paginiz.ListBox4.Items.Count)
+        Azione = "" : Socio = "0007" : Credito = "20"
+        Cerca_CreditoSoci()
+        Assert.Equal("20", Gest_Crediti.TextBox8.Text)
+        Assert.Equal("VERDI ANNA", Gest_Crediti.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LettereDiCompleannoCercatePerNome()
+        TestEnv.Avvia()
+        NuovoSocio("0003", "BIANCHI LUCIA", "05/03/1950")
+        NumSoc = "0003" : dtnasc = CDate("05/03/" & anno) : DataStamp = "01/03/" & anno
+        ConnessioneS.Close()
+        ScriviCompleanni()
+        Paginiz.TextBox17.Text = "bianchi"
+        Paginiz.TextBox4.Text = AnnoCompl
+        Paginiz.CheckBox5.Checked = True
+        cercaletterainviata()
+        Assert.Equal(1, Riordin.ListBox1.Items.Count)
+        Assert.EndsWith("05/03/1950", CStr(Riordin.ListBox1.Items(0)))
+    End Sub
+
+    <Fact>
+    Public Sub ResocontoDelMeseConLaBanca()
+        TestEnv.Avvia()
+        DaMovCont = "15/03/" & anno : MovimCont = "Versamento" : ImMovCont = "100" : NumAssCont = "-" : AnnoGestCont = anno
+        ScriviContoCorrente()
+        Resocont.TextBox2.Text = anno
+        Resocont.TextBox6.Text = "03"
+        LannoA = ""
+        MovimentiMese()
+        Assert.Equal("100,00", Resocont.TextBox11.Text)
+    End Sub
+
+End Class
