@@ -41,8 +41,8 @@ Public Class CaricaLoghi
     Private Sub FoldersList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FoldersList.SelectedIndexChanged
         ' dir is shared with ListBox1_SelectedIndexChanged and trovafile.
         dir = DirectCast(FoldersList.SelectedItem, System.IO.DirectoryInfo)
-        ' The trailing backslash lets the subfolder name be appended directly.
-        CartNuova = Disco & dir.Name & "\"
+        ' The trailing separator lets the subfolder name be appended directly (GDI+ under Mono maps no "\").
+        CartNuova = Disco & dir.Name & IO.Path.DirectorySeparatorChar
         TextBox1.Text = Disco & dir.Name
         ListBox1.Items.Clear()
         For Each dir1 As System.IO.DirectoryInfo In dir.GetDirectories()
@@ -52,7 +52,7 @@ Public Class CaricaLoghi
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         FilesList.Items.Clear()
         dir = DirectCast(ListBox1.SelectedItem, System.IO.DirectoryInfo)
-        SotDir = CartNuova & dir.Name & "\"
+        SotDir = CartNuova & dir.Name & IO.Path.DirectorySeparatorChar
         TextBox1.Text = SotDir
         trovafile()
     End Sub
@@ -120,6 +120,8 @@ Public Class CaricaLoghi
         End If
     End Sub
     Private Sub FilesList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilesList.SelectedIndexChanged
+        ' Under Mono, emptying the list raises this event with nothing selected.
+        If FilesList.SelectedIndex < 0 Then Exit Sub
         FILE = FilesList.SelectedItem.Name
 
         ' SotDir ends with a backslash, so the file name joins it directly.
@@ -429,18 +431,18 @@ L0:
         FileCopy(vicona, pip)
         Command1.Enabled = False
         ' Only the base icon, the two header logos and the event photo are pushed to Paginiz. The
-        ' four menu icons are only copied.
+        ' four menu icons are only copied. The reload reads the copy; GDI+ under Mono maps no "\".
         If Gest_LogoB.Checked = True Then
-            Paginiz.Logo3.Image = Image.FromFile(cartelloghi & "\IconaBase" & ".jpg")
+            Paginiz.Logo3.Image = Image.FromFile(Replace(pip, "\", IO.Path.DirectorySeparatorChar))
         End If
         If Logo1.Checked = True Then
-            Paginiz.Logo1.Image = Image.FromFile(cartelloghi & "\logo" & ".jpg")
+            Paginiz.Logo1.Image = Image.FromFile(Replace(pip, "\", IO.Path.DirectorySeparatorChar))
         End If
         If Logo2.Checked = True Then
-            Paginiz.Logo2.Image = Image.FromFile(cartelloghi & "\logocom" & ".jpg")
+            Paginiz.Logo2.Image = Image.FromFile(Replace(pip, "\", IO.Path.DirectorySeparatorChar))
         End If
         If Immag_EVE.Checked = True Then
-            Paginiz.EventoPross.Image = Image.FromFile(cartelloghi & "\FotoEve" & ".jpg")
+            Paginiz.EventoPross.Image = Image.FromFile(Replace(pip, "\", IO.Path.DirectorySeparatorChar))
         End If
     End Sub
     ''' <summary>

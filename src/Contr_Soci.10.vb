@@ -223,10 +223,12 @@ Partial Public Class Contr_Soci
 
         ListBox4.Visible = False
         ' The revocation, the confirmation and the save run in this order for the selected
-        ' booking.
+        ' booking. ConfermaAzione puts back the event's own movement code, so revoca sets the
+        ' refund code again before the save.
         Call RevocaPren()
         ListBox4.Visible = True
         Call ConfermaAzione()
+        Call revoca()
         Call salva_prenotazione()
 
     End Sub

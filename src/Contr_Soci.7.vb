@@ -84,7 +84,7 @@ Partial Public Class Contr_Soci
             numprenot = ""
             ' A revoke of a whole cancelled event has the booking in TextBox45 (ListBox4); a single
             ' revoke (Button3) has it in TextBox30.
-            If Azione = "ANNULLA" Then numprenot = TextBox45.Text Else numprenot = TextBox30.Text
+            If Azione = "ANNULLA" Then numprenot = Trim(TextBox45.Text) Else numprenot = TextBox30.Text
 
             TipMov = "A5U"
             DaMov = TextBox22.Text
@@ -279,7 +279,9 @@ Partial Public Class Contr_Soci
 
         End If
 1:
-        numprenot = TextBox30.Text
+        ' In a cancelled event TextBox30 already holds the next number (ConfermaAzione); the booking's
+        ' own number was taken from TextBox45 above.
+        If Azione <> "ANNULLA" Then numprenot = TextBox30.Text
         DatVersEve = TextBox8.Text
         CodClieEve = TextBox7.Text
         CodMoviEve = TextBox9.Text

@@ -145,9 +145,8 @@ k1:
     ''' </summary>
     Sub trovasoci()
 
-        ' The reader from the previous lookup is closed first, because a connection can have only
-        ' one open data reader at a time.
-        ModuloVariabili.rst1.Close()
+        ' The reader from the previous lookup, if any (none in a new session), is closed first.
+        If ModuloVariabili.rst1 IsNot Nothing Then ModuloVariabili.rst1.Close()
         Dim produci As New OleDbCommand("SELECT * From soci Where soci.CodiceSocio=?")
         ' OLE DB parameters are matched by position to the "?" marks. The name given here is
         ' ignored.

@@ -46,12 +46,12 @@ Public Class Fornitori
         TextBox2.Text = "CANC"
         Nuovo.Visible = True
         Dim i As Integer
-        ' TextBox1 (the count) and TextBox8 (the current code) are skipped. The control lookup by
-        ' name ignores case, so "Textbox" still finds them.
-        For i = 2 To 7
+        ' TextBox1 (the count), TextBox2 ("CANC"), TextBox8 and TextBox12 (the code, which
+        ' ModificaFornitore needs to find the row) are skipped. The control lookup by name ignores
+        ' case, so "Textbox" still finds them.
+        For i = 3 To 7
             Controls("Textbox" & i).Text = Nothing
         Next
-        ' TextBox12 keeps the code, which ModificaFornitore needs to find the row.
         For i = 9 To 11
             Controls("Textbox" & i).Text = Nothing
         Next

@@ -187,6 +187,10 @@ Partial Public Class Frequenze
             at = Attiv_X
             numeramese()
             AnnoAtt = ANNOCORR
+            ' Cercacontrmese reads on the open ConnessioneS, which CercaAttivita leaves closed when it
+            ' has just carried the activity into the season.
+            ConnessioneS.Close()
+            ConnessioneS.Open()
             Cercacontrmese()
 
             ' CosAtt(MsCor) is read after numeramese and Cercacontrmese have run. A zero means no

@@ -298,8 +298,8 @@ Partial Public Class GestTessAff
         TextBox5.Text = ""
         TextBox14.Text = ""
         TextBox17.Text = ""
-        ' The surcharge date is reset to the "00.00.00" form rather than left empty.
-        TextBox18.Text = "00.00.00"
+        ' The surcharge date is reset to a zero time rather than left empty, so CDate still reads it.
+        TextBox18.Text = "00:00:00"
         TextBox19.Text = ""
         TextBox20.Text = "0"
         TextBox21.Text = "0"

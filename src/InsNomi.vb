@@ -56,9 +56,9 @@ Partial Public Class InsNomi
             provenienza = "nuovo"
             Label36.Text = provenienza
         End If
-        ' Coming from the tax-code lookup, the name is built as surname then name; Azione is
-        ' switched to SOCI so this copy does not run again.
-        If provenienza = "CODICEFISCALE" Then
+        ' Coming from the tax-code lookup, the name is built as surname then name; provenienza
+        ' becomes "nuovo" so this copy runs once.
+        If provenienza = "CODICEFISCALE" AndAlso CODFIS.TxtCF.Text <> "" Then
             provenienza = "nuovo"
 
             NUOVO()

@@ -150,7 +150,7 @@ sonotellocagasa:
 
         Resocont.ListBox1.Items.Add(Descriz)
         RigA = RigA + 1
-        For k = 1 To nnt
+        For k = 1 To Val(nnt)
             If Trim(VoceCosti) = Trim(Descriz) And Trim(NotaPre) = Trim(CodConto) Then
 
                 ' Notes with zero income and zero expense get no report line.

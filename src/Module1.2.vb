@@ -19,6 +19,8 @@ Partial Module Module1
             Crea_DbAcces.AggiungiTabNonSoci()
             Crea_DbAcces.AgiungiTabComunicazioni()
             Crea_DbAcces.AggiungiTabAttivita()
+            ' The five activities, with no season yet: Frequenze carries each one into the season.
+            InserisciAttivita()
         Else
 
 

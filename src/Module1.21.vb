@@ -133,7 +133,7 @@ sck:
         tot = PrimNot.TextBox6.Text
 
         cifra = "0"
-        cifra = PrimNot.TextBox5.Text
+        cifra = Cassa
 
         PrimNot.TextBox5.Text = Format(cifra, "##,##0.00")
 

@@ -93,9 +93,9 @@ Partial Module Module1
             If risposta = 7 Then
                 Exit Sub
             End If
-            ' The new season label is "anno-(anno+1)", built from anno and not from the old row.
-            ANNOCORR = anno + 1
-            AnnoAtt = anno & "-" & ANNOCORR
+            ' The new season is the one shown on Frequenze, as the question says. ANNOCORR keeps that
+            ' season for ControlloPiscina, which reads the amounts with it next.
+            AnnoAtt = Frequenze.TextBox8.Text
             Istruttor.TextBox25.Text = AnnoAtt
             cifra = "0"
             Istruttor.TextBox1.Text = CdAtt

@@ -35,7 +35,7 @@ Partial Module ModuloStampe
         ExcelFile.Selection.Font.Bold = True
         ExcelFile.ActiveCell.FormulaR1C1 = " Dettaglio Movimenti  " & provenienza & " Anno gestione " & codst
         iriga = 6
-        For vv = 1 To annost
+        For vv = 1 To Val(annost)
             ExcelFile.Cells(iriga, 1).Select()
             ExcelFile.Selection.Font.Size = 14
             ExcelFile.Selection.Font.Bold = True

@@ -101,6 +101,8 @@ L0:
         End If
     End Sub
     Sub PulisciText()
+        ' Under Mono, clearing Text keeps the old pick, and picking it again would raise no event.
+        ComboBox1.SelectedIndex = -1 : ComboBox2.SelectedIndex = -1
         inspro = 0
         ComboBox1.Text = ""
         ComboBox2.Text = ""
@@ -208,6 +210,8 @@ L0:
         If st = "E" Then
             ComboBox1.Text = "ENTRATA"
         End If
+        ' Setting ComboBox1 can raise its event, which numbers TextBox6 as a new entry; the loaded number is put back.
+        TextBox6.Text = numerox
         CheckBox1.Checked = 0
         Command1.Visible = True
         ' Setting inspro to 4 lets a loaded entry be saved at once, and Azione routes the save to
@@ -448,6 +452,8 @@ L0:
         If st = "E" Then
             ComboBox1.Text = "ENTRATA"
         End If
+        ' Setting ComboBox1 can raise its event, which numbers TextBox6 as a new entry; the loaded number is put back.
+        TextBox6.Text = numerox
         CheckBox1.Checked = 0
         Command1.Visible = True
         inspro = 4

@@ -95,7 +95,8 @@ Partial Public Class Resocont
         If TextBox2.Text <> d.Year Then Me.Chiudigestione.Visible = True
         ' Sets annog, which decides LannoA below.
         cercalanno()
-        If annog = "KO" Then
+        ' The current year is never archived, even while it has no movements yet.
+        If annog = "KO" And TextBox2.Text <> CStr(d.Year) Then
             LannoA = "SI"
         Else
             LannoA = "NO"

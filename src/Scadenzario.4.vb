@@ -47,9 +47,9 @@ fineTrovaDoc:
             TextBox2.Text = importo
 
             IFatt = rst1("IvaFatt")
-            ' A "-" stored for VAT means none; it becomes "0" so the subtraction below works, e.g.
-            ' 1220 - 220 gives 1000 shown as 1.000,00 with Italian separators.
-            If IFatt = "-" Then
+            ' A "-" or empty VAT (the entry leaves it empty when none is typed) means none; it becomes
+            ' "0" so the subtraction below works, e.g. 1220 - 220 gives 1000 shown as 1.000,00.
+            If IFatt = "-" Or IFatt = "" Then
                 IFatt = "0"
             End If
             TextBox23.Text = IFatt
@@ -379,7 +379,7 @@ fineTrovaDoc:
             If CheckBox1.Checked = True Then
                 Paga = "1"
                 AssegnoPag = TextBox12.Text
-                DataPagamento = TextBox20.Text
+                DataPagamento = TextBox22.Text
                 ' If none of the three options is checked, Modalita keeps whatever value it
                 ' already held.
                 If Option3.Checked = True Then Modalita = "1"

@@ -77,6 +77,7 @@ Partial Class Tesserament
         Me.Button4 = New System.Windows.Forms.Button()
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Label34 = New System.Windows.Forms.Label()
+        Me.USCITA = New System.Windows.Forms.Button()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.AffDive.SuspendLayout()
         Me.SuspendLayout()
@@ -469,9 +470,16 @@ Partial Class Tesserament
         '
         Me.Label34.Location = New System.Drawing.Point(640,430)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(250,30)
+        Me.Label34.Size = New System.Drawing.Size(180,30)
         Me.Label34.Text = "Attendere, stampa in corso..."
         Me.Label34.Visible = False
+        '
+        'USCITA
+        '
+        Me.USCITA.Location = New System.Drawing.Point(826,430)
+        Me.USCITA.Name = "USCITA"
+        Me.USCITA.Size = New System.Drawing.Size(120,30)
+        Me.USCITA.Text = "ESCI"
         '
         'Timer1
         '
@@ -484,6 +492,7 @@ Partial Class Tesserament
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(960, 500)
+        Me.Controls.Add(Me.USCITA)
         Me.Controls.Add(Me.Label34)
         Me.Controls.Add(Me.Button6)
         Me.Controls.Add(Me.Button4)
@@ -571,4 +580,5 @@ Partial Class Tesserament
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Button4 As System.Windows.Forms.Button
     Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents USCITA As System.Windows.Forms.Button
 End Class

@@ -440,7 +440,7 @@ Partial Public Class Tesserament
 
     End Sub
 
-    Private Sub DateTimePicker1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.TextChanged
+    Private Sub DateTimePicker1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         ' The fee is recomputed every time the renewal date changes.
         TextBox8.Text = CDate(DateTimePicker1.Text)
         ControlloCostoTessera()

@@ -555,7 +555,7 @@ Partial Public Class Tesserament
         NTA = "" : NumTessAff = "" : TextBox8.Text = Now.Date
         AffDive.Visible = False : ConAtt.Visible = False : CheckBox13.Visible = True
         RegTess.Visible = False : SALVACLI.Visible = True
-        ListBox1.Visible = True
+        ListBox1.SelectedIndex = -1 : ListBox1.Visible = True
     End Sub
 
     ' Prices a card that has no affiliation number yet: a booking ("PROPOSTA"), or "NO" for a
@@ -578,6 +578,12 @@ Partial Public Class Tesserament
         If rst1.Read Then Tessera = "SI"
         rst1.Close()
         ConnessioneS.Close()
+    End Sub
+
+    Private Sub USCITA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles USCITA.Click
+        Timer1.Stop()
+        Paginiz.Show()
+        Me.Hide()
     End Sub
 
     Sub Vedi_elencoTessere()

@@ -8,6 +8,7 @@ Public Class TrasfPrimNota
 
     ''''RESOCONTO DELL'ANNO DA CHIUDERE
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click
+        Connessione.Close()
         ResocontiAnno()
         ResocontoCCAnno()
     End Sub

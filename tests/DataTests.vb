@@ -3,9 +3,16 @@
 ''' program's own procedures on the databases a new start creates.
 ''' </summary>
 Public Class DataTests
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+    End Sub
+
+    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
+        Return Global.ELSAVO.My.MyProject.Forms
+    End Function
 
     ' Rows a query gives on one of the program's connections (a check of what the job stored).
-    Private Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Object)
+    Private Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Dictionary(Of String, Object))
         Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
         For Each v In valori
             cmd.Parameters.AddWithValue("?", v)
@@ -13,9 +20,12 @@ Public Class DataTests
         conn.Close()
         conn.Open()
         cmd.Connection = conn
-        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Object)
+        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Dictionary(Of String, Object))
         While r.Read()
-            l.Add(r)
+            l.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
+            For i = 0 To r.FieldCount - 1
+                l.Last()(r.GetName(i)) = r(i)
+            Next
         End While
         Return l
     End Function
@@ -45,7 +55,8 @@ Public Class DataTests
         Assert.True(cgr > 0)
         Assert.NotEmpty(Righe(Connessione, "SELECT * From NotePrest"))
         Assert.NotEmpty(Righe(Connessione, "SELECT * From GruppoMov"))
-        Assert.NotEmpty(Righe(Connessione, "SELECT * From VoceMov"))
+        LeggiVoceMovimenti()
+        Assert.Equal(CStr(Righe(Connessione, "SELECT * From VoceMov").Count), CodeUni)
     End Sub
 
     <Fact>
@@ -70,11 +81,11 @@ Public Class DataTests
         docMov = "Contanti" : TipMov = "A1E" : NumAss = "-" : AnnoGest = anno : CodGrup = "001" : DescrizDoc = "-"
         NRicevStra = "1" : OperatoreMov = "admin"
         ScriviPrimaNota()
-        Resocont.TextBox5.Text = giorno
-        Resocont.TextBox2.Text = anno
+        Forme.Resocont.TextBox5.Text = giorno
+        Forme.Resocont.TextBox2.Text = anno
         LannoA = ""
         MovGiorno()
-        Assert.Contains(Resocont.ListBox1.Items.Cast(Of String)(), Function(s) s.Contains("Quota sociale"))
+        Assert.Contains(Forme.Resocont.ListBox1.Items.Cast(Of String)(), Function(s) s.Contains("Quota sociale"))
 
         MovimR = Movim : DaMovR = DaMov : ImMov = "30,00"
         ModificaPrimaNota()
@@ -94,11 +105,11 @@ Public Class DataTests
         RegistraTessere()
         NumTessAff = "654321"
         ModificaTessere()
-        Contr_Soci.TextBox7.Text = "0001"
-        Contr_Soci.TextBox34.Text = anno
+        Forme.Contr_Soci.TextBox7.Text = "0001"
+        Forme.Contr_Soci.TextBox34.Text = anno
         Tesseram = ""
         controllotessera()
-        Assert.Equal("654321", Contr_Soci.TextBox35.Text)
+        Assert.Equal("654321", Forme.Contr_Soci.TextBox35.Text)
         Assert.Equal("OK", Tesseram)
         Assert.Equal("SI", Righe(ConnessioneS, "SELECT * From Tessere")(0)("attballigru"))
     End Sub
@@ -111,13 +122,13 @@ Public Class DataTests
             AnnoCred = anno : CodCred = "NS01-001" : ImpCred = importo : datRimbCred = "-" : datCreaCred = "01/02/" & anno : SocCred = "0007"
             scrivi_CreditoSoci()
         Next
-        Paginiz.Label57.Text = ""
+        Forme.Paginiz.Label57.Text = ""
         Leggi_CreditoSoci()
-        Assert.Equal(2, Paginiz.ListBox4.Items.Count)
+        Assert.Equal(2, Forme.Paginiz.ListBox4.Items.Count)
         Azione = "" : Socio = "0007" : Credito = "20"
         Cerca_CreditoSoci()
-        Assert.Equal("20", Gest_Crediti.TextBox8.Text)
-        Assert.Equal("VERDI ANNA", Gest_Crediti.TextBox1.Text)
+        Assert.Equal("20", Forme.Gest_Crediti.TextBox8.Text)
+        Assert.Equal("VERDI ANNA", Forme.Gest_Crediti.TextBox1.Text)
     End Sub
 
     <Fact>
@@ -127,12 +138,72 @@ Public Class DataTests
         NumSoc = "0003" : dtnasc = CDate("05/03/" & anno) : DataStamp = "01/03/" & anno
         ConnessioneS.Close()
         ScriviCompleanni()
-        Paginiz.TextBox17.Text = "bianchi"
-        Paginiz.TextBox4.Text = AnnoCompl
-        Paginiz.CheckBox5.Checked = True
-        cercaletterainviata()
-        Assert.Equal(1, Riordin.ListBox1.Items.Count)
-        Assert.EndsWith("05/03/1950", CStr(Riordin.ListBox1.Items(0)))
+        Forme.Paginiz.TextBox4.Text = AnnoCompl
+        Forme.Paginiz.TextBox17.Text = "bianchi"
+        Forme.Paginiz.CheckBox5.Checked = True
+        Forme.Paginiz.VediLettCompleanni()
+        Assert.Equal(1, Forme.Riordin.ListBox1.Items.Count)
+        Assert.EndsWith("05/03/1950", CStr(Forme.Riordin.ListBox1.Items(0)))
+    End Sub
+
+    <Fact>
+    Public Sub NonSocioSalvatoModificatoERitrovato()
+        TestEnv.Avvia()
+        NomeNCli = "Gialli Carla" : ViaNCli = "-" : CapNCli = "00100" : CittaNCli = "ROMA" : TeleNCli = "-" : ProvNCli = "RM"
+        CodfisNCli = "-" : DatNascNCli = "-" : NumeroNCli = "0002"
+        ScriviNonSocio()
+        TeleNCli = "06123456"
+        ModificaNonSoci()
+        nome = "GIALLI CARLA"
+        nonsocio_nome()
+        Assert.Equal("0002", NumeroNCli)
+        trova_nonsocio()
+        Assert.Equal("Gialli Carla", NomeNCli)
+        Assert.Equal("06123456", Righe(ConnessioneS, "SELECT * From NonSoci")(0)("TelefonoNSocio"))
+    End Sub
+
+    <Fact>
+    Public Sub PrenotazioneEventoNelSuoArchivio()
+        TestEnv.Avvia()
+        evento = "GITA"
+        CreaDbEvento()
+        numprenot = "1" : DatVersEve = "01/04/" & anno : CodClieEve = "0001" : CodMoviEve = "EV01" : ImpContEve = "50"
+        MezzTraspEve = "BUS" : NumRegPriNot = "-" : NomeNonSoc = "-" : TeleNonSoc = "-" : StatoPrenot = "PRENOTATO"
+        NNonSocio = "-" : CameraSing = "NO"
+        ScriviEventiStraordinari()
+        CodClieEve = "0001" : StatoPrenot = "PAGATO"
+        ModificaEventiStraordinari()
+        Dim prenotazioni = Righe(ConnessioneE, "SELECT * From MovimentiEV Where MovimentiEV.CodiceSocioEV=?", "0001")
+        Assert.Single(prenotazioni)
+        Assert.Equal(1, prenotazioni(0)("Ricevute"))
+        Assert.Equal("PAGATO", prenotazioni(0)("StatoPrenotazione"))
+    End Sub
+
+    <Fact>
+    Public Sub StatisticaContaIRinnoviDellAnno()
+        TestEnv.Avvia()
+        NuovoSocio("0005", "NERI PAOLO", "01/06/1940")
+        CodSoc = "0005" : DataRinn = "10/01/" & anno : annotessera = anno : NumTessAff = "111" : AttivPisc = "-"
+        AttivPale = "-" : AttivBallo = "-" : AttivGinn = "-" : AttivBGrup = "-" : ComunDive = "-" : NAffDive = "-"
+        RegistraTessere()
+        soci = 0
+        controlladate()
+        Assert.Equal("1", Forme.Statistic.TextBox19.Text)
+        Assert.Equal("1", Forme.Statistic.TextBox18.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BloccoTessereAffiliazioneConPremio()
+        TestEnv.Avvia()
+        DataRitiro = "10/01/" & anno : NumeroBlocco = "7" : NumeroInizio = "1" : NumeroFine = "50" : NumeroTessere = "50"
+        AnnoTesseramento = anno : CostTessAff = "5" : CostoTotaleTessera = "250" : DatMagCost = "-" : ImpMag = "0" : ImpDetr = "0"
+        ImpPremio = "10"
+        ScriviTessereAffiliazione()
+        ImpPremio = "15"
+        ModificaTessereAffiliazione()
+        Dim blocchi = Righe(Connessione, "SELECT * From TessereAffiliazione Where TessereAffiliazione.Anno_Tessera=?", anno)
+        Assert.Single(blocchi)
+        Assert.Equal("15", blocchi(0)("ImportoPremio"))
     End Sub
 
     <Fact>
@@ -140,11 +211,11 @@ Public Class DataTests
         TestEnv.Avvia()
         DaMovCont = "15/03/" & anno : MovimCont = "Versamento" : ImMovCont = "100" : NumAssCont = "-" : AnnoGestCont = anno
         ScriviContoCorrente()
-        Resocont.TextBox2.Text = anno
-        Resocont.TextBox6.Text = "03"
+        Forme.Resocont.TextBox2.Text = anno
+        Forme.Resocont.TextBox6.Text = "03"
         LannoA = ""
         MovimentiMese()
-        Assert.Equal("100,00", Resocont.TextBox11.Text)
+        Assert.Equal("100,00", Forme.Resocont.TextBox11.Text)
     End Sub
 
 End Class

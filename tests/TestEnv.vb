@@ -11,6 +11,13 @@ Friend Module TestEnv
     Public ReadOnly Messaggi As New List(Of String)
     Private WithEvents Risponditore As Timer
 
+    ''' <summary>The program's default form instances (what its code calls Paginiz, InsNomi, ...).</summary>
+    Public ReadOnly Property Maschere As Global.ELSAVO.My.MyProject.MyForms
+        Get
+            Return Global.ELSAVO.My.MyProject.Forms
+        End Get
+    End Property
+
     ''' <summary>Starts the program on a new, empty folder, as a new user would.</summary>
     Public Function Avvia() As String
         Dim cartella = Path.Combine(Path.GetTempPath(), "elsavo-test-" & Guid.NewGuid().ToString("N"))

@@ -1,0 +1,312 @@
+''' <summary>
+''' The activities jobs (Frequenze: monthly fees, activity and instructor, back contributions, yearly
+''' list) and the events jobs (Contr_Soci: events, bookings, revokes, cancelled events) run from
+''' Paginiz through the program's own handlers on a new data folder.
+''' </summary>
+Public Class ActivitiesTests
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+    End Sub
+
+    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
+        Return Global.ELSAVO.My.MyProject.Forms
+    End Function
+
+    ' Raises an event of a control as the user would, so the Handles clauses run.
+    Private Shared Sub Evento(c As Control, nome As String)
+        GetType(Control).GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Sub Scrivi(db As String, sql As String)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(CartelArchiv.Replace("\", "/"), db))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = sql
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Private Shared ReadOnly Property Stagione As String
+        Get
+            Return If(Now.Month > 8, Now.Year & "-" & Now.Year + 1, Now.Year - 1 & "-" & Now.Year)
+        End Get
+    End Property
+
+    ' A new folder, an operator allowed to manage activities and events, member 0001 ROSSI MARIO with
+    ' this year's card (pool with the centre's contribution).
+    Private Shared Sub Avvia()
+        TestEnv.Avvia()
+        AttivoFlag6 = "SI"
+        Scrivi("DatiSoci.mdb", "INSERT INTO Soci (CodiceSocio,NomeSocio,ViaSocio,CapSocio,CittaSocio,TelefonoSocio,ProvinciaSocio,CodFisSocio,EmailSocio,AnnoTessera,DataNascita,Piscina,Palestra,Ballo,DataRinnovo,CittaNascita,ProvinciaNascita,SituazioneAnag,NomeCompagno) " &
+               "VALUES ('0001','ROSSI MARIO','VIA ROMA 1','17100','SAVONA','019123','SV','RSSMRA50A01I480X','-','" & Now.Year & "','01/01/1950','-','-','-','-','SAVONA','SV','-','-')")
+        Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) " &
+               "VALUES ('0001','01/01/" & Now.Year & "','" & Now.Year & "','101','SI / SI','NO','NO','NO','NO','-','-')")
+    End Sub
+
+    ' "GESTIONE ATTIVITA'", then the pool of this season set up as a new user does: "Modifica Attività",
+    ' PISCINA (carried into the season), instructor, 30,00 a month with 5,00 from the centre, Salva.
+    Private Shared Function Piscina() As Frequenze
+        Evento(Forme.Paginiz.GestAttivita, "Click")
+        Dim f = Forme.Frequenze
+        Evento(f.Button5, "Click")
+        Evento(f.RadioButton1, "Click")
+        Dim i = Forme.Istruttor
+        i.TextBox4.Text = "BIANCHI LUCA"
+        For Each t In {i.TextBox3, i.TextBox12, i.TextBox14, i.TextBox16, i.TextBox18, i.TextBox20, i.TextBox22, i.TextBox24}
+            t.Text = "30,00"
+        Next
+        For Each t In {i.TextBox10, i.TextBox11, i.TextBox13, i.TextBox15, i.TextBox17, i.TextBox19, i.TextBox21, i.TextBox23}
+            t.Text = "5,00"
+        Next
+        Evento(i.Button1, "Click")
+        f.ComboBox1.SelectedItem = "ROSSI MARIO"
+        Return f
+    End Function
+
+    ' The October fee of the pool: month, activity, Salva.
+    Private Shared Sub QuotaOttobre(f As Frequenze)
+        f.ComboBox2.Text = "OTTOBRE"
+        Evento(f.RadioButton1, "Click")
+        Evento(f.SalvaCli, "Click")
+    End Sub
+
+    <Fact>
+    Public Sub FrequenzeSoloConPermesso()
+        TestEnv.Avvia()
+        AttivoFlag6 = ""
+        Evento(Forme.Paginiz.GestAttivita, "Click")
+        Evento(Forme.Paginiz.EventiSTRA, "Click")
+        Assert.False(Forme.Frequenze.Visible)
+        Assert.False(Forme.Contr_Soci.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AttivitaPortataNellaStagioneSenzaImporti()
+        Avvia()
+        Evento(Forme.Paginiz.GestAttivita, "Click")
+        Dim f = Forme.Frequenze
+        Assert.Equal(Stagione, f.TextBox8.Text)
+        f.ComboBox1.SelectedItem = "ROSSI MARIO"
+        f.ComboBox2.Text = "OTTOBRE"
+        Evento(f.RadioButton1, "Click")
+        Assert.Equal({Stagione & "|PISCINA|0,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT AnnoAttiv || '|' || DescrizAttiv || '|' || CostoAttiv1 FROM Attivita WHERE CodiceAttiv = '1' AND AnnoAttiv <> ''"))
+        Assert.Contains("PER L'ATTIVITA' SCELTA NON E' STATO INSERITO NESSUN IMPORTO  ", TestEnv.Messaggi)
+    End Sub
+
+    <Fact>
+    Public Sub IstruttoreECostiDellAttivitaSalvati()
+        Avvia()
+        Piscina()
+        Assert.Equal({Stagione & "|BIANCHI LUCA|30,00|5,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT AnnoAttiv || '|' || NomeIstrutt || '|' || CostoAttiv8 || '|' || ContrCentro8 FROM Attivita WHERE CodiceAttiv = '1' AND AnnoAttiv <> ''"))
+    End Sub
+
+    <Fact>
+    Public Sub QuotaDelMeseRegistrata()
+        Avvia()
+        Dim f = Piscina()
+        f.ComboBox2.Text = "OTTOBRE"
+        Evento(f.RadioButton1, "Click")
+        ' The card has the centre's contribution: 30,00 less 5,00.
+        Assert.Equal({"25,00", "5,00"}, {f.TextBox11.Text, f.TextBox21.Text})
+        Evento(f.SalvaCli, "Click")
+        Assert.Equal({"0001|1|OTTOBRE|" & Stagione & "|25,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT TesseraSocio || '|' || AttivitaSocio || '|' || MeseAttivita || '|' || AnnoAttivita || '|' || ImportoCentro FROM FregAttivita"))
+        Assert.Equal({"0001|CS23|25,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceSocioMov || '|' || Movimento || '|' || ImportoMov FROM PrimaNota"))
+        Assert.Equal({"1-0001-PISCINA-1-OTTOBRE-25,00"}, f.ListBox1.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub QuotaGiaRegistrataOMeseMancanteFermati()
+        Avvia()
+        Dim f = Piscina()
+        QuotaOttobre(f)
+        Evento(f.RadioButton1, "Click")
+        Assert.Contains("ATTIVITA' GIA' REGISTRATA ", TestEnv.Messaggi)
+        Assert.True(f.CheckBox12.Visible)
+        f.ComboBox2.Text = ""
+        Evento(f.RadioButton1, "Click")
+        Assert.Contains("MESE NON DICHIARATO ", TestEnv.Messaggi)
+        Assert.Single(TestEnv.Leggi("DatiSoci.mdb", "SELECT * FROM FregAttivita"))
+    End Sub
+
+    <Fact>
+    Public Sub QuotaRimborsataEModificata()
+        Avvia()
+        Dim f = Piscina()
+        QuotaOttobre(f)
+        Evento(f.RadioButton1, "Click")
+        Evento(f.CheckBox12, "Click")
+        Evento(f.SalvaCli, "Click")
+        Assert.Equal({"0"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT ImportoCentro FROM FregAttivita"))
+        f.CheckBox12.Checked = False
+        f.ListBox1.SelectedIndex = 0
+        Evento(f.Modifica, "Click")
+        f.TextBox11.Text = "20,00"
+        Evento(f.SalvaCli, "Click")
+        Assert.Equal({"OTTOBRE|20,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT MeseAttivita || '|' || ImportoCentro FROM FregAttivita"))
+    End Sub
+
+    <Fact>
+    Public Sub ContributoArretratoInserito()
+        Avvia()
+        Evento(Forme.Paginiz.GestAttivita, "Click")
+        Dim f = Forme.Frequenze
+        Evento(f.Button6, "Click")
+        Assert.Contains("Codice Socio Non Inserito ", TestEnv.Messaggi)
+        f.ComboBox1.SelectedItem = "ROSSI MARIO"
+        Evento(f.Button6, "Click")
+        Evento(f.RadioButton2, "Click")
+        Dim c = Forme.Inse_Contr
+        Assert.False(f.Enabled)
+        c.TextBox4.Text = "100"
+        Evento(c.TextBox4, "Validated")
+        Evento(c.Button1, "Click")
+        Assert.True(f.Enabled)
+        Assert.Equal({"2|0001|" & Stagione & "|100,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
+    End Sub
+
+    <Fact>
+    Public Sub ElencoAnnualeDellAttivita()
+        Avvia()
+        Dim f = Piscina()
+        QuotaOttobre(f)
+        Evento(f.Button3, "Click")
+        Dim l = Forme.ListaFreg
+        Assert.Equal({"1", "PISCINA", "BIANCHI LUCA"}, {l.Label2.Text, l.Label51.Text, l.TextBox5.Text})
+        Assert.Equal("ROSSI MARIO|5,00|-|25,00||||||||", l.ListBox1.Items(0))
+        ' Paid by the members, charged to the centre, due to the instructor.
+        Assert.Equal({"25,00", "5,00", "30,00"}, {l.Label20.Text, l.Label29.Text, l.Label39.Text})
+    End Sub
+
+    <Fact>
+    Public Sub AttivitaDellaTesseraSalvate()
+        Avvia()
+        Evento(Forme.Paginiz.GestAttivita, "Click")
+        Dim f = Forme.Frequenze
+        f.ComboBox1.SelectedItem = "ROSSI MARIO"
+        Evento(f.Button2, "Click")
+        Assert.True(f.CheckBox5.Checked)
+        f.CheckBox2.Checked = True
+        Evento(f.SalvaAtt, "Click")
+        Assert.Equal({"SI / SI|SI|NO"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT AttPiscina || '|' || AttPalestra || '|' || AttBallo FROM Tessere"))
+    End Sub
+
+    ' "CONTRIBUTI DEI SOCI": a new event GITA costing 50,00 saved, confirmed (its file is created),
+    ' chosen again and confirmed for the bookings.
+    Private Shared Function Gita() As Contr_Soci
+        Evento(Forme.Paginiz.EventiSTRA, "Click")
+        Dim c = Forme.Contr_Soci
+        Evento(c.NUOVOEVE, "Click")
+        c.TextBox16.Text = "GITA"
+        c.ComboBox3.SelectedItem = c.ComboBox3.Items.Cast(Of String).First(Function(n) n.StartsWith("0004"))
+        c.ComboBox4.SelectedIndex = 0
+        c.TextBox20.Text = "50,00"
+        Evento(c.Salvaeve, "Click")
+        Evento(c.CONFERMA, "Click")
+        c.ComboBox2.SelectedItem = "GITA"
+        Evento(c.CONFERMA, "Click")
+        Return c
+    End Function
+
+    ' A booking paid in cash for the member or non-member typed in the name box.
+    Private Shared Sub Prenota(c As Contr_Soci, nome As String)
+        c.TextBox1.Text = nome
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.RadioButton3, "Click")
+        Evento(c.SALVACLI, "Click")
+    End Sub
+
+    <Fact>
+    Public Sub EventoCreatoEConfermato()
+        Avvia()
+        Dim c = Gita()
+        Assert.Equal({"GITA|0004|50,00|" & Now.Year}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceMov || '|' || NotaMov || '|' || Costo || '|' || AnnoEserc FROM Titoli"))
+        Assert.True(IO.File.Exists(Path.Combine(CartelArchiv.Replace("\", "/"), "GITA.mdb")))
+        Assert.Equal({"Inser. prenotaz. GITA", "0001"}, {c.Label1.Text, c.TextBox30.Text})
+    End Sub
+
+    <Fact>
+    Public Sub PrenotazioneSalvataSoloConTipoDiPagamento()
+        Avvia()
+        Dim c = Gita()
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.SALVACLI, "Click")
+        Assert.Contains("Attenzione non è stato scelto nessun tipo di pagamento ", TestEnv.Messaggi)
+        Evento(c.RadioButton3, "Click")
+        Evento(c.SALVACLI, "Click")
+        Assert.Equal({"0001|0001|0004|50,00"}, TestEnv.Leggi("GITA.mdb", "SELECT Prenotazione || '|' || CodiceSocioEV || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
+        Assert.Equal({"0001|0004|50,00|A2E"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceSocioMov || '|' || Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota"))
+    End Sub
+
+    <Fact>
+    Public Sub PrenotazioneRevocataConPenale()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.Button1, "Click")
+        c.TextBox1.Text = "ROSSI MARIO"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.Button3, "Click")
+        Dim p = Forme.Penale
+        p.TextBox2.Text = "10"
+        Evento(p.TextBox2, "Validated")
+        Evento(p.Button1, "Click")
+        Evento(c.SALVACLI, "Click")
+        ' 10 % of 50,00 is kept and 45,00 goes back; the revoke is recorded as the member's credit.
+        Assert.Equal({"RP01|5,00|" & Now.Date.ToString("dd/MM/yyyy")}, TestEnv.Leggi("GITA.mdb", "SELECT CodiveMovimentoEV || '|' || ImportoVersatoEV || '|' || StatoPrenotazione FROM MovimentiEV"))
+        Assert.Equal({"RP01|45,00|A5U"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        Assert.Equal({"0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
+    End Sub
+
+    <Fact>
+    Public Sub PrenotazioneDiUnNonSocio()
+        Avvia()
+        Dim c = Gita()
+        Evento(c.NonSoc, "Click")
+        c.TextBox2.Text = "VIA PO 2" : c.TextBox5.Text = "02/02/1960" : c.TextBox6.Text = "VRDNNA60B42I480X" : c.TextBox21.Text = "333"
+        Prenota(c, "VERDI ANNA")
+        Assert.Equal({"VERDI ANNA|0001"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT NomeNSocio || '|' || NumeroNSocio FROM NonSoci"))
+        Assert.Equal({"NONS|VERDI ANNA|50,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || NomeNonSocio || '|' || ImportoVersatoEV FROM MovimentiEV"))
+    End Sub
+
+    <Fact>
+    Public Sub EventoAnnullatoERimborsato()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.AnnStra, "Click")
+        Evento(c.CONFERMA, "Click")
+        Assert.Equal({"ANNULLATO"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Automezzo FROM Titoli"))
+        c.ListBox4.SelectedIndex = 0
+        Assert.Equal({"0001|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT Prenotazione || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
+        Assert.Equal({"RP01|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+    End Sub
+
+    <Fact>
+    Public Sub RicevuteDaRistampareEIscrittiElencati()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.Stampa, "Click")
+        Assert.Equal({Now.Date.ToString("dd/MM/yyyy") & "*Contributo x corso di nuoto*0001*0001/S"}, c.ListBox3.Items.Cast(Of String))
+        Evento(c.VediElenco, "Click")
+        Dim l = Forme.ListaIscrStra
+        Assert.Equal("1", l.Label3.Text)
+        Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
+    End Sub
+
+    <Fact>
+    Public Sub RistampaSpentaSenzaLicenza()
+        Avvia()
+        StatoLice = "NOATTIVA"
+        Dim c = Gita()
+        Evento(c.Button2, "Click")
+        Assert.False(c.Stampa.Enabled)
+    End Sub
+
+End Class

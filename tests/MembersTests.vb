@@ -1,0 +1,195 @@
+''' <summary>
+''' The members and cards jobs (member register, tax code, card renewal, card lists, affiliation blocks,
+''' enrolments, data folder) run from Paginiz through the program's own handlers on a new data folder.
+''' </summary>
+Public Class MembersTests
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+    End Sub
+
+    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
+        Return Global.ELSAVO.My.MyProject.Forms
+    End Function
+
+    ' Raises an event of a control as the user would, so the Handles clauses run.
+    Private Shared Sub Evento(c As Control, nome As String)
+        c.GetType().GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' A new folder and an operator allowed to manage members, cards and affiliation blocks.
+    Private Shared Sub Avvia()
+        TestEnv.Avvia()
+        AttivoFlag6 = "SI" : AttivoFlag10 = "SI" : AttivoFlag13 = "SI"
+    End Sub
+
+    ' Enters a member in the register: "INSERIMENTO / MODIFICA SOCI", Nuovo, name, Salva.
+    Private Shared Function NuovoSocio(nome As String) As InsNomi
+        If Not Forme.InsNomi.Visible Then Evento(Forme.Paginiz.Button1, "Click")
+        Dim i = Forme.InsNomi
+        Evento(i.NuovoIns, "Click")
+        i.TextBox1.Text = nome
+        Evento(i.TextBox1, "Validated")
+        i.TextBox4.Text = "ROMA"
+        Evento(i.SalvaCli, "Click")
+        Return i
+    End Function
+
+    ' Takes the affiliation block 101-150 of this year: cards 10,00, total fee 30,00.
+    Private Shared Function Blocco() As GestTessAff
+        Evento(Forme.Paginiz.GestioneTess, "Click")
+        Dim g = Forme.GestTessAff
+        Evento(g.NUOVO, "Click")
+        g.TextBox3.Text = "101" : g.TextBox4.Text = "150"
+        Evento(g.TextBox4, "Validated")
+        g.TextBox14.Text = "10" : g.TextBox17.Text = "30" : g.TextBox19.Text = "0"
+        Evento(g.Registra, "Click")
+        Evento(g.USCITA, "Click")
+        Return g
+    End Function
+
+    ' Opens the renewal for a member and types the affiliation card number.
+    Private Shared Function Rinnovo(nome As String, tessera As String) As Tesserament
+        Evento(Forme.Paginiz.RinnovoTess, "Click")
+        Dim t = Forme.Tesserament
+        t.ListBox1.SelectedItem = nome
+        Evento(t.RegTess, "Click")
+        t.TextBox15.Text = tessera
+        Evento(t.TextBox15, "Validated")
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub SocioSalvatoERitrovato()
+        Avvia()
+        Dim i = NuovoSocio("ROSSI MARIO")
+        Assert.Equal({"0001|ROSSI MARIO|ROMA"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceSocio || '|' || NomeSocio || '|' || CittaSocio FROM Soci"))
+        Evento(i.NuovoIns, "Click")
+        Assert.Equal("0002", i.TextBox10.Text)
+        i.TextBox1.Text = "ROSSI"
+        Evento(i.Button3, "Click")
+        Assert.Equal({"ROSSI MARIO", "0001", "modifica"}, {i.TextBox1.Text, i.TextBox10.Text, i.Label36.Text})
+    End Sub
+
+    <Fact>
+    Public Sub NominativoVuotoORipetutoRifiutato()
+        Avvia()
+        Dim i = NuovoSocio("")
+        Assert.Empty(TestEnv.Leggi("DatiSoci.mdb", "SELECT NomeSocio FROM Soci"))
+        NuovoSocio("ROSSI MARIO")
+        Evento(i.NuovoIns, "Click")
+        i.TextBox1.Text = "Rossi Mario"
+        Evento(i.TextBox1, "Validated")
+        Assert.Contains("NOMINATIVO GIA' INSERITO ", TestEnv.Messaggi)
+        Assert.Equal("", i.TextBox1.Text)
+        Assert.False(i.SalvaCli.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CodiceFiscaleCalcolatoEPortatoNelRegistro()
+        Avvia()
+        Evento(Forme.Paginiz.Button1, "Click")
+        Dim i = Forme.InsNomi
+        i.TextBox1.Text = "BIANCHI FRANCESCO"
+        Evento(i.Button1, "Click")
+        Dim c = Forme.CODFIS
+        Assert.Equal({"BIANCHI", "FRANCESCO"}, {c.TxtCognome.Text, c.TxtNome.Text})
+        c.TxtDT.Text = "01/01/1960"
+        c.ComboBox1.SelectedItem = "Milano"
+        Evento(c.CmdCalcola, "Click")
+        ' FRANCESCO has four consonants or more: the 1st, 3rd and 4th (F, N, C) are taken.
+        Assert.Equal("BNCFNC60A01F205G", c.TxtCF.Text)
+        Evento(c.Command1, "Click")
+        Assert.Equal({"BNCFNC60A01F205G", "01/01/1960", "MILANO", "MI"}, {i.TextBox7.Text, i.TextBox13.Text, i.TextBox15.Text, i.TextBox16.Text})
+    End Sub
+
+    <Fact>
+    Public Sub BloccoAffiliazioneRegistrato()
+        Avvia()
+        Dim g = Blocco()
+        Assert.Equal({Now.Year & "|1|101|150|50|10|30"}, TestEnv.Leggi("DatiCentro.mdb",
+            "SELECT Anno_Tessera || '|' || Numero_Blocco || '|' || Numero_Inizio || '|' || Numero_Fine || '|' || Numero_Tessere || '|' || Costo_tessera || '|' || CostoTot_tessera FROM TessereAffiliazione"))
+        Assert.Single(g.ListBox1.Items)
+    End Sub
+
+    <Fact>
+    Public Sub TesseraRinnovataPerLAnno()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
+        Assert.Equal({"20,00", "10,00", "30"}, {t.Label11.Text, t.Label21.Text, t.TextBox11.Text})
+        t.CheckBox1.Checked = True
+        Evento(t.SALVACLI, "Click")
+        Assert.Equal({"0001|" & Now.Year & "|101|SI"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff || '|' || AttPiscina FROM tessere"))
+        Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+        t.ListBox1.SelectedItem = "ROSSI MARIO"
+        Assert.Equal("Socio già tesserato per l'anno " & Now.Year, t.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub NumeroTesseraGiaAssegnatoRifiutato()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        NuovoSocio("VERDI LUCA")
+        Blocco()
+        Evento(Rinnovo("ROSSI MARIO", "101").SALVACLI, "Click")
+        Dim t = Rinnovo("VERDI LUCA", "101")
+        Assert.Contains("ATTENZIONE !!! Tessera affigliazione già assegnata", TestEnv.Messaggi)
+        Assert.Equal("", t.TextBox15.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BlocchiSenzaPermessoNonSiAprono()
+        Avvia()
+        AttivoFlag10 = "NO"
+        Evento(Forme.Paginiz.RinnovoTess, "Click")
+        Evento(Forme.Tesserament.Button6, "Click")
+        Assert.False(Forme.GestTessAff.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ElencoTessereRinnovateENon()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        NuovoSocio("VERDI LUCA")
+        Blocco()
+        Evento(Rinnovo("ROSSI MARIO", "101").SALVACLI, "Click")
+        Evento(Forme.Tesserament.Button4, "Click")
+        Dim el = Forme.ElencoTessere
+        Assert.Equal({"ROSSI MARIO (N) - 0001 - " & Now.Year & " - " & Now.Date & " - 101"}, el.ListBox1.Items.Cast(Of String))
+        el.RadioButton7.Checked = True
+        Evento(el.RadioButton7, "Click")
+        Assert.Equal({"VERDI LUCA - 0002 - * Tessera ancora non Rinnovata *"}, el.ListBox1.Items.Cast(Of String))
+        Assert.Equal("1", el.Label5.Text)
+    End Sub
+
+    <Fact>
+    Public Sub IscrittiAllAttivitaConAttivitaDoppia()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
+        t.CheckBox1.Checked = True : t.CheckBox5.Checked = True
+        Evento(t.SALVACLI, "Click")
+        Dim stagione = Now.Year & "/" & (Now.Year + 1)
+        Dim cmd As Object = Activator.CreateInstance(ConnessioneS.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"),
+            "INSERT INTO FregAttivita (TesseraSocio, AttivitaSocio, MeseAttivita, AnnoAttivita, ImportoCentro) VALUES ('0001', '1', '10', '" & stagione & "', '5')")
+        ConnessioneS.Close() : ConnessioneS.Open() : cmd.Connection = ConnessioneS : cmd.ExecuteNonQuery() : ConnessioneS.Close()
+        Forme.Frequenze.TextBox8.Text = stagione
+        Evento(Forme.Frequenze.ListaIscritti, "Click")
+        Evento(Forme.IscrittiAttiv, "Activated")
+        Assert.Matches("^ROSSI MARIO +- 0001 - SI$", Assert.Single(Forme.IscrittiAttiv.ListBox1.Items.Cast(Of String)))
+    End Sub
+
+    <Fact>
+    Public Sub CartellaDatiCambiata()
+        Avvia()
+        Dim nuova = Path.Combine(Path.GetTempPath(), "elsavo-nuova-" & Guid.NewGuid().ToString("N"))
+        Evento(Forme.Paginiz.ScegliCartella, "Click")
+        Forme.CambiaIndirizzo.TextBox2.Text = nuova
+        Evento(Forme.CambiaIndirizzo.Spunta, "Click")
+        Assert.True(IO.File.Exists(Path.Combine(nuova, "archivio", "Dati", "DatiSoci.mdb")))
+        Assert.Equal(nuova, percorso)
+    End Sub
+End Class
