@@ -301,9 +301,9 @@ Partial Public Class SITUBAR
     Private Sub RadioButton2_Click(sender As System.Object, e As System.EventArgs) Handles RadioButton2.Click, RadioButton4.Click, RadioButton5.Click
         mese = Format(Val(Label5.Text), "00")
         Dim fine As String = Date.DaysInMonth(Val(TextBox2.Text), Val(Label5.Text)) & "/" & mese & "/" & TextBox2.Text
-        If sender Is RadioButton2 Then Spettanze_periodo("Seconda Quindicina - " & TextBox4.Text & " - " & TextBox2.Text, "16/" & mese & "/" & TextBox2.Text, fine)
-        If sender Is RadioButton5 Then Spettanze_periodo("Mensile - " & TextBox4.Text & " - " & TextBox2.Text, "01/" & mese & "/" & TextBox2.Text, fine)
-        If sender Is RadioButton4 Then Spettanze_periodo("Annuale - " & TextBox2.Text, "01/01/" & TextBox2.Text, "31/12/" & TextBox2.Text)
+        If sender Is RadioButton2 Then Spettanze_periodo("Seconda Quindicina - " & TextBox4.Text & " - " & TextBox2.Text, "16/" & mese & "/" & TextBox2.Text, fine, sender)
+        If sender Is RadioButton5 Then Spettanze_periodo("Mensile - " & TextBox4.Text & " - " & TextBox2.Text, "01/" & mese & "/" & TextBox2.Text, fine, sender)
+        If sender Is RadioButton4 Then Spettanze_periodo("Annuale - " & TextBox2.Text, "01/01/" & TextBox2.Text, "31/12/" & TextBox2.Text, sender)
     End Sub
 
     ''''SPETTANZE GIORNALIERE: IL GIORNO SI SCEGLIE CON DateTimePicker2 O SI SCRIVE IN TextBox30
@@ -319,10 +319,13 @@ Partial Public Class SITUBAR
 
     Private Sub TextBox30_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox30.TextChanged
         If Not IsDate(TextBox30.Text) Then Exit Sub
-        Spettanze_periodo("Giornaliero - " & TextBox30.Text, TextBox30.Text, TextBox30.Text)
+        Spettanze_periodo("Giornaliero - " & TextBox30.Text, TextBox30.Text, TextBox30.Text, RadioButton3)
     End Sub
 
-    Sub Spettanze_periodo(ByVal periodo As String, ByVal ini As String, ByVal fin As String)
+    Sub Spettanze_periodo(ByVal periodo As String, ByVal ini As String, ByVal fin As String, ByVal scelta As RadioButton)
+        For Each rb In {RadioButton1, RadioButton2, RadioButton3, RadioButton4, RadioButton5}
+            If rb IsNot scelta Then rb.Checked = False
+        Next
         pulisci1()
         SituFatt.Visible = False
         Spettanze.Visible = True

@@ -75,7 +75,6 @@ Public Class AccountingTests
     Public Sub J3_ControlloCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
         Clic(Fm.PrimNot, "Button5_Click")
-        Clic(Fm.PrimNot, "Button5_Click")
         Assert.Equal("100,00", Fm.PrimNot.TextBox7.Text)
         Assert.True(Fm.PrimNot.GroupBox4.Visible)
     End Sub
