@@ -20,6 +20,7 @@ Partial Module Module1
             Crea_DbAcces.AgiungiTabComunicazioni()
             Crea_DbAcces.AggiungiTabAttivita()
             ' The five activities, with no season yet: Frequenze carries each one into the season.
+            AnnoAtt = ""
             InserisciAttivita()
         Else
 

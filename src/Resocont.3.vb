@@ -325,6 +325,7 @@ Partial Public Class Resocont
         Azione = "CASSA"
         nascondi_scelte()
         iniziacons()
+        Command6.Visible = True : Command14.Visible = True
         resoconto()
     End Sub
 
@@ -336,6 +337,7 @@ Partial Public Class Resocont
         carica_gruppi()
         evento.Visible = True
         Scelta.Visible = True
+        Command10.Visible = True : Command11.Visible = True
         ResocGruppiLineare()
     End Sub
 
@@ -376,6 +378,7 @@ Partial Public Class Resocont
         nascondi_scelte()
         Scelta.Visible = True
         Mese.Visible = True
+        Command5.Visible = True
         caricamesi()
         TextBox6.Text = Format(d.Month, "00") & " - " & nmese(d.Month)
         resoconto_mese()

@@ -200,7 +200,7 @@ Partial Class Resocont
         Me.Label8.Text = "USCITE"
         Me.Controls.Add(Me.Label8)
         Me.ListBox1.Location = New System.Drawing.Point(10, 48)
-        Me.ListBox1.Size = New System.Drawing.Size(970, 380)
+        Me.ListBox1.Size = New System.Drawing.Size(970, 360)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Font = New System.Drawing.Font("Courier New", 8.25!)
         Me.Controls.Add(Me.ListBox1)
@@ -210,13 +210,13 @@ Partial Class Resocont
         Me.ListBox2.Font = New System.Drawing.Font("Courier New", 8.25!)
         Me.ListBox2.Visible = False
         Me.Controls.Add(Me.ListBox2)
-        Me.ListBox3.Location = New System.Drawing.Point(10, 430)
+        Me.ListBox3.Location = New System.Drawing.Point(10, 410)
         Me.ListBox3.Size = New System.Drawing.Size(330, 30)
         Me.ListBox3.Name = "ListBox3"
         Me.ListBox3.Font = New System.Drawing.Font("Courier New", 8.25!)
         Me.ListBox3.Visible = False
         Me.Controls.Add(Me.ListBox3)
-        Me.RifAnno.Location = New System.Drawing.Point(10, 435)
+        Me.RifAnno.Location = New System.Drawing.Point(10, 410)
         Me.RifAnno.Size = New System.Drawing.Size(230, 60)
         Me.RifAnno.Name = "RifAnno"
         Me.RifAnno.Text = "Anno"
@@ -240,7 +240,7 @@ Partial Class Resocont
         Me.CheckBox1.Name = "CheckBox1"
         Me.CheckBox1.Text = "Data"
         Me.RifAnno.Controls.Add(Me.CheckBox1)
-        Me.Datario.Location = New System.Drawing.Point(10, 435)
+        Me.Datario.Location = New System.Drawing.Point(10, 410)
         Me.Datario.Size = New System.Drawing.Size(330, 60)
         Me.Datario.Name = "Datario"
         Me.Datario.Text = "Giorno"
@@ -270,7 +270,7 @@ Partial Class Resocont
         Me.Cancella.Text = "Cancella movim."
         Me.Cancella.BackColor = System.Drawing.Color.Red
         Me.Datario.Controls.Add(Me.Cancella)
-        Me.Scelta.Location = New System.Drawing.Point(350, 435)
+        Me.Scelta.Location = New System.Drawing.Point(350, 410)
         Me.Scelta.Size = New System.Drawing.Size(300, 60)
         Me.Scelta.Name = "Scelta"
         Me.Scelta.Text = "Movimenti"
@@ -296,7 +296,7 @@ Partial Class Resocont
         Me.RadioButton7.Name = "RadioButton7"
         Me.RadioButton7.Text = "Fatture"
         Me.Scelta.Controls.Add(Me.RadioButton7)
-        Me.Mese.Location = New System.Drawing.Point(660, 435)
+        Me.Mese.Location = New System.Drawing.Point(660, 410)
         Me.Mese.Size = New System.Drawing.Size(320, 60)
         Me.Mese.Name = "Mese"
         Me.Mese.Text = "Mese"
@@ -316,7 +316,7 @@ Partial Class Resocont
         Me.Button16.Name = "Button16"
         Me.Button16.Text = "+"
         Me.Mese.Controls.Add(Me.Button16)
-        Me.TRIMESTR.Location = New System.Drawing.Point(350, 500)
+        Me.TRIMESTR.Location = New System.Drawing.Point(350, 472)
         Me.TRIMESTR.Size = New System.Drawing.Size(300, 55)
         Me.TRIMESTR.Name = "TRIMESTR"
         Me.TRIMESTR.Text = "Trimestre"
@@ -342,7 +342,7 @@ Partial Class Resocont
         Me.RadioButton11.Name = "RadioButton11"
         Me.RadioButton11.Text = "4°"
         Me.TRIMESTR.Controls.Add(Me.RadioButton11)
-        Me.voci.Location = New System.Drawing.Point(660, 500)
+        Me.voci.Location = New System.Drawing.Point(660, 472)
         Me.voci.Size = New System.Drawing.Size(320, 55)
         Me.voci.Name = "voci"
         Me.voci.Text = "Voce"
@@ -366,7 +366,7 @@ Partial Class Resocont
         Me.TextBox8.Size = New System.Drawing.Size(185, 22)
         Me.TextBox8.Name = "TextBox8"
         Me.voci.Controls.Add(Me.TextBox8)
-        Me.evento.Location = New System.Drawing.Point(10, 500)
+        Me.evento.Location = New System.Drawing.Point(10, 472)
         Me.evento.Size = New System.Drawing.Size(330, 55)
         Me.evento.Name = "evento"
         Me.evento.Text = "Gruppo"
@@ -380,17 +380,17 @@ Partial Class Resocont
         Me.TextBox7.Size = New System.Drawing.Size(105, 22)
         Me.TextBox7.Name = "TextBox7"
         Me.evento.Controls.Add(Me.TextBox7)
-        Me.ComboBox1.Location = New System.Drawing.Point(350, 560)
+        Me.ComboBox1.Location = New System.Drawing.Point(350, 480)
         Me.ComboBox1.Size = New System.Drawing.Size(400, 22)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Visible = False
         Me.Controls.Add(Me.ComboBox1)
-        Me.ComboBox3.Location = New System.Drawing.Point(760, 560)
+        Me.ComboBox3.Location = New System.Drawing.Point(760, 480)
         Me.ComboBox3.Size = New System.Drawing.Size(100, 22)
         Me.ComboBox3.Name = "ComboBox3"
         Me.ComboBox3.Visible = False
         Me.Controls.Add(Me.ComboBox3)
-        Me.Liguidita.Location = New System.Drawing.Point(10, 560)
+        Me.Liguidita.Location = New System.Drawing.Point(10, 528)
         Me.Liguidita.Size = New System.Drawing.Size(560, 90)
         Me.Liguidita.Name = "Liguidita"
         Me.Liguidita.Text = "Liquidita'"
@@ -475,29 +475,29 @@ Partial Class Resocont
         Me.TextBox17.Name = "TextBox17"
         Me.TextBox17.Visible = False
         Me.Liguidita.Controls.Add(Me.TextBox17)
-        Me.ComboBox2.Location = New System.Drawing.Point(580, 565)
+        Me.ComboBox2.Location = New System.Drawing.Point(580, 533)
         Me.ComboBox2.Size = New System.Drawing.Size(110, 22)
         Me.ComboBox2.Name = "ComboBox2"
         Me.Controls.Add(Me.ComboBox2)
-        Me.TextBox18.Location = New System.Drawing.Point(580, 565)
+        Me.TextBox18.Location = New System.Drawing.Point(580, 533)
         Me.TextBox18.Size = New System.Drawing.Size(110, 22)
         Me.TextBox18.Name = "TextBox18"
         Me.TextBox18.Visible = False
         Me.Controls.Add(Me.TextBox18)
-        Me.Label14.Location = New System.Drawing.Point(695, 568)
+        Me.Label14.Location = New System.Drawing.Point(695, 536)
         Me.Label14.Size = New System.Drawing.Size(60, 18)
         Me.Label14.Name = "Label14"
         Me.Controls.Add(Me.Label14)
-        Me.TextBox19.Location = New System.Drawing.Point(760, 565)
+        Me.TextBox19.Location = New System.Drawing.Point(760, 533)
         Me.TextBox19.Size = New System.Drawing.Size(100, 22)
         Me.TextBox19.Name = "TextBox19"
         Me.Controls.Add(Me.TextBox19)
-        Me.Button1.Location = New System.Drawing.Point(870, 562)
+        Me.Button1.Location = New System.Drawing.Point(870, 530)
         Me.Button1.Size = New System.Drawing.Size(110, 30)
         Me.Button1.Name = "Button1"
         Me.Button1.Text = "Rendiconto cassa"
         Me.Controls.Add(Me.Button1)
-        Me.SCEGLI.Location = New System.Drawing.Point(580, 600)
+        Me.SCEGLI.Location = New System.Drawing.Point(580, 568)
         Me.SCEGLI.Size = New System.Drawing.Size(300, 45)
         Me.SCEGLI.Name = "SCEGLI"
         Me.SCEGLI.Text = "Stampa su"
@@ -518,67 +518,67 @@ Partial Class Resocont
         Me.RadioButton6.Name = "RadioButton6"
         Me.RadioButton6.Text = "Stampante"
         Me.SCEGLI.Controls.Add(Me.RadioButton6)
-        Me.Command8.Location = New System.Drawing.Point(5, 655)
+        Me.Command8.Location = New System.Drawing.Point(5, 624)
         Me.Command8.Size = New System.Drawing.Size(73, 32)
         Me.Command8.Name = "Command8"
         Me.Command8.Text = "Cassa"
         Me.Controls.Add(Me.Command8)
-        Me.Command3.Location = New System.Drawing.Point(80, 655)
+        Me.Command3.Location = New System.Drawing.Point(80, 624)
         Me.Command3.Size = New System.Drawing.Size(73, 32)
         Me.Command3.Name = "Command3"
         Me.Command3.Text = "Gruppi"
         Me.Controls.Add(Me.Command3)
-        Me.Command11.Location = New System.Drawing.Point(155, 655)
+        Me.Command11.Location = New System.Drawing.Point(155, 624)
         Me.Command11.Size = New System.Drawing.Size(73, 32)
         Me.Command11.Name = "Command11"
         Me.Command11.Text = "Sing. gruppo"
         Me.Controls.Add(Me.Command11)
-        Me.Command4.Location = New System.Drawing.Point(230, 655)
+        Me.Command4.Location = New System.Drawing.Point(230, 624)
         Me.Command4.Size = New System.Drawing.Size(73, 32)
         Me.Command4.Name = "Command4"
         Me.Command4.Text = "Mensile"
         Me.Controls.Add(Me.Command4)
-        Me.Command5.Location = New System.Drawing.Point(305, 655)
+        Me.Command5.Location = New System.Drawing.Point(305, 624)
         Me.Command5.Size = New System.Drawing.Size(73, 32)
         Me.Command5.Name = "Command5"
         Me.Command5.Text = "Trimestri"
         Me.Controls.Add(Me.Command5)
-        Me.Command6.Location = New System.Drawing.Point(380, 655)
+        Me.Command6.Location = New System.Drawing.Point(380, 624)
         Me.Command6.Size = New System.Drawing.Size(73, 32)
         Me.Command6.Name = "Command6"
         Me.Command6.Text = "Note"
         Me.Controls.Add(Me.Command6)
-        Me.Command14.Location = New System.Drawing.Point(455, 655)
+        Me.Command14.Location = New System.Drawing.Point(455, 624)
         Me.Command14.Size = New System.Drawing.Size(73, 32)
         Me.Command14.Name = "Command14"
         Me.Command14.Text = "Voce"
         Me.Controls.Add(Me.Command14)
-        Me.Command10.Location = New System.Drawing.Point(530, 655)
+        Me.Command10.Location = New System.Drawing.Point(530, 624)
         Me.Command10.Size = New System.Drawing.Size(73, 32)
         Me.Command10.Name = "Command10"
         Me.Command10.Text = "Mov. gruppi"
         Me.Controls.Add(Me.Command10)
-        Me.Command9.Location = New System.Drawing.Point(605, 655)
+        Me.Command9.Location = New System.Drawing.Point(605, 624)
         Me.Command9.Size = New System.Drawing.Size(73, 32)
         Me.Command9.Name = "Command9"
         Me.Command9.Text = "Chiudi dett."
         Me.Controls.Add(Me.Command9)
-        Me.STAMPA.Location = New System.Drawing.Point(680, 655)
+        Me.STAMPA.Location = New System.Drawing.Point(680, 624)
         Me.STAMPA.Size = New System.Drawing.Size(73, 32)
         Me.STAMPA.Name = "STAMPA"
         Me.STAMPA.Text = "Stampa"
         Me.Controls.Add(Me.STAMPA)
-        Me.Chiudigestione.Location = New System.Drawing.Point(755, 655)
+        Me.Chiudigestione.Location = New System.Drawing.Point(755, 624)
         Me.Chiudigestione.Size = New System.Drawing.Size(73, 32)
         Me.Chiudigestione.Name = "Chiudigestione"
         Me.Chiudigestione.Text = "Chiudi gest."
         Me.Controls.Add(Me.Chiudigestione)
-        Me.Button7.Location = New System.Drawing.Point(830, 655)
+        Me.Button7.Location = New System.Drawing.Point(830, 624)
         Me.Button7.Size = New System.Drawing.Size(73, 32)
         Me.Button7.Name = "Button7"
         Me.Button7.Text = "?"
         Me.Controls.Add(Me.Button7)
-        Me.USCITA.Location = New System.Drawing.Point(905, 655)
+        Me.USCITA.Location = New System.Drawing.Point(905, 624)
         Me.USCITA.Size = New System.Drawing.Size(73, 32)
         Me.USCITA.Name = "USCITA"
         Me.USCITA.Text = "Esci"

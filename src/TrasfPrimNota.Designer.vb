@@ -323,7 +323,7 @@ Partial Class TrasfPrimNota
         Me.TextBox14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Controls.Add(Me.TextBox14)
         Me.Label16.Location = New System.Drawing.Point(800, 83)
-        Me.Label16.Size = New System.Drawing.Size(110, 20)
+        Me.Label16.Size = New System.Drawing.Size(140, 20)
         Me.Label16.Name = "Label16"
         Me.Label16.Text = "Contanti / Contanti"
         Me.Controls.Add(Me.Label16)
@@ -338,7 +338,7 @@ Partial Class TrasfPrimNota
         Me.TextBox15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Controls.Add(Me.TextBox15)
         Me.Label17.Location = New System.Drawing.Point(800, 113)
-        Me.Label17.Size = New System.Drawing.Size(110, 20)
+        Me.Label17.Size = New System.Drawing.Size(140, 20)
         Me.Label17.Name = "Label17"
         Me.Label17.Text = "Bonifico / Bonifico"
         Me.Controls.Add(Me.Label17)
@@ -353,7 +353,7 @@ Partial Class TrasfPrimNota
         Me.TextBox16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.Controls.Add(Me.TextBox16)
         Me.Label18.Location = New System.Drawing.Point(800, 143)
-        Me.Label18.Size = New System.Drawing.Size(110, 20)
+        Me.Label18.Size = New System.Drawing.Size(140, 20)
         Me.Label18.Name = "Label18"
         Me.Label18.Text = "Vers. contanti / Assegno"
         Me.Controls.Add(Me.Label18)

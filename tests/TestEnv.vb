@@ -25,15 +25,35 @@ Friend Module TestEnv
         Messaggi.Clear()
         Risposte.Clear()
         If Risponditore Is Nothing Then Risponditore = New Timer With {.Interval = 20, .Enabled = True}
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-        Global.ELSAVO.My.MyProject.Forms.Paginiz = Nothing
+        NuovoProcesso()
         percorso = cartella
         fullPath = ""
         Global.ELSAVO.My.MyProject.Forms.Paginiz.Show()
         Return cartella
     End Function
+
+    ''' <summary>
+    ''' What a new process has: no form, and the modules' variables as their initializers set them.
+    ''' </summary>
+    Private Sub NuovoProcesso()
+        Dim forme = Global.ELSAVO.My.MyProject.Forms
+        For Each campo In forme.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim forma = TryCast(campo.GetValue(forme), Form)
+            If forma Is Nothing Then Continue For
+            forma.Dispose()
+            campo.SetValue(forme, Nothing)
+        Next
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        For Each modulo In GetType(Global.ELSAVO.Paginiz).Assembly.GetTypes().Where(Function(t) t.Namespace = "ELSAVO" AndAlso
+                t.IsDefined(GetType(CompilerServices.StandardModuleAttribute), False))
+            For Each campo In modulo.GetFields(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Where(Function(c) Not c.IsLiteral)
+                campo.SetValue(Nothing, Nothing)
+            Next
+            If modulo.TypeInitializer IsNot Nothing Then modulo.TypeInitializer.Invoke(Nothing, Nothing)
+        Next
+    End Sub
 
     ''' <summary>The values of the first column of a query on one of the data folder's databases.</summary>
     Public Function Leggi(db As String, sql As String) As List(Of String)
