@@ -67,7 +67,7 @@ Partial Class InsNote
         'TextBox2
         '
         Me.TextBox2.Location = New System.Drawing.Point(450, 85)
-        Me.TextBox2.MaxLength = 44
+        Me.TextBox2.MaxLength = 50
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(300, 20)
         Me.TextBox2.TabIndex = 2

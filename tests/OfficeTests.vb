@@ -126,8 +126,8 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J15_ElencoFattureDellAnnoEPerFornitore()
-        TestEnv.Avvia()
+    Public Sub J15_ElencoFattureDellAnnoEPerFornitoreEStampa()
+        Dim cartella = TestEnv.Avvia()
         Dim s = NuovaFattura("0040", "100,00")
         NuovaFattura("0041", "50,00")
         Evento(s.Command7, "Click")
@@ -142,6 +142,9 @@ Public Class OfficeTests
         v.ComboBox1.SelectedIndex = 0
         Assert.True(v.ListBox2.Visible)
         Assert.Equal(2, Rigal2)
+        Evento(v.Button1, "Click")
+        Dim pagina = Directory.GetFiles(Path.Combine(cartella, "Stampe", "Stampati")).Single()
+        Assert.Contains("0041." & Right(Now.Year, 2), IO.File.ReadAllText(pagina))
         Evento(v.Button3, "Click")
         Assert.True(s.Visible)
     End Sub
