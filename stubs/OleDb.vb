@@ -52,12 +52,6 @@ Namespace Global.System.Data.OleDb
             Db = Nothing
         End Sub
 
-        Public ReadOnly Property State As ConnectionState
-            Get
-                Return If(Db Is Nothing, ConnectionState.Closed, ConnectionState.Open)
-            End Get
-        End Property
-
         Public Sub Dispose() Implements IDisposable.Dispose
             Close()
         End Sub

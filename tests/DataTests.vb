@@ -7,10 +7,6 @@ Public Class DataTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
     End Sub
 
-    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
-        Return Global.ELSAVO.My.MyProject.Forms
-    End Function
-
     ' Rows a query gives on one of the program's connections (a check of what the job stored).
     Private Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Dictionary(Of String, Object))
         Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
@@ -81,11 +77,11 @@ Public Class DataTests
         docMov = "Contanti" : TipMov = "A1E" : NumAss = "-" : AnnoGest = anno : CodGrup = "001" : DescrizDoc = "-"
         NRicevStra = "1" : OperatoreMov = "admin"
         ScriviPrimaNota()
-        Forme.Resocont.TextBox5.Text = giorno
-        Forme.Resocont.TextBox2.Text = anno
+        Maschere.Resocont.TextBox5.Text = giorno
+        Maschere.Resocont.TextBox2.Text = anno
         LannoA = ""
         MovGiorno()
-        Assert.Contains(Forme.Resocont.ListBox1.Items.Cast(Of String)(), Function(s) s.Contains("Quota sociale"))
+        Assert.Contains(Maschere.Resocont.ListBox1.Items.Cast(Of String)(), Function(s) s.Contains("Quota sociale"))
 
         MovimR = Movim : DaMovR = DaMov : ImMov = "30,00"
         ModificaPrimaNota()
@@ -105,11 +101,11 @@ Public Class DataTests
         RegistraTessere()
         NumTessAff = "654321"
         ModificaTessere()
-        Forme.Contr_Soci.TextBox7.Text = "0001"
-        Forme.Contr_Soci.TextBox34.Text = anno
+        Maschere.Contr_Soci.TextBox7.Text = "0001"
+        Maschere.Contr_Soci.TextBox34.Text = anno
         Tesseram = ""
         controllotessera()
-        Assert.Equal("654321", Forme.Contr_Soci.TextBox35.Text)
+        Assert.Equal("654321", Maschere.Contr_Soci.TextBox35.Text)
         Assert.Equal("OK", Tesseram)
         Assert.Equal("SI", Righe(ConnessioneS, "SELECT * From Tessere")(0)("attballigru"))
     End Sub
@@ -122,13 +118,13 @@ Public Class DataTests
             AnnoCred = anno : CodCred = "NS01-001" : ImpCred = importo : datRimbCred = "-" : datCreaCred = "01/02/" & anno : SocCred = "0007"
             scrivi_CreditoSoci()
         Next
-        Forme.Paginiz.Label57.Text = ""
+        Maschere.Paginiz.Label57.Text = ""
         Leggi_CreditoSoci()
-        Assert.Equal(2, Forme.Paginiz.ListBox4.Items.Count)
+        Assert.Equal(2, Maschere.Paginiz.ListBox4.Items.Count)
         Azione = "" : Socio = "0007" : Credito = "20"
         Cerca_CreditoSoci()
-        Assert.Equal("20", Forme.Gest_Crediti.TextBox8.Text)
-        Assert.Equal("VERDI ANNA", Forme.Gest_Crediti.TextBox1.Text)
+        Assert.Equal("20", Maschere.Gest_Crediti.TextBox8.Text)
+        Assert.Equal("VERDI ANNA", Maschere.Gest_Crediti.TextBox1.Text)
     End Sub
 
     <Fact>
@@ -138,12 +134,12 @@ Public Class DataTests
         NumSoc = "0003" : dtnasc = CDate("05/03/" & anno) : DataStamp = "01/03/" & anno
         ConnessioneS.Close()
         ScriviCompleanni()
-        Forme.Paginiz.TextBox4.Text = AnnoCompl
-        Forme.Paginiz.TextBox17.Text = "bianchi"
-        Forme.Paginiz.CheckBox5.Checked = True
-        Forme.Paginiz.VediLettCompleanni()
-        Assert.Equal(1, Forme.Riordin.ListBox1.Items.Count)
-        Assert.EndsWith("05/03/1950", CStr(Forme.Riordin.ListBox1.Items(0)))
+        Maschere.Paginiz.TextBox4.Text = AnnoCompl
+        Maschere.Paginiz.TextBox17.Text = "bianchi"
+        Maschere.Paginiz.CheckBox5.Checked = True
+        Maschere.Paginiz.VediLettCompleanni()
+        Assert.Equal(1, Maschere.Riordin.ListBox1.Items.Count)
+        Assert.EndsWith("05/03/1950", CStr(Maschere.Riordin.ListBox1.Items(0)))
     End Sub
 
     <Fact>
@@ -188,8 +184,8 @@ Public Class DataTests
         RegistraTessere()
         soci = 0
         controlladate()
-        Assert.Equal("1", Forme.Statistic.TextBox19.Text)
-        Assert.Equal("1", Forme.Statistic.TextBox18.Text)
+        Assert.Equal("1", Maschere.Statistic.TextBox19.Text)
+        Assert.Equal("1", Maschere.Statistic.TextBox18.Text)
     End Sub
 
     <Fact>
@@ -211,11 +207,11 @@ Public Class DataTests
         TestEnv.Avvia()
         DaMovCont = "15/03/" & anno : MovimCont = "Versamento" : ImMovCont = "100" : NumAssCont = "-" : AnnoGestCont = anno
         ScriviContoCorrente()
-        Forme.Resocont.TextBox2.Text = anno
-        Forme.Resocont.TextBox6.Text = "03"
+        Maschere.Resocont.TextBox2.Text = anno
+        Maschere.Resocont.TextBox6.Text = "03"
         LannoA = ""
         MovimentiMese()
-        Assert.Equal("100,00", Forme.Resocont.TextBox11.Text)
+        Assert.Equal("100,00", Maschere.Resocont.TextBox11.Text)
     End Sub
 
 End Class

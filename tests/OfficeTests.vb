@@ -274,10 +274,8 @@ Public Class OfficeTests
         End Using
         Evento(Maschere.Paginiz.Button52, "Click")
         Dim c = Maschere.CaricaLoghi
-        c.DriveList.SelectedItem = c.DriveList.Items.Cast(Of DriveInfo).First(Function(d) Path.GetPathRoot(cartella) = d.Name)
-        c.FoldersList.SelectedItem = c.FoldersList.Items.Cast(Of DirectoryInfo).First(Function(d) d.FullName = Path.GetDirectoryName(cartella))
-        c.ListBox1.SelectedItem = c.ListBox1.Items.Cast(Of DirectoryInfo).First(Function(d) d.FullName = cartella)
-        c.FilesList.SelectedIndex = 0
+        ' The path the drive and folder lists give (browsing /tmp itself lists thousands of folders).
+        c.TextBox1.Text = Path.Combine(cartella, "centro.jpg")
         Evento(c.Gest_LogoB, "Click")
         Dim copia = Path.Combine(cartella, "Logo-stampe", "IconaBase.jpg")
         Assert.True(IO.File.Exists(copia))
