@@ -283,6 +283,7 @@ Public Class OfficeTests
         TestEnv.Risposte.Enqueue(DialogResult.No)
         c.Gest_LogoB.Checked = False
         Evento(c.Gest_LogoB, "Click")
+        Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("il File esiste"))
         Assert.True(IO.File.Exists(copia))
         Assert.False(IO.File.Exists(Path.Combine(cartella, "Logo-stampe", "IconaBase-.jpg")))
     End Sub
