@@ -102,16 +102,16 @@ Partial Class Istruttor
         '
         'TextBox8
         '
-        Me.TextBox8.Location = New System.Drawing.Point(744, 50)
+        Me.TextBox8.Location = New System.Drawing.Point(12, 80)
         Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(120, 20)
+        Me.TextBox8.Size = New System.Drawing.Size(150, 20)
         Me.TextBox8.TabIndex = 7
         '
         'TextBox9
         '
-        Me.TextBox9.Location = New System.Drawing.Point(12, 80)
+        Me.TextBox9.Location = New System.Drawing.Point(170, 80)
         Me.TextBox9.Name = "TextBox9"
-        Me.TextBox9.Size = New System.Drawing.Size(220, 20)
+        Me.TextBox9.Size = New System.Drawing.Size(250, 20)
         Me.TextBox9.TabIndex = 8
         '
         'TextBox3
