@@ -371,6 +371,7 @@ aa:
                     Comun_Soci.TextBox5.Text = UCase(nomecitta) & " - " & UCase(provcitta)
                     Comun_Soci.TextBox4.Text = capcit
                 End If
+                If provenienza = "FORNITORI" Then Fornitori.TextBox4.Text = capcit & " - " & UCase(nomecitta) & " - " & UCase(provcitta)
             End If
         End If
 

@@ -69,6 +69,7 @@ Public Class ListaIscrStra
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        provenienza = "STAM"
         pdflistastra()
     End Sub
 

@@ -77,18 +77,18 @@ Partial Module ModuloStampe
             ElencoDescrizioni(20) = Citta_Ce + " Li.  " + PrimNot.TextBox8.Text
             ElencoDescrizioni(47) = Citta_Ce + " Li.  " + PrimNot.TextBox8.Text
         ElseIf provenienza = "BAR" Then
-            FilePdf = CartellaElab + " Ricevuta per compenzo Bar - " + SITUBAR.TextBox16.Text + " - " + SITUBAR.Label12.Text
+            FilePdf = CartellaElab + " Ricevuta per compenzo Bar - " + SITUBAR.TextBox16.Text + " - " + SITUBAR.Label11.Text
             ElencoDescrizioni(9) = "     Io Sottoscritto/a  " + Trim(SITUBAR.TextBox16.Text) + "  -  tessera n° : " + SITUBAR.TextBox15.Text
             ElencoDescrizioni(12) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + SITUBAR.TextBox13.Text
             ElencoDescrizioni(13) = " - Come Rimborso Socio servizio bar  - nel periodo :"
-            ElencoDescrizioni(15) = "         " + SITUBAR.Label12.Text + "   "
+            ElencoDescrizioni(15) = "         " + SITUBAR.Label11.Text + "   "
             ElencoDescrizioni(37) = "    Io Sottoscritto/a  " + Trim(SITUBAR.TextBox16.Text) + "  -  tessera n° : " + SITUBAR.TextBox15.Text
             ElencoDescrizioni(40) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + SITUBAR.TextBox13.Text
             ElencoDescrizioni(41) = " - Come Rimborso Socio servizio bar  - nel periodo :"
-            ElencoDescrizioni(43) = "         " + SITUBAR.Label12.Text + "   "
+            ElencoDescrizioni(43) = "         " + SITUBAR.Label11.Text + "   "
 
-            ElencoDescrizioni(20) = Citta_Ce + " Li.  " + SITUBAR.Label16.Text
-            ElencoDescrizioni(47) = Citta_Ce + " Li.  " + SITUBAR.Label16.Text
+            ElencoDescrizioni(20) = Citta_Ce + " Li.  " + SITUBAR.Label20.Text
+            ElencoDescrizioni(47) = Citta_Ce + " Li.  " + SITUBAR.Label20.Text
         ElseIf provenienza = "ATTIVITA" Then
             FilePdf = CartellaElab + Frequenze.TextBox16.Text + " - " + Frequenze.TextBox1.Text
             ElencoDescrizioni(9) = "     Io Sottoscritto/a  " + Trim(Frequenze.TextBox1.Text) + "  -  tessera n° : " + Frequenze.TextBox7.Text + "/" + Frequenze.TextBox14.Text

@@ -1,14 +1,11 @@
 ''' <summary>Cash book (PrimNot), reports (Resocont and its side forms) and the bar (SITUBAR), jobs J1-J11.</summary>
 Public Class AccountingTests
-    Private ReadOnly Fm As Global.ELSAVO.My.MyProject.MyForms = Global.ELSAVO.My.MyProject.Forms
-
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         TestEnv.Avvia()
         AttivoFlag2 = "SI" : AttivoFlag3 = "SI" : AttivoFlag4 = "SI"
     End Sub
 
-    ''' <summary>Runs an event handler of a form as its control would, e.g. Clic(Fm.PrimNot, "Salvacli_Click").</summary>
+    ''' <summary>Runs an event handler of a form as its control would, e.g. Clic(Maschere.PrimNot, "Salvacli_Click").</summary>
     Private Shared Sub Clic(f As Form, gestore As String, Optional controllo As Object = Nothing)
         f.GetType().GetMethod(gestore, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(f, {If(controllo, f), EventArgs.Empty})
     End Sub
@@ -19,8 +16,8 @@ Public Class AccountingTests
 
     ''' <summary>Opens the cash book from Paginiz and saves one movement: note, group, amount, payment button.</summary>
     Private Sub Registra(nota As String, gruppo As String, importo As String, pagamento As RadioButton, Optional data As String = Nothing, Optional costoBonifico As String = "")
-        Dim p = Fm.PrimNot
-        If Not p.Visible Then Clic(Fm.Paginiz, "PrimaNota_Click")
+        Dim p = Maschere.PrimNot
+        If Not p.Visible Then Clic(Maschere.Paginiz, "PrimaNota_Click")
         p.ComboBox1.SelectedIndex = p.ComboBox1.FindString(nota)
         p.ComboBox2.SelectedIndex = p.ComboBox2.FindString(gruppo)
         If data IsNot Nothing Then p.TextBox8.Text = data
@@ -33,20 +30,20 @@ Public Class AccountingTests
 
     <Fact>
     Public Sub J1_EntrataInContantiEUscitaConBonificoEDIlSuoCosto()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Registra("Francobolli", "Gestione Centro", "20", Fm.PrimNot.RadioButton5, costoBonifico:="1,50")
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5, costoBonifico:="1,50")
         Assert.Equal({"I001 100,00 E Contanti", "VB01 20,00 U Bonifico", "0043 1,50 U Bonifico"},
                      Db("SELECT Movimento||' '||ImportoMov||' '||TipoMov||' '||DocumentoMov From PrimaNota ORDER BY NumeroMov"))
         Assert.Equal({"VB01 -20,00", "0043 -1,50"}, Db("SELECT MovimentoConto||' '||ImpoertMovContoC From ContoCorrente"))
-        Assert.Equal("PRIMANOTA", Fm.PrimNot.Label6.Text)
+        Assert.Equal("PRIMANOTA", Maschere.PrimNot.Label6.Text)
     End Sub
 
     <Fact>
     Public Sub J1_SenzaGruppoNonRegistra()
-        Clic(Fm.Paginiz, "PrimaNota_Click")
-        Fm.PrimNot.ComboBox1.SelectedIndex = Fm.PrimNot.ComboBox1.FindString("Incasso BAR")
-        Fm.PrimNot.TextBox13.Text = "100"
-        Clic(Fm.PrimNot, "Salvacli_Click")
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Maschere.PrimNot.ComboBox1.SelectedIndex = Maschere.PrimNot.ComboBox1.FindString("Incasso BAR")
+        Maschere.PrimNot.TextBox13.Text = "100"
+        Clic(Maschere.PrimNot, "Salvacli_Click")
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("CODICE CONTO IMPUTAZIONE ASSENTE"))
         Assert.Empty(Db("SELECT * From PrimaNota"))
     End Sub
@@ -54,14 +51,14 @@ Public Class AccountingTests
     <Fact>
     Public Sub J1_SenzaAutorizzazioneLaPrimaNotaNonSiApre()
         AttivoFlag2 = "NO"
-        Clic(Fm.Paginiz, "PrimaNota_Click")
-        Assert.False(Fm.PrimNot.Visible)
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Assert.False(Maschere.PrimNot.Visible)
     End Sub
 
     <Fact>
     Public Sub J2_TrovaEModificaUnMovimento()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Dim p = Fm.PrimNot
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Dim p = Maschere.PrimNot
         Clic(p, "Button1_Click")
         Assert.Equal(1, p.ListBox2.Items.Count)
         p.ListBox2.SelectedIndex = 0
@@ -73,25 +70,25 @@ Public Class AccountingTests
 
     <Fact>
     Public Sub J3_ControlloCassa()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Clic(Fm.PrimNot, "Button5_Click")
-        Assert.Equal("100,00", Fm.PrimNot.TextBox7.Text)
-        Assert.True(Fm.PrimNot.GroupBox4.Visible)
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Clic(Maschere.PrimNot, "Button5_Click")
+        Assert.Equal("100,00", Maschere.PrimNot.TextBox7.Text)
+        Assert.True(Maschere.PrimNot.GroupBox4.Visible)
     End Sub
 
     <Fact>
     Public Sub J4_LicenzaNonAttivaTogliePrimaNotaEResocontiDallaStampa()
         StatoLice = "NOATTIVA"
-        Clic(Fm.Paginiz, "PrimaNota_Click")
-        Clic(Fm.Paginiz, "Consuntivi_Click")
-        Assert.False(Fm.PrimNot.STAMPA.Enabled)
-        Assert.False(Fm.Resocont.STAMPA.Enabled)
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Assert.False(Maschere.PrimNot.STAMPA.Enabled)
+        Assert.False(Maschere.Resocont.STAMPA.Enabled)
     End Sub
 
     <Fact>
     Public Sub J5_NuovaDescrizioneConCodiceNuovo()
-        Clic(Fm.Paginiz, "PrimaNota_Click")
-        Dim p = Fm.PrimNot
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Dim p = Maschere.PrimNot
         p.TextBox10.Text = "Pulizie straordinarie"
         Clic(p, "TextBox10_Validated")
         Assert.True(p.INSNOT.Visible)
@@ -107,34 +104,34 @@ Public Class AccountingTests
 
     <Fact>
     Public Sub J6_FornitoreNuovoInseritoDalloScontrino()
-        Clic(Fm.Paginiz, "PrimaNota_Click")
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
-        Fm.PrimNot.TextBox34.Text = "FERRAMENTA ZETA"
+        Maschere.PrimNot.TextBox34.Text = "FERRAMENTA ZETA"
         Assert.Contains("FERRAMENTA ZETA", Db("SELECT NomeFornitore From fornitori"))
     End Sub
 
     <Fact>
     Public Sub J7_GruppoNuovoEContoCorrente()
-        Registra("Francobolli", "Gestione Centro", "20", Fm.PrimNot.RadioButton5)
-        Dim p = Fm.PrimNot
+        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5)
+        Dim p = Maschere.PrimNot
         Clic(p, "Button8_Click")
         Assert.False(p.Enabled)
-        Fm.InsGruppiSpesa.TextBox2.Text = "Gite"
-        Clic(Fm.InsGruppiSpesa, "Command1_Click")
-        Clic(Fm.InsGruppiSpesa, "USCITA_Click")
+        Maschere.InsGruppiSpesa.TextBox2.Text = "Gite"
+        Clic(Maschere.InsGruppiSpesa, "Command1_Click")
+        Clic(Maschere.InsGruppiSpesa, "USCITA_Click")
         Assert.True(p.Enabled)
         Assert.Contains("Gite", p.ComboBox2.Items.Cast(Of String))
         Clic(p, "Button9_Click")
-        Assert.Equal("1", Fm.ResocontBanc.Label7.Text)
-        Assert.Contains("-20,00", Fm.ResocontBanc.ListBox1.Items(0).ToString())
+        Assert.Equal("1", Maschere.ResocontBanc.Label7.Text)
+        Assert.Contains("-20,00", Maschere.ResocontBanc.ListBox1.Items(0).ToString())
     End Sub
 
     <Fact>
     Public Sub J8_ResocontoAnnualeTotalizzaEntrateEUscite()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Registra("Francobolli", "Gestione Centro", "20", Fm.PrimNot.RadioButton3)
-        Clic(Fm.Paginiz, "Consuntivi_Click")
-        Dim r = Fm.Resocont
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton3)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Dim r = Maschere.Resocont
         Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("TOTALE   GENERALE") And l.Contains("100,00") And l.Contains("20,00"))
         Assert.Equal("80,00", r.TextBox14.Text)
         r.ListBox1.SelectedIndex = r.ListBox1.Items.Cast(Of String).ToList().FindIndex(Function(l) l.Contains("Incasso BAR"))
@@ -144,10 +141,10 @@ Public Class AccountingTests
 
     <Fact>
     Public Sub J9_ResocontoGiornalieroCancellaUnMovimento()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Registra("Francobolli", "Gestione Centro", "20", Fm.PrimNot.RadioButton3)
-        Clic(Fm.Paginiz, "ResocontoGior_Click")
-        Dim r = Fm.Resocont
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton3)
+        Clic(Maschere.Paginiz, "ResocontoGior_Click")
+        Dim r = Maschere.Resocont
         Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Francobolli per lettere"))
         Clic(r, "Cancella_Click")
         r.ListBox1.SelectedIndex = r.ListBox1.Items.Cast(Of String).ToList().FindIndex(Function(l) l.Contains("Francobolli"))
@@ -159,26 +156,26 @@ Public Class AccountingTests
 
     <Fact>
     Public Sub J10_TrasferimentoInArchivioERendicontoPerCassa()
-        Registra("Incasso BAR", "Gestione Centro", "100", Fm.PrimNot.RadioButton3)
-        Clic(Fm.Paginiz, "Consuntivi_Click")
-        Clic(Fm.Resocont, "Chiudigestione_Click")
-        Clic(Fm.TrasfPrimNota, "Command1_Click")
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Clic(Maschere.Resocont, "Chiudigestione_Click")
+        Clic(Maschere.TrasfPrimNota, "Command1_Click")
         Assert.Equal({"I001"}, TestEnv.Leggi("ArchivioConteggi" & Now.Year & ".mdb", "SELECT Movimento From PrimaNota"))
-        Clic(Fm.TrasfPrimNota, "USCITA_Click")
-        Clic(Fm.Resocont, "Button1_Click")
-        Assert.Equal(CStr(Now.Year), Fm.RendicontoCassa.Label249.Text)
-        Assert.Contains(Fm.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
+        Clic(Maschere.TrasfPrimNota, "USCITA_Click")
+        Clic(Maschere.Resocont, "Button1_Click")
+        Assert.Equal(CStr(Now.Year), Maschere.RendicontoCassa.Label249.Text)
+        Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
     End Sub
 
     <Fact>
     Public Sub J11_CompensoBarPrimaQuindicina()
-        Clic(Fm.Paginiz, "PrimaNota_Click")
-        Clic(Fm.PrimNot, "Button8_Click")
-        Fm.InsGruppiSpesa.TextBox1.Text = "019" : Fm.InsGruppiSpesa.TextBox2.Text = "Bar"
-        Clic(Fm.InsGruppiSpesa, "Command1_Click") : Clic(Fm.InsGruppiSpesa, "USCITA_Click")
-        Registra("Incasso BAR", "Bar", "200", Fm.PrimNot.RadioButton3, "05/" & Format(Now.Month, "00") & "/" & Now.Year)
-        Clic(Fm.Paginiz, "MovimentiBar_Click")
-        Dim s = Fm.SITUBAR
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Clic(Maschere.PrimNot, "Button8_Click")
+        Maschere.InsGruppiSpesa.TextBox1.Text = "019" : Maschere.InsGruppiSpesa.TextBox2.Text = "Bar"
+        Clic(Maschere.InsGruppiSpesa, "Command1_Click") : Clic(Maschere.InsGruppiSpesa, "USCITA_Click")
+        Registra("Incasso BAR", "Bar", "200", Maschere.PrimNot.RadioButton3, "05/" & Format(Now.Month, "00") & "/" & Now.Year)
+        Clic(Maschere.Paginiz, "MovimentiBar_Click")
+        Dim s = Maschere.SITUBAR
         Assert.Equal("200,00", s.TextBox7.Text)
         s.RadioButton1.Checked = True : Clic(s, "RadioButton1_Click")
         s.TextBox12.Text = "30" : Clic(s, "Button6_Click")
@@ -188,5 +185,19 @@ Public Class AccountingTests
         Assert.Equal({"Prima Quindicina - " & s.TextBox4.Text & " - " & Now.Year & " 60,00"}, Db("SELECT PeriodoRimborso||' '||InportoRimborso From Rimborsi"))
         s.Inizio()
         Assert.False(s.RadioButton1.Enabled)
+    End Sub
+
+    ' The bar fee receipt takes its period from Label11 and its end date from Label20.
+    <Fact>
+    Public Sub J11_RicevutaCompensoBarConPeriodoEData()
+        Clic(Maschere.Paginiz, "MovimentiBar_Click")
+        Dim s = Maschere.SITUBAR
+        s.TextBox7.Text = "200,00"
+        s.RadioButton1.Checked = True : Clic(s, "RadioButton1_Click")
+        s.TextBox16.Text = "ROSSI MARIO" : s.TextBox15.Text = "0001" : s.TextBox13.Text = "60,00"
+        Clic(s, "Stampa_Click")
+        Dim pdf = IO.File.ReadAllText(IO.Directory.GetFiles(CartellaElab.Replace("\", "/"), " Ricevuta per compenzo Bar - ROSSI MARIO - Prima Quindicina*").Single())
+        Assert.Contains("15/" & Format(Now.Month, "00") & "/" & Now.Year, pdf)
+        Assert.DoesNotContain("USCITE", pdf)
     End Sub
 End Class

@@ -5,29 +5,6 @@
 ''' </summary>
 Public Class ActivitiesTests
 
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
-        Return Global.ELSAVO.My.MyProject.Forms
-    End Function
-
-    ' Raises an event of a control as the user would, so the Handles clauses run.
-    Private Shared Sub Evento(c As Control, nome As String)
-        GetType(Control).GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    Private Shared Sub Scrivi(db As String, sql As String)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(CartelArchiv.Replace("\", "/"), db))
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     Private Shared ReadOnly Property Stagione As String
         Get
             Return If(Now.Month > 8, Now.Year & "-" & Now.Year + 1, Now.Year - 1 & "-" & Now.Year)
@@ -39,20 +16,17 @@ Public Class ActivitiesTests
     Private Shared Sub Avvia()
         TestEnv.Avvia()
         AttivoFlag6 = "SI"
-        Scrivi("DatiSoci.mdb", "INSERT INTO Soci (CodiceSocio,NomeSocio,ViaSocio,CapSocio,CittaSocio,TelefonoSocio,ProvinciaSocio,CodFisSocio,EmailSocio,AnnoTessera,DataNascita,Piscina,Palestra,Ballo,DataRinnovo,CittaNascita,ProvinciaNascita,SituazioneAnag,NomeCompagno) " &
-               "VALUES ('0001','ROSSI MARIO','VIA ROMA 1','17100','SAVONA','019123','SV','RSSMRA50A01I480X','-','" & Now.Year & "','01/01/1950','-','-','-','-','SAVONA','SV','-','-')")
-        Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) " &
-               "VALUES ('0001','01/01/" & Now.Year & "','" & Now.Year & "','101','SI / SI','NO','NO','NO','NO','-','-')")
+        InserisciSocio(1, "ROSSI MARIO", piscina:="SI / SI")
     End Sub
 
     ' "GESTIONE ATTIVITA'", then the pool of this season set up as a new user does: "Modifica Attività",
     ' PISCINA (carried into the season), instructor, 30,00 a month with 5,00 from the centre, Salva.
     Private Shared Function Piscina() As Frequenze
-        Evento(Forme.Paginiz.GestAttivita, "Click")
-        Dim f = Forme.Frequenze
+        Evento(Maschere.Paginiz.GestAttivita, "Click")
+        Dim f = Maschere.Frequenze
         Evento(f.Button5, "Click")
         Evento(f.RadioButton1, "Click")
-        Dim i = Forme.Istruttor
+        Dim i = Maschere.Istruttor
         i.TextBox4.Text = "BIANCHI LUCA"
         For Each t In {i.TextBox3, i.TextBox12, i.TextBox14, i.TextBox16, i.TextBox18, i.TextBox20, i.TextBox22, i.TextBox24}
             t.Text = "30,00"
@@ -76,17 +50,17 @@ Public Class ActivitiesTests
     Public Sub FrequenzeSoloConPermesso()
         TestEnv.Avvia()
         AttivoFlag6 = ""
-        Evento(Forme.Paginiz.GestAttivita, "Click")
-        Evento(Forme.Paginiz.EventiSTRA, "Click")
-        Assert.False(Forme.Frequenze.Visible)
-        Assert.False(Forme.Contr_Soci.Visible)
+        Evento(Maschere.Paginiz.GestAttivita, "Click")
+        Evento(Maschere.Paginiz.EventiSTRA, "Click")
+        Assert.False(Maschere.Frequenze.Visible)
+        Assert.False(Maschere.Contr_Soci.Visible)
     End Sub
 
     <Fact>
     Public Sub AttivitaPortataNellaStagioneSenzaImporti()
         Avvia()
-        Evento(Forme.Paginiz.GestAttivita, "Click")
-        Dim f = Forme.Frequenze
+        Evento(Maschere.Paginiz.GestAttivita, "Click")
+        Dim f = Maschere.Frequenze
         Assert.Equal(Stagione, f.TextBox8.Text)
         f.ComboBox1.SelectedItem = "ROSSI MARIO"
         f.ComboBox2.Text = "OTTOBRE"
@@ -150,14 +124,14 @@ Public Class ActivitiesTests
     <Fact>
     Public Sub ContributoArretratoInserito()
         Avvia()
-        Evento(Forme.Paginiz.GestAttivita, "Click")
-        Dim f = Forme.Frequenze
+        Evento(Maschere.Paginiz.GestAttivita, "Click")
+        Dim f = Maschere.Frequenze
         Evento(f.Button6, "Click")
         Assert.Contains("Codice Socio Non Inserito ", TestEnv.Messaggi)
         f.ComboBox1.SelectedItem = "ROSSI MARIO"
         Evento(f.Button6, "Click")
         Evento(f.RadioButton2, "Click")
-        Dim c = Forme.Inse_Contr
+        Dim c = Maschere.Inse_Contr
         Assert.False(f.Enabled)
         c.TextBox4.Text = "100"
         Evento(c.TextBox4, "Validated")
@@ -172,7 +146,7 @@ Public Class ActivitiesTests
         Dim f = Piscina()
         QuotaOttobre(f)
         Evento(f.Button3, "Click")
-        Dim l = Forme.ListaFreg
+        Dim l = Maschere.ListaFreg
         Assert.Equal({"1", "PISCINA", "BIANCHI LUCA"}, {l.Label2.Text, l.Label51.Text, l.TextBox5.Text})
         Assert.Equal("ROSSI MARIO|5,00|-|25,00||||||||", l.ListBox1.Items(0))
         ' Paid by the members, charged to the centre, due to the instructor.
@@ -182,40 +156,14 @@ Public Class ActivitiesTests
     <Fact>
     Public Sub AttivitaDellaTesseraSalvate()
         Avvia()
-        Evento(Forme.Paginiz.GestAttivita, "Click")
-        Dim f = Forme.Frequenze
+        Evento(Maschere.Paginiz.GestAttivita, "Click")
+        Dim f = Maschere.Frequenze
         f.ComboBox1.SelectedItem = "ROSSI MARIO"
         Evento(f.Button2, "Click")
         Assert.True(f.CheckBox5.Checked)
         f.CheckBox2.Checked = True
         Evento(f.SalvaAtt, "Click")
         Assert.Equal({"SI / SI|SI|NO"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT AttPiscina || '|' || AttPalestra || '|' || AttBallo FROM Tessere"))
-    End Sub
-
-    ' "CONTRIBUTI DEI SOCI": a new event GITA costing 50,00 saved, confirmed (its file is created),
-    ' chosen again and confirmed for the bookings.
-    Private Shared Function Gita() As Contr_Soci
-        Evento(Forme.Paginiz.EventiSTRA, "Click")
-        Dim c = Forme.Contr_Soci
-        Evento(c.NUOVOEVE, "Click")
-        c.TextBox16.Text = "GITA"
-        c.ComboBox3.SelectedItem = c.ComboBox3.Items.Cast(Of String).First(Function(n) n.StartsWith("0004"))
-        c.ComboBox4.SelectedIndex = 0
-        c.TextBox20.Text = "50,00"
-        Evento(c.Salvaeve, "Click")
-        Evento(c.CONFERMA, "Click")
-        c.ComboBox2.SelectedItem = "GITA"
-        Evento(c.CONFERMA, "Click")
-        Return c
-    End Function
-
-    ' A booking paid in cash for the member or non-member typed in the name box.
-    Private Shared Sub Prenota(c As Contr_Soci, nome As String)
-        c.TextBox1.Text = nome
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
-        Evento(c.RadioButton3, "Click")
-        Evento(c.SALVACLI, "Click")
     End Sub
 
     <Fact>
@@ -247,16 +195,7 @@ Public Class ActivitiesTests
         Avvia()
         Dim c = Gita()
         Prenota(c, "ROSSI")
-        Evento(c.Button1, "Click")
-        c.TextBox1.Text = "ROSSI MARIO"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
-        Evento(c.Button3, "Click")
-        Dim p = Forme.Penale
-        p.TextBox2.Text = "10"
-        Evento(p.TextBox2, "Validated")
-        Evento(p.Button1, "Click")
-        Evento(c.SALVACLI, "Click")
+        RevocaConPenale(c)
         ' 10 % of 50,00 is kept and 45,00 goes back; the revoke is recorded as the member's credit.
         Assert.Equal({"RP01|5,00|" & Now.Date.ToString("dd/MM/yyyy")}, TestEnv.Leggi("GITA.mdb", "SELECT CodiveMovimentoEV || '|' || ImportoVersatoEV || '|' || StatoPrenotazione FROM MovimentiEV"))
         Assert.Equal({"RP01|45,00|A5U"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
@@ -295,7 +234,7 @@ Public Class ActivitiesTests
         Evento(c.Stampa, "Click")
         Assert.Equal({Now.Date.ToString("dd/MM/yyyy") & "*Contributo x corso di nuoto*0001*0001/S"}, c.ListBox3.Items.Cast(Of String))
         Evento(c.VediElenco, "Click")
-        Dim l = Forme.ListaIscrStra
+        Dim l = Maschere.ListaIscrStra
         Assert.Equal("1", l.Label3.Text)
         Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
     End Sub

@@ -3,29 +3,6 @@
 ''' program's own procedures on the databases a new start creates.
 ''' </summary>
 Public Class DataTests
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    ' Rows a query gives on one of the program's connections (a check of what the job stored).
-    Private Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Dictionary(Of String, Object))
-        Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
-        For Each v In valori
-            cmd.Parameters.AddWithValue("?", v)
-        Next
-        conn.Close()
-        conn.Open()
-        cmd.Connection = conn
-        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Dictionary(Of String, Object))
-        While r.Read()
-            l.Add(New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase))
-            For i = 0 To r.FieldCount - 1
-                l.Last()(r.GetName(i)) = r(i)
-            Next
-        End While
-        Return l
-    End Function
-
     Private Sub NuovoSocio(codice As String, nominativo As String, nascita As String)
         numcli = codice : nomecli = nominativo : viacli = "Via Roma 1" : capcli = "00100" : cittacli = "ROMA"
         telecli = "-" : provcli = "RM" : CodFisCli = "-" : Emailcli = "-" : Annotess = anno : datnasccli = nascita
@@ -161,7 +138,7 @@ Public Class DataTests
     <Fact>
     Public Sub PrenotazioneEventoNelSuoArchivio()
         TestEnv.Avvia()
-        evento = "GITA"
+        ModuloVariabili.evento = "GITA"
         CreaDbEvento()
         numprenot = "1" : DatVersEve = "01/04/" & anno : CodClieEve = "0001" : CodMoviEve = "EV01" : ImpContEve = "50"
         MezzTraspEve = "BUS" : NumRegPriNot = "-" : NomeNonSoc = "-" : TeleNonSoc = "-" : StatoPrenot = "PRENOTATO"

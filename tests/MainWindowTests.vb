@@ -4,25 +4,15 @@
 ''' </summary>
 Public Class MainWindowTests
     Private ReadOnly p As Paginiz
-    Private ReadOnly F As Global.ELSAVO.My.MyProject.MyForms = Global.ELSAVO.My.MyProject.Forms
 
     Public Sub New()
         TestEnv.Avvia()
-        p = F.Paginiz
-    End Sub
-
-    ' Raises a control's event as a user action does (OnClick, OnValidated ...), so its Handles clauses run.
-    Private Shared Sub Evento(c As Control, Optional nome As String = "OnClick")
-        Try
-            c.GetType().GetMethod(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-        Catch ex As Reflection.TargetInvocationException
-            Throw ex.InnerException
-        End Try
+        p = Maschere.Paginiz
     End Sub
 
     ' First start as a new user: the centre in Personaliz, then the MASTER from the first-access panel.
     Private Sub CentroEMaster()
-        Dim pz = F.Personaliz
+        Dim pz = Maschere.Personaliz
         pz.TextBox1.Text = "CENTRO PROVA" : pz.TextBox2.Text = "VIA ROMA 1"
         Evento(pz.Button1)
         Evento(pz.Button2)
@@ -39,8 +29,8 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub PrimoAvvioRegistraIlCentroEChiedeLaLicenzaEIlMaster()
-        Assert.True(F.Personaliz.Visible)
-        Dim pz = F.Personaliz
+        Assert.True(Maschere.Personaliz.Visible)
+        Dim pz = Maschere.Personaliz
         pz.TextBox1.Text = "CENTRO PROVA"
         Evento(pz.Button1)
         Evento(pz.Button2)
@@ -76,30 +66,30 @@ Public Class MainWindowTests
     <Fact>
     Public Sub OperatoreSenzaFlag6RifiutatoNeiSoci()
         CentroEMaster()
-        F.NuovoOper.inizia()
-        F.NuovoOper.TextBox1.Text = "LUIGI"
-        F.NuovoOper.CheckBox6.Checked = False
-        Evento(F.NuovoOper.Button1)
+        Maschere.NuovoOper.inizia()
+        Maschere.NuovoOper.TextBox1.Text = "LUIGI"
+        Maschere.NuovoOper.CheckBox6.Checked = False
+        Evento(Maschere.NuovoOper.Button1)
         Login("LUIGI", "123456")
         Assert.Equal("LUIGI", p.Label90.Text)
         TestEnv.Messaggi.Clear()
         Evento(p.Button1)
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("NON autorizzato"))
-        Assert.False(F.InsNomi.Visible)
+        Assert.False(Maschere.InsNomi.Visible)
     End Sub
 
     <Fact>
     Public Sub AmministraOperatoreSalvaIFlag()
         CentroEMaster()
-        F.NuovoOper.inizia()
-        F.NuovoOper.TextBox1.Text = "LUIGI"
-        Evento(F.NuovoOper.Button1)
+        Maschere.NuovoOper.inizia()
+        Maschere.NuovoOper.TextBox1.Text = "LUIGI"
+        Evento(Maschere.NuovoOper.Button1)
         Evento(p.Button66)
-        F.AmminOper.ComboBox1.SelectedItem = "LUIGI"
-        Assert.True(F.AmminOper.CheckBox6.Checked)
-        F.AmminOper.CheckBox6.Checked = False
-        F.AmminOper.CheckBox14.Checked = True
-        Evento(F.AmminOper.Button1)
+        Maschere.AmminOper.ComboBox1.SelectedItem = "LUIGI"
+        Assert.True(Maschere.AmminOper.CheckBox6.Checked)
+        Maschere.AmminOper.CheckBox6.Checked = False
+        Maschere.AmminOper.CheckBox14.Checked = True
+        Evento(Maschere.AmminOper.Button1)
         Assert.Equal({"NO|SI"}, TestEnv.Leggi("Gestione_Utenti.mdb", "SELECT Flag6 || '|' || Flag14 FROM Utenti WHERE Username='LUIGI'"))
     End Sub
 
@@ -107,8 +97,8 @@ Public Class MainWindowTests
     Public Sub CambioPasswordDellOperatore()
         CentroEMaster()
         Evento(p.Button67)
-        F.Camb_Pass.TextBox1.Text = "Segreta1" : F.Camb_Pass.TextBox2.Text = "Nuova22" : F.Camb_Pass.TextBox3.Text = "Nuova22"
-        Evento(F.Camb_Pass.Button1)
+        Maschere.Camb_Pass.TextBox1.Text = "Segreta1" : Maschere.Camb_Pass.TextBox2.Text = "Nuova22" : Maschere.Camb_Pass.TextBox3.Text = "Nuova22"
+        Evento(Maschere.Camb_Pass.Button1)
         Assert.Equal({"Nuova22"}, TestEnv.Leggi("Gestione_Utenti.mdb", "SELECT Passw FROM Utenti WHERE Username='MARIO'"))
         Assert.True(p.Visible)
     End Sub
@@ -124,7 +114,7 @@ Public Class MainWindowTests
         Evento(p.Ricerca)
         p.RadioButton2.Checked = True
         p.TextBox9.Text = "Roma"
-        Evento(p.TextBox9, "OnValidated")
+        Evento(p.TextBox9, "Validated")
         Assert.Equal(1, p.ListBox3.Items.Count)
         Assert.Matches("^0001 - ROSSI ANNA +- \d+$", CStr(p.ListBox3.Items(0)))
         Assert.Equal("1", p.TextBox10.Text)
@@ -136,9 +126,9 @@ Public Class MainWindowTests
         numcli = "0001" : nomecli = "ROSSI ANNA" : StatoAnag = "-"
         RegistraSoci()
         Evento(p.Button4)
-        F.Gest_Crediti.TextBox2.Text = "0001" : F.Gest_Crediti.TextBox3.Text = anno : F.Gest_Crediti.TextBox4.Text = "RP01-001"
-        F.Gest_Crediti.TextBox7.Text = "01/02/" & anno : F.Gest_Crediti.TextBox8.Text = "15,00"
-        Evento(F.Gest_Crediti.Button1)
+        Maschere.Gest_Crediti.TextBox2.Text = "0001" : Maschere.Gest_Crediti.TextBox3.Text = anno : Maschere.Gest_Crediti.TextBox4.Text = "RP01-001"
+        Maschere.Gest_Crediti.TextBox7.Text = "01/02/" & anno : Maschere.Gest_Crediti.TextBox8.Text = "15,00"
+        Evento(Maschere.Gest_Crediti.Button1)
         Assert.Equal({"0001|15,00|-"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || InportoCredito || '|' || DataRimbCredito FROM CreditoSoci"))
         Assert.Contains(p.ListBox4.Items.Cast(Of String), Function(r) r.Contains("ROSSI ANNA"))
     End Sub
@@ -146,7 +136,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub LicenzaNonAttivaAvvisaCheLeStampeSonoDisabilitate()
         CentroEMaster()
-        TestEnv.Leggi("DatiCentro.mdb", "UPDATE DatiCentro SET StatoLicenza='NOATTIVA'")
+        TestEnv.Scrivi("DatiCentro.mdb", "UPDATE DatiCentro SET StatoLicenza='NOATTIVA'")
         TestEnv.Messaggi.Clear()
         p.ContinuaAvvio()
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("LICENZA NON ATTIVA"))
@@ -179,7 +169,7 @@ Public Class MainWindowTests
     Public Sub CreaLogoStampaScriveIlFileDelleStampe()
         CentroEMaster()
         Evento(p.Button56)
-        Evento(F.CreaLogoStampa.Button1)
+        Evento(Maschere.CreaLogoStampa.Button1)
         Assert.True(IO.File.Exists(Path.Combine(percorso, "Logo-stampe", "LogoStampa.jpg")))
     End Sub
 

@@ -4,19 +4,6 @@
 ''' </summary>
 Public Class MembersTests
 
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
-        Return Global.ELSAVO.My.MyProject.Forms
-    End Function
-
-    ' Raises an event of a control as the user would, so the Handles clauses run.
-    Private Shared Sub Evento(c As Control, nome As String)
-        c.GetType().GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' A new folder and an operator allowed to manage members, cards and affiliation blocks.
     Private Shared Sub Avvia()
         TestEnv.Avvia()
@@ -25,38 +12,14 @@ Public Class MembersTests
 
     ' Enters a member in the register: "INSERIMENTO / MODIFICA SOCI", Nuovo, name, Salva.
     Private Shared Function NuovoSocio(nome As String) As InsNomi
-        If Not Forme.InsNomi.Visible Then Evento(Forme.Paginiz.Button1, "Click")
-        Dim i = Forme.InsNomi
+        If Not Maschere.InsNomi.Visible Then Evento(Maschere.Paginiz.Button1, "Click")
+        Dim i = Maschere.InsNomi
         Evento(i.NuovoIns, "Click")
         i.TextBox1.Text = nome
         Evento(i.TextBox1, "Validated")
         i.TextBox4.Text = "ROMA"
         Evento(i.SalvaCli, "Click")
         Return i
-    End Function
-
-    ' Takes the affiliation block 101-150 of this year: cards 10,00, total fee 30,00.
-    Private Shared Function Blocco() As GestTessAff
-        Evento(Forme.Paginiz.GestioneTess, "Click")
-        Dim g = Forme.GestTessAff
-        Evento(g.NUOVO, "Click")
-        g.TextBox3.Text = "101" : g.TextBox4.Text = "150"
-        Evento(g.TextBox4, "Validated")
-        g.TextBox14.Text = "10" : g.TextBox17.Text = "30" : g.TextBox19.Text = "0"
-        Evento(g.Registra, "Click")
-        Evento(g.USCITA, "Click")
-        Return g
-    End Function
-
-    ' Opens the renewal for a member and types the affiliation card number.
-    Private Shared Function Rinnovo(nome As String, tessera As String) As Tesserament
-        Evento(Forme.Paginiz.RinnovoTess, "Click")
-        Dim t = Forme.Tesserament
-        t.ListBox1.SelectedItem = nome
-        Evento(t.RegTess, "Click")
-        t.TextBox15.Text = tessera
-        Evento(t.TextBox15, "Validated")
-        Return t
     End Function
 
     <Fact>
@@ -88,11 +51,11 @@ Public Class MembersTests
     <Fact>
     Public Sub CodiceFiscaleCalcolatoEPortatoNelRegistro()
         Avvia()
-        Evento(Forme.Paginiz.Button1, "Click")
-        Dim i = Forme.InsNomi
+        Evento(Maschere.Paginiz.Button1, "Click")
+        Dim i = Maschere.InsNomi
         i.TextBox1.Text = "BIANCHI FRANCESCO"
         Evento(i.Button1, "Click")
-        Dim c = Forme.CODFIS
+        Dim c = Maschere.CODFIS
         Assert.Equal({"BIANCHI", "FRANCESCO"}, {c.TxtCognome.Text, c.TxtNome.Text})
         c.TxtDT.Text = "01/01/1960"
         c.ComboBox1.SelectedItem = "Milano"
@@ -143,9 +106,9 @@ Public Class MembersTests
     Public Sub BlocchiSenzaPermessoNonSiAprono()
         Avvia()
         AttivoFlag10 = "NO"
-        Evento(Forme.Paginiz.RinnovoTess, "Click")
-        Evento(Forme.Tesserament.Button6, "Click")
-        Assert.False(Forme.GestTessAff.Visible)
+        Evento(Maschere.Paginiz.RinnovoTess, "Click")
+        Evento(Maschere.Tesserament.Button6, "Click")
+        Assert.False(Maschere.GestTessAff.Visible)
     End Sub
 
     <Fact>
@@ -155,8 +118,8 @@ Public Class MembersTests
         NuovoSocio("VERDI LUCA")
         Blocco()
         Evento(Rinnovo("ROSSI MARIO", "101").SALVACLI, "Click")
-        Evento(Forme.Tesserament.Button4, "Click")
-        Dim el = Forme.ElencoTessere
+        Evento(Maschere.Tesserament.Button4, "Click")
+        Dim el = Maschere.ElencoTessere
         Assert.Equal({"ROSSI MARIO (N) - 0001 - " & Now.Year & " - " & Now.Date & " - 101"}, el.ListBox1.Items.Cast(Of String))
         el.RadioButton7.Checked = True
         Evento(el.RadioButton7, "Click")
@@ -173,22 +136,20 @@ Public Class MembersTests
         t.CheckBox1.Checked = True : t.CheckBox5.Checked = True
         Evento(t.SALVACLI, "Click")
         Dim stagione = Now.Year & "/" & (Now.Year + 1)
-        Dim cmd As Object = Activator.CreateInstance(ConnessioneS.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"),
-            "INSERT INTO FregAttivita (TesseraSocio, AttivitaSocio, MeseAttivita, AnnoAttivita, ImportoCentro) VALUES ('0001', '1', '10', '" & stagione & "', '5')")
-        ConnessioneS.Close() : ConnessioneS.Open() : cmd.Connection = ConnessioneS : cmd.ExecuteNonQuery() : ConnessioneS.Close()
-        Forme.Frequenze.TextBox8.Text = stagione
-        Evento(Forme.Frequenze.ListaIscritti, "Click")
-        Evento(Forme.IscrittiAttiv, "Activated")
-        Assert.Matches("^ROSSI MARIO +- 0001 - SI$", Assert.Single(Forme.IscrittiAttiv.ListBox1.Items.Cast(Of String)))
+        TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO FregAttivita (TesseraSocio, AttivitaSocio, MeseAttivita, AnnoAttivita, ImportoCentro) VALUES ('0001', '1', '10', '" & stagione & "', '5')")
+        Maschere.Frequenze.TextBox8.Text = stagione
+        Evento(Maschere.Frequenze.ListaIscritti, "Click")
+        Evento(Maschere.IscrittiAttiv, "Activated")
+        Assert.Matches("^ROSSI MARIO +- 0001 - SI$", Assert.Single(Maschere.IscrittiAttiv.ListBox1.Items.Cast(Of String)))
     End Sub
 
     <Fact>
     Public Sub CartellaDatiCambiata()
         Avvia()
         Dim nuova = Path.Combine(Path.GetTempPath(), "elsavo-nuova-" & Guid.NewGuid().ToString("N"))
-        Evento(Forme.Paginiz.ScegliCartella, "Click")
-        Forme.CambiaIndirizzo.TextBox2.Text = nuova
-        Evento(Forme.CambiaIndirizzo.Spunta, "Click")
+        Evento(Maschere.Paginiz.ScegliCartella, "Click")
+        Maschere.CambiaIndirizzo.TextBox2.Text = nuova
+        Evento(Maschere.CambiaIndirizzo.Spunta, "Click")
         Assert.True(IO.File.Exists(Path.Combine(nuova, "archivio", "Dati", "DatiSoci.mdb")))
         Assert.Equal(nuova, percorso)
     End Sub

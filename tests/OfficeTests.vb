@@ -4,36 +4,6 @@
 ''' </summary>
 Public Class OfficeTests
 
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    ' Raises an event of a control as the user does, so the Handles clauses run.
-    Private Shared Sub Evento(c As Control, nome As String)
-        GetType(Control).GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
-    ' Rows of a query on one of the program's connections, as column name -> value.
-    Private Shared Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Dictionary(Of String, Object))
-        Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
-        For Each v In valori
-            cmd.Parameters.AddWithValue("?", v)
-        Next
-        conn.Close()
-        conn.Open()
-        cmd.Connection = conn
-        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Dictionary(Of String, Object))
-        While r.Read()
-            Dim riga As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
-            For i = 0 To r.FieldCount - 1
-                riga(r.GetName(i)) = r.GetValue(i)
-            Next
-            l.Add(riga)
-        End While
-        conn.Close()
-        Return l
-    End Function
-
     ' J12 as the user does it: Scadenzario from Paginiz, NUOVO, number, supplier, amount, group, description, save.
     Private Shared Function NuovaFattura(numero As String, importo As String) As Scadenzario
         AttivoFlag2 = "SI"
@@ -315,5 +285,19 @@ Public Class OfficeTests
         End With
         Assert.Equal(5, TestEnv.Messaggi.Where(Function(m) m.Contains("NON autorizzato")).Count)
         Assert.False(Maschere.Scadenzario.Visible Or Maschere.Protocollo.Visible Or Maschere.NuovoOper.Visible Or Maschere.CaricaLoghi.Visible Or Maschere.InsNote.Visible)
+    End Sub
+
+    ' The supplier's town typed in TextBox4 is completed by the town lookup.
+    <Fact>
+    Public Sub J16_CittaDelFornitoreCompletata()
+        TestEnv.Avvia()
+        AttivoFlag2 = "SI"
+        Evento(Maschere.Paginiz.Scadensario)
+        Dim f = Maschere.Fornitori
+        Evento(Maschere.Scadenzario.Command7)
+        Evento(f.Nuovo)
+        f.TextBox4.Text = "savona"
+        Evento(f.TextBox4, "Validated")
+        Assert.Equal("17100 - SAVONA - SV", f.TextBox4.Text)
     End Sub
 End Class

@@ -4,45 +4,13 @@
 ''' </summary>
 Public Class PrintingTests
 
-    Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
-    End Sub
-
-    Private Shared Function Forme() As Global.ELSAVO.My.MyProject.MyForms
-        Return Global.ELSAVO.My.MyProject.Forms
-    End Function
-
-    ' Raises an event of a control as the user would, so the Handles clauses run.
-    Private Shared Sub Evento(c As Control, nome As String)
-        GetType(Control).GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' A new folder; the forms the tests fill without opening them start new too.
     Private Shared Sub Avvia()
         TestEnv.Avvia()
-        With Forme()
+        With Maschere
             .Resocont = Nothing : .ResocontBanc = Nothing : .ListaFreg = Nothing : .VisuScadenzario = Nothing : .Comun_Soci = Nothing
             .ListaIscrStra = Nothing : .InsGruppiSpesa = Nothing : .IscrittiAttiv = Nothing : .Tesserament = Nothing : .PrimNot = Nothing
         End With
-    End Sub
-
-    Private Shared Sub Scrivi(db As String, sql As String)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(CartelArchiv.Replace("\", "/"), db))
-            c.Open()
-            Using cmd = c.CreateCommand()
-                cmd.CommandText = sql
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
-    ' Member "000n" NOME with a birth date and this year's card.
-    Private Shared Sub Socio(n As Integer, nome As String, Optional nascita As String = "01/01/1950", Optional tessera As Boolean = True)
-        Dim c = n.ToString("0000")
-        Scrivi("DatiSoci.mdb", "INSERT INTO Soci (CodiceSocio,NomeSocio,ViaSocio,CapSocio,CittaSocio,TelefonoSocio,ProvinciaSocio,CodFisSocio,EmailSocio,AnnoTessera,DataNascita,Piscina,Palestra,Ballo,DataRinnovo,CittaNascita,ProvinciaNascita,SituazioneAnag,NomeCompagno) " &
-               "VALUES ('" & c & "','" & nome & "','VIA ROMA " & n & "','17100','SAVONA','019123','SV','RSSMRA50A01I480X','-','" & Now.Year & "','" & nascita & "','-','-','-','-','SAVONA','SV','-','-')")
-        If tessera Then Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) " &
-               "VALUES ('" & c & "','01/01/" & Now.Year & "','" & Now.Year & "','" & 100 + n & "','SI','NO','NO','NO','NO','-','-')")
     End Sub
 
     ' All the text of a page or file.
@@ -65,9 +33,9 @@ Public Class PrintingTests
     <Fact>
     Public Sub ElencoSociVentitrePerPagina()
         Avvia()
-        Dim p = Forme.Paginiz
+        Dim p = Maschere.Paginiz
         For n = 1 To 25
-            Socio(n, "SOCIO " & n.ToString("00"))
+            InserisciSocio(n, "SOCIO " & n.ToString("00"))
             p.ListBox3.Items.Add(n.ToString("0000") & " - SOCIO " & n.ToString("00"))
         Next
         p.TextBox10.Text = "25"
@@ -86,7 +54,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub ElencoVuotoNonStampa()
         Avvia()
-        Evento(Forme.Paginiz.Stampelen, "Click")
+        Evento(Maschere.Paginiz.Stampelen, "Click")
         Assert.Contains("La lista è vuota", TestEnv.Messaggi.Last())
         Assert.Empty(Pagine())
     End Sub
@@ -95,21 +63,9 @@ Public Class PrintingTests
     Public Sub SchedaERicevutaDellaTessera()
         Avvia()
         AttivoFlag6 = "SI" : AttivoFlag10 = "SI" : AttivoFlag13 = "SI"
-        Socio(1, "ROSSI MARIO", tessera:=False)
-        Evento(Forme.Paginiz.GestioneTess, "Click")
-        Dim g = Forme.GestTessAff
-        Evento(g.NUOVO, "Click")
-        g.TextBox3.Text = "101" : g.TextBox4.Text = "150"
-        Evento(g.TextBox4, "Validated")
-        g.TextBox14.Text = "10" : g.TextBox17.Text = "30" : g.TextBox19.Text = "0"
-        Evento(g.Registra, "Click")
-        Evento(g.USCITA, "Click")
-        Evento(Forme.Paginiz.RinnovoTess, "Click")
-        Dim t = Forme.Tesserament
-        t.ListBox1.SelectedItem = "ROSSI MARIO"
-        Evento(t.RegTess, "Click")
-        t.TextBox15.Text = "101"
-        Evento(t.TextBox15, "Validated")
+        InserisciSocio(1, "ROSSI MARIO", tessera:=False)
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
         Evento(t.SALVACLI, "Click")
         Dim pag = Pagine()
         Assert.Equal({"=== schedatesseramentoANCE.xls - Foglio1 === [LogoStampa.jpg] [affigliaz.jpg]", "=== Ricevuta.xls - Foglio1 === [logo.jpg] [logo.jpg]"}, pag.Select(Function(x) x(0)))
@@ -118,7 +74,7 @@ Public Class PrintingTests
         Assert.Contains("In lettere : trenta", ricevuta)
         ' The card list of the year as PDF (ElencoTessere, button PDF).
         Evento(t.Button4, "Click")
-        Evento(Forme.ElencoTessere.Button4, "Click")
+        Evento(Maschere.ElencoTessere.Button4, "Click")
         Assert.Contains("ROSSI MARIO", Uscita(CartellaElab, "ELENCO SOCI CON TESSERE"))
     End Sub
 
@@ -128,10 +84,10 @@ Public Class PrintingTests
         AttivoFlag1 = "SI" : AttivoFlag6 = "SI" : AttivoFlag13 = "SI"
         cap_Ce = "17100"
         ' The list shows the birthdays from 7 to 14 days ahead.
-        Socio(1, "ROSSI MARIO", Now.Date.AddDays(7).ToString("dd/MM/") & "1950", tessera:=False)
-        Evento(Forme.Paginiz.Button38, "Click")
+        InserisciSocio(1, "ROSSI MARIO", Now.Date.AddDays(7).ToString("dd/MM/") & "1950", tessera:=False)
+        Evento(Maschere.Paginiz.Button38, "Click")
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
-        Evento(Forme.Paginiz.Stampa, "Click")
+        Evento(Maschere.Paginiz.Stampa, "Click")
         Dim lettera = Testo(Pagine().Single())
         Assert.Contains("ROSSI MARIO", lettera)
         Assert.Contains("Gentile Sign. MARIO", lettera)
@@ -143,9 +99,9 @@ Public Class PrintingTests
     <Fact>
     Public Sub RistampaDiUnaLetteraInviata()
         Avvia()
-        Socio(1, "ROSSI MARIO")
-        Forme.Paginiz.ListBox1.Items.Add("ROSSI MARIO | VIA ROMA 1 | 0001 | 17100 | SAVONA | 01/02/" & Now.Year & " | 05/02/1950")
-        Forme.Paginiz.ListBox1.SelectedIndex = 0
+        InserisciSocio(1, "ROSSI MARIO")
+        Maschere.Paginiz.ListBox1.Items.Add("ROSSI MARIO | VIA ROMA 1 | 0001 | 17100 | SAVONA | 01/02/" & Now.Year & " | 05/02/1950")
+        Maschere.Paginiz.ListBox1.SelectedIndex = 0
         stampalettera()
         Assert.Contains("ROSSI MARIO", Testo(Pagine().Single()))
     End Sub
@@ -153,7 +109,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub CompensiSportivi()
         Avvia()
-        Dim l = Forme.ListaFreg
+        Dim l = Maschere.ListaFreg
         l.Label39.Text = "150,00" : l.Label51.Text = "PISCINA" : l.TextBox1.Text = "OTTOBRE" : l.TextBox14.Text = "MAGGIO"
         l.TextBox13.Text = "90,00" : l.TextBox8.Text = "31/05/" & Now.Year
         Evento(l.Button3, "Click")
@@ -168,7 +124,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub ResocontoDellaBanca()
         Avvia()
-        Dim b = Forme.ResocontBanc
+        Dim b = Maschere.ResocontBanc
         b.TextBox1.Text = Now.Year : b.TextBox2.Text = "01/01/" & Now.Year : b.TextBox3.Text = "31/03/" & Now.Year : b.TextBox4.Text = "-100,00"
         b.ListBox1.Items.Add("05/01/" & Now.Year & "*BONIFICO*250,00*-*C01")
         b.Label7.Text = "1"
@@ -181,7 +137,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub DettaglioMovimentiDiCassa()
         Avvia()
-        Dim p = Forme.PrimNot
+        Dim p = Maschere.PrimNot
         lineastampa(1) = "02/01/" & Now.Year & "*0001*I001*A1E*10,00*QUOTA"
         lineastampa(2) = "03/01/" & Now.Year & "*0002*I002*A1E*20,00*QUOTA"
         p.TextBox19.Text = "2" : p.TextBox14.Text = Now.Year
@@ -197,7 +153,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub FattureDelFornitore()
         Avvia()
-        Dim v = Forme.VisuScadenzario
+        Dim v = Maschere.VisuScadenzario
         v.ListBox1.Items.Add("-*F1*10/01/" & Now.Year & "*100,00*-*-*ACME")
         v.ListBox1.Items.Add("-*F2*20/01/" & Now.Year & "*200,00*-*-*ACME")
         v.TextBox5.Text = "2" : v.TextBox2.Text = "300,00" : v.ComboBox1.Text = "ACME"
@@ -213,8 +169,8 @@ Public Class PrintingTests
     <Fact>
     Public Sub ComunicazioneAiSoci()
         Avvia()
-        Socio(1, "ROSSI MARIO")
-        Dim c = Forme.Comun_Soci
+        InserisciSocio(1, "ROSSI MARIO")
+        Dim c = Maschere.Comun_Soci
         c.ListBox1.Items.Add("0001*ROSSI MARIO")
         c.TextBox11.Text = "1" : c.TextBox10.Text = "ASSEMBLEA" : c.TextBox1.Text = "Convocazione dei soci."
         c.CheckBox2.Checked = True
@@ -231,20 +187,21 @@ Public Class PrintingTests
     <Fact>
     Public Sub ElencoPartecipantiEvento()
         Avvia()
-        Dim l = Forme.ListaIscrStra
+        Dim l = Maschere.ListaIscrStra
         l.ListBox1.Items.Add("ROSSI MARIO - 0001 - 0001 - 10/12/" & Now.Year & " - - 019123 - 76 - - - ")
         l.Label3.Text = "1"
-        l.RadioButton5.Checked = True
+        l.RadioButton4.Checked = True
         ModuloVariabili.evento = "GITA"
-        provenienza = "PDF"
-        Evento(l.Button1, "Click")
-        Assert.Contains("ROSSI MARIO", Uscita(CartellaElab, "GITA.pdf"))
+        provenienza = ""
+        Evento(l.Button1)
+        ' The printed copy is saved as ElencoSTRA-<event> in CartellaElab.
+        Assert.Contains("ROSSI MARIO", Uscita(CartellaElab, "ElencoSTRA-GITA"))
     End Sub
 
     <Fact>
     Public Sub GruppiDiSpesa()
         Avvia()
-        Dim g = Forme.InsGruppiSpesa
+        Dim g = Maschere.InsGruppiSpesa
         g.ListBox1.Items.Add("001-GESTIONE CENTRO")
         g.TextBox3.Text = "1"
         Evento(g.STAMPA, "Click")
@@ -254,8 +211,8 @@ Public Class PrintingTests
     <Fact>
     Public Sub IscrittiAllAttivitaPerMese()
         Avvia()
-        Socio(1, "ROSSI MARIO")
-        Dim i = Forme.IscrittiAttiv
+        InserisciSocio(1, "ROSSI MARIO")
+        Dim i = Maschere.IscrittiAttiv
         i.Label4.Text = "Soci N° 1 Contr. N° 1"
         i.ListBox1.Items.Add("ROSSI MARIO - 0001 - SI")
         i.RadioButton1.Checked = True : i.CheckBox1.Checked = True
@@ -269,32 +226,12 @@ Public Class PrintingTests
     Public Sub RicevuteDellaPrenotazioneEDellaRevoca()
         Avvia()
         AttivoFlag6 = "SI"
-        Socio(1, "ROSSI MARIO")
-        Evento(Forme.Paginiz.EventiSTRA, "Click")
-        Dim c = Forme.Contr_Soci
-        Evento(c.NUOVOEVE, "Click")
-        c.TextBox16.Text = "GITA"
-        c.ComboBox3.SelectedItem = c.ComboBox3.Items.Cast(Of String).First(Function(n) n.StartsWith("0004"))
-        c.ComboBox4.SelectedIndex = 0
-        c.TextBox20.Text = "50,00"
-        Evento(c.Salvaeve, "Click")
-        Evento(c.CONFERMA, "Click")
-        c.ComboBox2.SelectedItem = "GITA"
-        Evento(c.CONFERMA, "Click")
-        c.TextBox1.Text = "ROSSI" : c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
-        Evento(c.RadioButton3, "Click")
-        Evento(c.SALVACLI, "Click")
+        InserisciSocio(1, "ROSSI MARIO")
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
         Assert.Contains("50,00", Uscita(CartellaElab, " Ricevuta ROSSI MARIO - 0001"))
         ' The booking revoked with a 10 % penalty: the refund receipt.
-        Evento(c.Button1, "Click")
-        c.TextBox1.Text = "ROSSI MARIO" : c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
-        Evento(c.Button3, "Click")
-        Forme.Penale.TextBox2.Text = "10"
-        Evento(Forme.Penale.TextBox2, "Validated")
-        Evento(Forme.Penale.Button1, "Click")
-        Evento(c.SALVACLI, "Click")
+        RevocaConPenale(c)
         Assert.Contains("45,00", Uscita(CartellaElab, " Rimborso per Revoca ROSSI MARIO"))
         Assert.Equal({"=== Ricevuta.xls - Foglio1 === [logo.jpg] [logo.jpg]"}, Pagine().Select(Function(x) x(0)).Distinct())
         Assert.Equal(2, Pagine().Count)
@@ -303,7 +240,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub RicevutaDellaPrimaNota()
         Avvia()
-        Dim p = Forme.PrimNot
+        Dim p = Maschere.PrimNot
         p.ComboBox3.Text = "ROSSI MARIO" : p.TextBox20.Text = "0001" : p.TextBox13.Text = "20,00" : p.TextBox10.Text = "QUOTA GITA"
         p.Label19.Text = "I001" : p.TextBox16.Text = "GITA" : p.TextBox14.Text = Now.Year : p.TextBox8.Text = "10/01/" & Now.Year
         provenienza = ""
@@ -317,7 +254,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub ResocontoPerGruppiConGruppoSconosciuto()
         Avvia()
-        Dim r = Forme.Resocont
+        Dim r = Maschere.Resocont
         For n = 1 To 5
             r.ListBox1.Items.Add("")
         Next
@@ -331,7 +268,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub QuoteDelMeseDellAttivita()
         Avvia()
-        Dim l = Forme.ListaFreg
+        Dim l = Maschere.ListaFreg
         l.ListBox1.Items.Add("ROSSI MARIO|5,00|-|30,00||||||||")
         l.Label2.Text = "1"
         Evento(l.Button1, "Click")
@@ -342,7 +279,7 @@ Public Class PrintingTests
     <Fact>
     Public Sub TesseraDiAffiliazione()
         Avvia()
-        Dim t = Forme.Tesserament
+        Dim t = Maschere.Tesserament
         t.TextBox1.Text = "ROSSI MARIO" : t.TextBox7.Text = "0001" : t.TextBox8.Text = "10/01/" & Now.Year : t.TextBox15.Text = "101"
         StampaTesseraAff()
         Dim tessera = Testo(Pagine().Single())
@@ -355,16 +292,16 @@ Public Class PrintingTests
     Public Sub ModelloMancanteNessunaStampa()
         Avvia()
         IO.File.Delete(Path.Combine(percorso, "Stampe", "GruppoMovimenti.xls"))
-        Forme.InsGruppiSpesa.ListBox1.Items.Add("001-GESTIONE CENTRO")
-        Forme.InsGruppiSpesa.TextBox3.Text = "1"
-        Evento(Forme.InsGruppiSpesa.STAMPA, "Click")
+        Maschere.InsGruppiSpesa.ListBox1.Items.Add("001-GESTIONE CENTRO")
+        Maschere.InsGruppiSpesa.TextBox3.Text = "1"
+        Evento(Maschere.InsGruppiSpesa.STAMPA, "Click")
         Assert.Empty(Pagine())
     End Sub
 
     <Fact>
     Public Sub ResocontoConISaldiDelPeriodo()
         Avvia()
-        Dim r = Forme.Resocont
+        Dim r = Maschere.Resocont
         r.Label3.Text = "1"
         r.TextBox12.Text = "12,00" : r.TextBox13.Text = "13,00" : r.TextBox1.Text = "1,00" : r.TextBox10.Text = "10,00" : r.TextBox11.Text = "11,00"
         Evento(r.RadioButton6, "Click")

@@ -18,8 +18,10 @@ Friend Module TestEnv
         End Get
     End Property
 
-    ''' <summary>Starts the program on a new, empty folder, as a new user would.</summary>
+    ''' <summary>Starts the program on a new, empty folder, as a new user would (culture it-IT, as its own start sets).</summary>
     Public Function Avvia() As String
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("it-IT")
         Dim cartella = Path.Combine(Path.GetTempPath(), "elsavo-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(cartella)
         Messaggi.Clear()
@@ -72,6 +74,121 @@ Friend Module TestEnv
             End Using
         End Using
     End Function
+
+    ''' <summary>Runs a statement straight on one of the data folder's databases.</summary>
+    Public Sub Scrivi(db As String, sql As String)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(CartelArchiv.Replace("\", "/"), db))
+            c.Open()
+            Using cmd = c.CreateCommand()
+                cmd.CommandText = sql
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    ''' <summary>Rows of a query on one of the program's connections, as column name -> value.</summary>
+    Public Function Righe(conn As Object, sql As String, ParamArray valori() As String) As List(Of Dictionary(Of String, Object))
+        Dim cmd As Object = Activator.CreateInstance(conn.GetType().Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql)
+        For Each v In valori
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        conn.Close()
+        conn.Open()
+        cmd.Connection = conn
+        Dim r As Object = cmd.ExecuteReader(), l As New List(Of Dictionary(Of String, Object))
+        While r.Read()
+            Dim riga As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+            For i = 0 To r.FieldCount - 1
+                riga(r.GetName(i)) = r.GetValue(i)
+            Next
+            l.Add(riga)
+        End While
+        conn.Close()
+        Return l
+    End Function
+
+    ''' <summary>Raises a control's event as a user action does (Click, Validated ...), so its Handles clauses run.</summary>
+    Public Sub Evento(c As Control, Optional nome As String = "Click")
+        Try
+            c.GetType().GetMethod("On" & nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+        Catch ex As Reflection.TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Sub
+
+    ''' <summary>Member "000n" NOME with a birth date and, unless tessera is False, this year's card 100+n.</summary>
+    Public Sub InserisciSocio(n As Integer, nome As String, Optional nascita As String = "01/01/1950", Optional tessera As Boolean = True, Optional piscina As String = "SI")
+        Dim c = n.ToString("0000")
+        Scrivi("DatiSoci.mdb", "INSERT INTO Soci (CodiceSocio,NomeSocio,ViaSocio,CapSocio,CittaSocio,TelefonoSocio,ProvinciaSocio,CodFisSocio,EmailSocio,AnnoTessera,DataNascita,Piscina,Palestra,Ballo,DataRinnovo,CittaNascita,ProvinciaNascita,SituazioneAnag,NomeCompagno) " &
+               "VALUES ('" & c & "','" & nome & "','VIA ROMA " & n & "','17100','SAVONA','019123','SV','RSSMRA50A01I480X','-','" & Now.Year & "','" & nascita & "','-','-','-','-','SAVONA','SV','-','-')")
+        If tessera Then Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) " &
+               "VALUES ('" & c & "','01/01/" & Now.Year & "','" & Now.Year & "','" & 100 + n & "','" & piscina & "','NO','NO','NO','NO','-','-')")
+    End Sub
+
+    ''' <summary>Takes the affiliation block 101-150 of this year from Paginiz: cards 10,00, total fee 30,00.</summary>
+    Public Function Blocco() As GestTessAff
+        Evento(Maschere.Paginiz.GestioneTess)
+        Dim g = Maschere.GestTessAff
+        Evento(g.NUOVO)
+        g.TextBox3.Text = "101" : g.TextBox4.Text = "150"
+        Evento(g.TextBox4, "Validated")
+        g.TextBox14.Text = "10" : g.TextBox17.Text = "30" : g.TextBox19.Text = "0"
+        Evento(g.Registra)
+        Evento(g.USCITA)
+        Return g
+    End Function
+
+    ''' <summary>Opens the renewal for a member from Paginiz and types the affiliation card number.</summary>
+    Public Function Rinnovo(nome As String, tessera As String) As Tesserament
+        Evento(Maschere.Paginiz.RinnovoTess)
+        Dim t = Maschere.Tesserament
+        t.ListBox1.SelectedItem = nome
+        Evento(t.RegTess)
+        t.TextBox15.Text = tessera
+        Evento(t.TextBox15, "Validated")
+        Return t
+    End Function
+
+    ''' <summary>
+    ''' "CONTRIBUTI DEI SOCI": a new event GITA costing 50,00 saved, confirmed (its file is created),
+    ''' chosen again and confirmed for the bookings.
+    ''' </summary>
+    Public Function Gita() As Contr_Soci
+        Evento(Maschere.Paginiz.EventiSTRA)
+        Dim c = Maschere.Contr_Soci
+        Evento(c.NUOVOEVE)
+        c.TextBox16.Text = "GITA"
+        c.ComboBox3.SelectedItem = c.ComboBox3.Items.Cast(Of String).First(Function(n) n.StartsWith("0004"))
+        c.ComboBox4.SelectedIndex = 0
+        c.TextBox20.Text = "50,00"
+        Evento(c.Salvaeve)
+        Evento(c.CONFERMA)
+        c.ComboBox2.SelectedItem = "GITA"
+        Evento(c.CONFERMA)
+        Return c
+    End Function
+
+    ''' <summary>A booking paid in cash for the member or non-member typed in the name box.</summary>
+    Public Sub Prenota(c As Contr_Soci, nome As String)
+        c.TextBox1.Text = nome
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.RadioButton3)
+        Evento(c.SALVACLI)
+    End Sub
+
+    ''' <summary>ROSSI MARIO's booking revoked with a 10 % penalty (Penale), saved.</summary>
+    Public Sub RevocaConPenale(c As Contr_Soci)
+        Evento(c.Button1)
+        c.TextBox1.Text = "ROSSI MARIO"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.Button3)
+        Maschere.Penale.TextBox2.Text = "10"
+        Evento(Maschere.Penale.TextBox2, "Validated")
+        Evento(Maschere.Penale.Button1)
+        Evento(c.SALVACLI)
+    End Sub
 
     Private Sub Risponditore_Tick(sender As Object, e As EventArgs) Handles Risponditore.Tick
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
