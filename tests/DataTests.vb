@@ -13,7 +13,7 @@ Public Class DataTests
 
     <Fact>
     Public Sub NuovoAvvioCreaLeTabelleConIDatiFissi()
-        TestEnv.Avvia()
+        Assert.True(IO.File.Exists(Path.Combine(TestEnv.Avvia(), "indirizzo_dati.txt")))
         For Each t In {"DatiCentro", "Titoli", "VoceMov", "GruppoMov", "NotePrest", "CreditoSoci", "PrimaNota", "ContoCorrente",
                        "Scadenzario", "Fornitori", "Rimborsi", "Protocolli", "RicevuteBolli", "ElencoBlocc", "MovimentiAssegni",
                        "RegPagFattDiv", "TessereAffiliazione", "CodiCassa"}
