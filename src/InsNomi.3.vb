@@ -345,7 +345,8 @@ Riprova:
 
             ' With a positive surcharge, a current-year renewal on or after DatMagCost pays the
             ' whole remainder, and an earlier one gets ImpMag off: remainder 20 and ImpMag 5 give
-            ' 20 or 15.
+            ' 20 or 15. Without one the remainder is paid.
+            cifra = ComCar
             If Val(ImpMag) > 0 Then
 
                 If AnnoR = anno And CDate(TextBox14.Text) >= CDate(DatMagCost) Then

@@ -311,6 +311,11 @@ Partial Public Class InsNomi
         TextBox19.Text = UCase(TextBox19.Text)
     End Sub
 
+    Private Sub TextBox22_Validated(sender As Object, e As EventArgs) Handles TextBox22.Validated
+        ' The affiliation card number prices the card (fees, total and total in words).
+        ControlloCostoAff()
+    End Sub
+
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
         ' Steps through the register: the bar position is the member number.
         TextBox9.Text = HScrollBar1.Value

@@ -233,6 +233,7 @@ Visualizza:
         RigA = RigA + 1
         If Azione = "SINGOLO GRUPPO" Then
             j = nvt
+            DescGr(j) = vocex
             ' Pads the description to 39 characters so the ENTRATE and USCITE headings keep a
             ' fixed position.
             While Len(DescGr(j)) < 39

@@ -112,6 +112,23 @@ Partial Module ModuloStampe
                     riga = riga + 1
                 Loop While riga <= indr
             End If
+            If Ritorno = "ATTIVITA5" Then
+                tag = " BALLI GRUPPO "
+                indr = Val(Mid(IscrittiAttiv.Label10.Text, 9, 2))
+                Do
+                    dato = IscrittiAttiv.ListBox5.Items(riga - 1)
+                    stringa = Split(dato, "-")
+                    tag4 = UBound(stringa)
+                    iv(riga) = Trim(stringa(0))
+                    If tag4 > 1 Then
+                        If Trim(stringa(2)) = "SI" Then
+                            valore = ContrAttiv
+                            cv(riga) = cv(riga) + valore
+                        End If
+                    End If
+                    riga = riga + 1
+                Loop While riga <= indr
+            End If
 
         Else
             ' iv, cv and IVD have rows up to index 100, so Label2 must not report more than

@@ -180,6 +180,19 @@ Public Class DataTests
     End Sub
 
     <Fact>
+    Public Sub ResocontoDiUnSoloGruppoNeMostraIlNome()
+        TestEnv.Avvia()
+        CodSocMov = "0001" : Movim = "QS01" : ImMov = "25,00" : MotMov = "Quota" : DaMov = Format(Now, "dd/MM/yyyy") : docMov = "Contanti"
+        TipMov = "A1E" : NumAss = "-" : AnnoGest = anno : CodGrup = "001" : DescrizDoc = "-" : NRicevStra = "1" : OperatoreMov = "admin"
+        ScriviPrimaNota()
+        Dim r = Maschere.Resocont
+        r.TextBox2.Text = anno : LannoA = ""
+        Evento(r.Command11)
+        r.ComboBox4.SelectedIndex = 0
+        Assert.Contains(r.ListBox1.Items.Cast(Of String)(), Function(s) s.StartsWith("      SINGOLO EVENTO  " & r.ComboBox4.Text))
+    End Sub
+
+    <Fact>
     Public Sub ResocontoDelMeseConLaBanca()
         TestEnv.Avvia()
         DaMovCont = "15/03/" & anno : MovimCont = "Versamento" : ImMovCont = "100" : NumAssCont = "-" : AnnoGestCont = anno

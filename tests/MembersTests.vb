@@ -67,6 +67,18 @@ Public Class MembersTests
     End Sub
 
     <Fact>
+    Public Sub CostoTesseraDelNuovoSocio()
+        Avvia()
+        Blocco()
+        Evento(Maschere.Paginiz.Button1, "Click")
+        Dim i = Maschere.InsNomi
+        Evento(i.NuovoIns, "Click")
+        i.TextBox22.Text = "101"
+        Evento(i.TextBox22, "Validated")
+        Assert.Equal({"10,00", "20,00", "30"}, {i.Label31.Text, i.Label23.Text, i.TextBox17.Text})
+    End Sub
+
+    <Fact>
     Public Sub BloccoAffiliazioneRegistrato()
         Avvia()
         Dim g = Blocco()

@@ -213,11 +213,12 @@ Public Class PrintingTests
         Avvia()
         InserisciSocio(1, "ROSSI MARIO")
         Dim i = Maschere.IscrittiAttiv
-        i.Label4.Text = "Soci N° 1 Contr. N° 1"
-        i.ListBox1.Items.Add("ROSSI MARIO - 0001 - SI")
-        i.RadioButton1.Checked = True : i.CheckBox1.Checked = True
+        i.Label10.Text = "Soci N° 1 Contr. N° 1"
+        i.ListBox5.Items.Add("ROSSI MARIO - 0001 - SI")
+        i.RadioButton1.Checked = True : i.CheckBox5.Checked = True
         Evento(i.STAMPA, "Click")
         Dim elenco = Testo(Pagine().Single())
+        Assert.Contains(" BALLI GRUPPO ", elenco)
         Assert.Contains(vbTab & "MARZO" & vbTab & "APRILE" & vbTab & "MAGGIO", elenco)
         Assert.Contains("ROSSI MARIO", elenco)
     End Sub
