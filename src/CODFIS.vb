@@ -146,8 +146,8 @@ Public Class CODFIS
 
     Private Sub DateTimePicker1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DateTimePicker1.ValueChanged
         anrif = Year(Now.Date) - 40
-        d = DateTimePicker1.Value
-        anric = d.Year
+        Dim dn As Date = DateTimePicker1.Value
+        anric = dn.Year
         ' Only years up to the current year minus 40 are accepted; in 2024, a date in 1985 is
         ' rejected.
         If anric > anrif Then
@@ -155,7 +155,7 @@ Public Class CODFIS
             DateTimePicker1.Value = Now.Date()
             Exit Sub
         End If
-        TxtDT.Text = d.Date
+        TxtDT.Text = dn.Date
         DateTimePicker1.Visible = False
 
     End Sub

@@ -178,8 +178,7 @@ Partial Module DataBase
                         If Val(Annotess) > Val(annotessera) And CDate(DataRinn) = CDate(datrinnovo) Then
                             numcli = Statistic.TextBox30.Text
                             Annotess = Statistic.TextBox33.Text
-                            d = datates
-                            datrinnovo = d.AddDays(1)
+                            datrinnovo = CDate(datates).AddDays(1)
                             ModificaSociD()
 
 

@@ -188,4 +188,13 @@ Public Class MainWindowTests
         Assert.Equal("ventuno/00", TrasformaNum_LETT.NumeroInLettere(21))
         Assert.Equal("duemilioniventitré/05", NumeroInLettere("2.000.023,05"))
     End Sub
+
+    ' A birth date picked for a tax code is no longer taken as today by the daily report.
+    <Fact>
+    Public Sub ResocontoGiornalieroDelGiornoDopoUnaDataDiNascita()
+        CentroEMaster()
+        Maschere.CODFIS.DateTimePicker1.Value = New Date(1950, 3, 5)
+        Evento(p.ResocontoGior)
+        Assert.Equal(CStr(Today), Maschere.Resocont.TextBox5.Text)
+    End Sub
 End Class
