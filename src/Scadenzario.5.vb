@@ -154,8 +154,7 @@ Partial Public Class Scadenzario
                 AssegnoPag = TextBox12.Text
             Else
                 AssegnoPag = "-"
-                ' For non-cheque payments the cheque group's caption becomes "-". PagaSingola
-                ' later reads assegno.Text as the cheque number.
+                ' For non-cheque payments the cheque group's caption becomes "-".
                 assegno.Text = AssegnoPag
             End If
 
@@ -310,7 +309,7 @@ Partial Public Class Scadenzario
             DaMov = TextBox22.Text
             docMov = mod1
             TipMov = TextBox26.Text
-            NumAss = assegno.Text
+            NumAss = AssegnoPag
             AnnoGest = TextBox14.Text
             CodGrup = TextBox15.Text
             DescrizDoc = TextBox1.Text
@@ -331,7 +330,7 @@ Partial Public Class Scadenzario
             DaMovCont = TextBox22.Text
             MovimCont = TextBox3.Text
             ImMovCont = TextBox2.Text
-            NumAssCont = assegno.Text
+            NumAssCont = AssegnoPag
             AnnoGestCont = TextBox14.Text
             ' Replaces the TextBox2 value set above with the normalized amount, so the bank entry
             ' uses the same figure as the journal entry.

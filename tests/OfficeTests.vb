@@ -95,6 +95,21 @@ Public Class OfficeTests
         Assert.Empty(Righe(Connessione, "SELECT * From scadenzario"))
     End Sub
 
+    ' A cheque payment posts the cheque number, not the caption of the cheque group.
+    <Fact>
+    Public Sub J14_FatturaPagataConAssegnoNeRegistraIlNumero()
+        TestEnv.Avvia()
+        Dim s = NuovaFattura("0031", "80,00")
+        Evento(s.Spunta, "Click")
+        Cerca(s, "0031." & Right(Now.Year, 2))
+        s.CheckBox1.Checked = True
+        s.Option4.Checked = True : Evento(s.Option4, "Click")
+        s.TextBox12.Text = "101" : Evento(s.TextBox12, "Validated")
+        Evento(s.SalvaPag, "Click")
+        Assert.Equal("101", Righe(Connessione, "SELECT * From PrimaNota").Single()("NumeroAssegno"))
+        Assert.Equal("101", Righe(Connessione, "SELECT * From ContoCorrente").Single()("Assegno"))
+    End Sub
+
     <Fact>
     Public Sub J15_ElencoFattureDellAnnoEPerFornitoreEStampa()
         Dim cartella = TestEnv.Avvia()

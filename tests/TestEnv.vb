@@ -51,10 +51,15 @@ Friend Module TestEnv
         For Each modulo In GetType(Global.ELSAVO.Paginiz).Assembly.GetTypes().Where(Function(t) t.Namespace = "ELSAVO" AndAlso
                 t.IsDefined(GetType(CompilerServices.StandardModuleAttribute), False))
             For Each campo In modulo.GetFields(Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Where(Function(c) Not c.IsLiteral)
+                ' A connection the last test left open is closed here, not later by the finalizer thread.
+                Dim aperta As Object = campo.GetValue(Nothing)
+                If aperta IsNot Nothing AndAlso aperta.GetType().Name = "OleDbConnection" Then aperta.Close()
                 campo.SetValue(Nothing, Nothing)
             Next
             If modulo.TypeInitializer IsNot Nothing Then modulo.TypeInitializer.Invoke(Nothing, Nothing)
         Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>The values of the first column of a query on one of the data folder's databases.</summary>
