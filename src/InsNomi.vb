@@ -222,9 +222,26 @@ Partial Public Class InsNomi
         If TextBox1.Text = "" Then Exit Sub
         provenienza = Label36.Text
         SCRIVI_CLIENTI()
+        If provenienza = "nuovo" And TextBox22.Text <> "" Then SalvaTessera()
         ' The member now exists: a second save modifies it.
         provenienza = "modifica"
         Label36.Text = provenienza
+    End Sub
+
+    ' A new member's affiliation card: the tessere row (no activities yet) and its fee movements,
+    ' written as the card renewal (Tesserament SALVACLI) writes them.
+    Private Sub SalvaTessera()
+        CodSoc = TextBox10.Text : DataRinn = TextBox14.Text : annotessera = TextBox23.Text : NumTessAff = TextBox22.Text
+        AttivPisc = "NO" : AttivPale = "NO" : AttivBallo = "NO" : AttivGinn = "NO" : AttivBGrup = "NO"
+        ComunDive = If(NumTessAff = "NO", TextBox26.Text, "-") : NAffDive = If(NumTessAff = "NO", TextBox27.Text, "-")
+        RegistraTessere()
+        With Tesserament
+            .TextBox7.Text = CodSoc : .TextBox8.Text = DataRinn : .TextBox9.Text = annotessera
+            .Label15.Text = Label26.Text : .Label17.Text = Label27.Text : .TextBox19.Text = Label10.Text : .Label11.Text = Label23.Text
+            .Label22.Text = Label32.Text : .Label23.Text = Label33.Text : .TextBox20.Text = Label14.Text : .Label21.Text = Label31.Text
+            If Val(.Label11.Text) > 0 Then .RegistraPagamTess()
+            If Val(.Label21.Text) > 0 Then .registraTessAFF()
+        End With
     End Sub
 
     Private Sub ModiCli_Click(sender As Object, e As EventArgs) Handles ModiCli.Click

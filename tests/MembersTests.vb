@@ -76,6 +76,11 @@ Public Class MembersTests
         i.TextBox22.Text = "101"
         Evento(i.TextBox22, "Validated")
         Assert.Equal({"10,00", "20,00", "30"}, {i.Label31.Text, i.Label23.Text, i.TextBox17.Text})
+        ' Saved, the member has the card and its fees in the cash book as a renewal writes them.
+        i.TextBox1.Text = "ROSSI MARIO"
+        Evento(i.SalvaCli, "Click")
+        Assert.Equal({"0001|" & Now.Year & "|101"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff FROM tessere"))
+        Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
     End Sub
 
     <Fact>
