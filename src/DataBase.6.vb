@@ -217,6 +217,9 @@ AvanzaSocio:
                 ' in December and checked in January counts one year older than they are.
                 etacli = DateDiff(DateInterval.Year, datENPL, Date.Parse(dataporta.Date))
 
+            Else
+                ' A member without a birth date is left out of the age and sex figures.
+                GoTo SocioGo
             End If
             etatotale = etatotale + etacli
 
@@ -225,6 +228,8 @@ AvanzaSocio:
                 ' women. So a value of 40 or more counts as female, for example "41" means a woman
                 ' born on the 1st.
                 nfisc = Mid(CodFisCli, 10, 2)
+            Else
+                nfisc = ""
             End If
 
 
@@ -241,7 +246,7 @@ AvanzaSocio:
                 Don(X) = Don(X) + 1
                 TotDon = TotDon + 1
             End If
-            If Val(nfisc) < 40 Then
+            If nfisc <> "" And Val(nfisc) < 40 Then
                 Uom(X) = Uom(X) + 1
                 TotUom = TotUom + 1
             End If

@@ -2,9 +2,10 @@ Imports System.Data.OleDb
 Partial Module DataBase
     Public Sub TABELLA_STATIST()
         Statistic.TextBox19.Text = soci
-        ' Val gives a Double, so soci = 0 yields Infinity or NaN here instead of an exception. For
-        ' example, etatotale 3450 and soci 47 give 73.4, which Int truncates to 73.
-        Statistic.TextBox38.Text = Int(Val(etatotale) / Val(soci))
+        ' The ages are summed over the members counted by age (Totiscr). Val gives a Double, so 0
+        ' yields NaN here instead of an exception. For example, etatotale 3450 and Totiscr 47 give
+        ' 73.4, which Int truncates to 73.
+        Statistic.TextBox38.Text = Int(Val(etatotale) / Val(Totiscr))
         ' Groups 1 to 5 are used and index 0 is ignored. The enrolment arrays further down use
         ' indexes 1 to 4.
         Statistic.TextBox56.Text = Val(DeceN(1)) + Val(DeceN(2)) + Val(DeceN(3)) + Val(DeceN(4)) + Val(DeceN(5))

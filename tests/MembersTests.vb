@@ -83,6 +83,19 @@ Public Class MembersTests
         Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
     End Sub
 
+    ' A member saved without birth date and tax code is left out of the age and sex figures.
+    <Fact>
+    Public Sub StatisticaSenzaDataNeCodiceFiscale()
+        Avvia()
+        InserisciSocio(1, "ROSSI MARIO", "01/01/" & Now.Year - 76, tessera:=False)
+        InserisciSocio(2, "VERDI LUCA", "01/01/" & Now.Year - 86, tessera:=False)
+        NuovoSocio("BIANCHI ANNA")
+        AttivoFlag14 = "SI"
+        Evento(Maschere.Paginiz.Statistiche)
+        Dim s = Maschere.Statistic
+        Assert.Equal({"3", "81", "2", "2"}, {s.TextBox19.Text, s.TextBox38.Text, s.TextBox2.Text, s.TextBox36.Text})
+    End Sub
+
     <Fact>
     Public Sub BloccoAffiliazioneRegistrato()
         Avvia()
