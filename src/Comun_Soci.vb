@@ -44,7 +44,7 @@ Public Class Comun_Soci
             cmd.Connection = ConnessioneS
             rst = cmd.ExecuteReader
             Do While rst.Read
-                If ComboBox2.Visible Then ComboBox2.Items.Add(rst("CodiceSocio") & "*" & rst("NomeSocio")) Else ListBox1.Items.Add(rst("CodiceSocio") & "*" & rst("NomeSocio"))
+                If ComboBox1.Text = "SINGOLO SOCIO" Then ComboBox2.Items.Add(rst("CodiceSocio") & "*" & rst("NomeSocio")) Else ListBox1.Items.Add(rst("CodiceSocio") & "*" & rst("NomeSocio"))
             Loop
             ConnessioneS.Close()
         End If
