@@ -34,6 +34,7 @@ Public Class ListaFreg
         Cercacontrmese()
         ConnessioneS.Close()
         Label51.Text = DsAtt
+        ATTIVITAS = DsAtt
         TextBox5.Text = NmIstr
         TextBox8.Text = Now.Date
 
