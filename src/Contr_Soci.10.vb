@@ -399,8 +399,8 @@ Partial Public Class Contr_Soci
 
 
     ''' <summary>
-    ''' The card fee is 2% of the amount. For 150.60 the fee is 3.01 and the total 153.61, but
-    ''' TextBox13 gets Int(total), shown as 153.00. Label58 keeps the full 153.61. The amount before
+    ''' The card fee is 2% of the amount. For 150.60 the fee is 3.01 and the total 153.61, shown
+    ''' in TextBox13 and kept in Label58. The amount before
     ''' the fee is saved in ContributoAttivo so unchecking can restore it.
     ''' </summary>
     Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
@@ -418,11 +418,11 @@ Partial Public Class Contr_Soci
 
             cifra = 0
 
-            cifra = Val(TextBox13.Text) + Label57.Text
+            cifra = CSng(TextBox13.Text) + Label57.Text
 
             Label58.Text = Format(cifra, "##,##0.00")
 
-            TextBox13.Text = Format(Int(cifra), "##,##0.00")
+            TextBox13.Text = Format(cifra, "##,##0.00")
 
             Label13.Text = NumeroInLettere(TextBox13.Text)
 

@@ -202,10 +202,9 @@ Partial Public Class Contr_Soci
 
                         If docMov = "Pos" Then
                             cifra = 0
-                            ' Int drops the decimals of TotPos before the fee is taken off; with
-                            ' TotPos 101.70 and AdPos 1.70 the ledger amount is 101 - 1.70 =
-                            ' 99.30.
-                            cifra = Int(TotPos) - AdPos
+                            ' The fee is taken off the total paid; with TotPos 101.70 and AdPos
+                            ' 1.70 the ledger amount is 100.00.
+                            cifra = CSng(TotPos) - AdPos
                             tx13dif = Format(cifra, "##,##0.00")
                         Else
                             tx13dif = ImMov

@@ -252,7 +252,7 @@ Partial Public Class Frequenze
 
         ' Amount due is the fee minus the centre contribution. For example, 30.00 less 5.00 gives
         ' 25.00.
-        cifra = (Val(TextBox11.Text) - Val(TextBox21.Text))
+        cifra = (CSng(TextBox11.Text) - CSng(TextBox21.Text))
         TextBox11.Text = Format(cifra, "##,##0.00")
         Label17.Text = NumeroInLettere(TextBox11.Text)
         Azione = "NUOVO"
@@ -353,9 +353,9 @@ Partial Public Class Frequenze
 
             ' The extra cost is added only for the row whose activity code equals CdAtt.
             If CodAtt = CdAtt Then
-                SommaMese = Val(TextBox11.Text) + Val(CostMagg)
+                SommaMese = CSng(TextBox11.Text) + Val(CostMagg)
             Else
-                SommaMese = Val(TextBox11.Text)
+                SommaMese = CSng(TextBox11.Text)
             End If
 
             TextBox11.Text = Format(SommaMese, "##,##0.00")

@@ -228,7 +228,7 @@ Partial Public Class Frequenze
     ''' A changed monthly cost gives the amount due again: cost less the centre contribution.
     ''' </summary>
     Private Sub TextBox23_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox23.Validated
-        cifra = Val(TextBox23.Text) - Val(TextBox21.Text)
+        cifra = CSng(TextBox23.Text) - CSng(TextBox21.Text)
         TextBox11.Text = Format(cifra, "##,##0.00")
         Label17.Text = NumeroInLettere(TextBox11.Text)
     End Sub

@@ -141,37 +141,37 @@ Partial Module ModuloStampe
                 xlApp.ActiveCell.FormulaR1C1 = Col1(1)
                 xlApp.Cells(RigaOrig, 3).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(3)
-                ' These totals run over all pages, not per page. Val adds 0 for an empty or
-                ' non-numeric field.
-                ImportoPartMese(1) = Val(ImportoPartMese(1)) + Val(Col1(3))
+                ' These totals run over all pages, not per page. CSng reads the cents; an empty
+                ' field raises an error, so On Error Resume Next skips the line and adds nothing.
+                ImportoPartMese(1) = Val(ImportoPartMese(1)) + CSng(Col1(3))
 
                 xlApp.Cells(RigaOrig, 4).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(4)
-                ImportoPartMese(2) = Val(ImportoPartMese(2)) + Val(Col1(4))
+                ImportoPartMese(2) = Val(ImportoPartMese(2)) + CSng(Col1(4))
 
                 xlApp.Cells(RigaOrig, 5).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(5)
-                ImportoPartMese(3) = Val(ImportoPartMese(3)) + Val(Col1(5))
+                ImportoPartMese(3) = Val(ImportoPartMese(3)) + CSng(Col1(5))
 
                 xlApp.Cells(RigaOrig, 6).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(6)
-                ImportoPartMese(4) = Val(ImportoPartMese(4)) + Val(Col1(6))
+                ImportoPartMese(4) = Val(ImportoPartMese(4)) + CSng(Col1(6))
 
                 xlApp.Cells(RigaOrig, 7).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(7)
-                ImportoPartMese(5) = Val(ImportoPartMese(5)) + Val(Col1(7))
+                ImportoPartMese(5) = Val(ImportoPartMese(5)) + CSng(Col1(7))
 
                 xlApp.Cells(RigaOrig, 8).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(8)
-                ImportoPartMese(6) = Val(ImportoPartMese(6)) + Val(Col1(8))
+                ImportoPartMese(6) = Val(ImportoPartMese(6)) + CSng(Col1(8))
 
                 xlApp.Cells(RigaOrig, 9).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(9)
-                ImportoPartMese(7) = Val(ImportoPartMese(7)) + Val(Col1(9))
+                ImportoPartMese(7) = Val(ImportoPartMese(7)) + CSng(Col1(9))
 
                 xlApp.Cells(RigaOrig, 10).Select()
                 xlApp.ActiveCell.FormulaR1C1 = Col1(10)
-                ImportoPartMese(8) = Val(ImportoPartMese(8)) + Val(Col1(10))
+                ImportoPartMese(8) = Val(ImportoPartMese(8)) + CSng(Col1(10))
 
                 col = col + 1
                 RigaOrig = RigaOrig + 1

@@ -187,12 +187,11 @@ Partial Module ModuloStampe
                     VettCella(13) = " -  Tessera n° " + Contr_Soci.TextBox7.Text + "/" + Contr_Soci.TextBox35.Text + ", SOCIO DEL CENTRO, PER  " + Contr_Soci.TextBox10.Text
                     If Contr_Soci.RadioButton6.Checked = True Then
                         If docMov = "Pos" Then
-                            ' Int drops the cents before formatting, so a charge of 1.50 prints as
-                            ' 1.00 (with the regional separators). The results are stored back
-                            ' into SpePos and TotPos as text, and the lower copy reuses them, so
-                            ' the upper copy must be filled first.
-                            SpePos = Format((Int(SpePos)), "##,##0.00")
-                            TotPos = Format((Int(TotPos)), "##,##0.00")
+                            ' The results are stored back into SpePos and TotPos as text (with the
+                            ' regional separators), and the lower copy reuses them, so the upper
+                            ' copy must be filled first.
+                            SpePos = Format((CSng(SpePos)), "##,##0.00")
+                            TotPos = Format((CSng(TotPos)), "##,##0.00")
                             VettCella(14) = " L'importo è stato pagato tramite : " + docMov + " (Addebito banca € " & SpePos & " per un Totale di € " & TotPos & ")"
                         Else
                             VettCella(14) = " L'importo è stato pagato tramite : " + docMov
@@ -217,8 +216,8 @@ Partial Module ModuloStampe
                     VettCella(13) = "FREQUENTATORE DEL CENTRO, PER  " + Contr_Soci.TextBox10.Text
                     If Contr_Soci.RadioButton6.Checked = True Then
                         If docMov = "Pos" Then
-                            SpePos = Format((Int(SpePos)), "##,##0.00")
-                            TotPos = Format((Int(TotPos)), "##,##0.00")
+                            SpePos = Format((CSng(SpePos)), "##,##0.00")
+                            TotPos = Format((CSng(TotPos)), "##,##0.00")
                             VettCella(14) = " L'importo è stato pagato tramite : " + docMov + " (Addebito banca € " & SpePos & " per un Totale di € " & TotPos & ")"
                         Else
                             VettCella(14) = " L'importo è stato pagato tramite : " + docMov
