@@ -226,6 +226,9 @@ Partial Public Class Contr_Soci
         End If
         nome = UCase(Trim(TextBox1.Text))
         If TextBox7.Text = "NONS" Then TrovaNomeNonSocio() Else trovanomesocio()
+        ' As a pick from the list does (outside an event's cancellation): a payment by bank also
+        ' writes the ContoCorrente row.
+        If TextBox7.Text <> "" And Azione <> "ANNULLA" Then Azione = "CONTRIBUTI"
     End Sub
 
     ''' <summary>

@@ -190,6 +190,19 @@ Public Class ActivitiesTests
         Assert.Equal({"0001|0004|50,00|A2E"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceSocioMov || '|' || Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota"))
     End Sub
 
+    ' A member found by typing the name and paid by transfer has the bank row too.
+    <Fact>
+    Public Sub PrenotazioneConBonificoNelContoCorrente()
+        Avvia()
+        Dim c = Gita()
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.RadioButton5)
+        Evento(c.SALVACLI)
+        Assert.Equal({"0004|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT MovimentoConto || '|' || ImpoertMovContoC FROM ContoCorrente"))
+    End Sub
+
     <Fact>
     Public Sub PrenotazioneRevocataConPenale()
         Avvia()
