@@ -46,6 +46,7 @@ Partial Module DataBase
 
         Next
         RigA = 0
+        soci = 0
         Totiscr = 0
         TotDon = 0
         TotUom = 0
