@@ -198,6 +198,7 @@ Partial Public Class Paginiz
         ' them.
         MENUPrincipale.Enabled = False
         AccessoMod.Visible = True
+        AccessoMod.BringToFront()
         MenuUtilita.Enabled = False
         AmminOper.pulisci_check()
 
@@ -209,6 +210,7 @@ Partial Public Class Paginiz
         TextBox16.Text = ""
         ' Goes back to the login panel with both input fields cleared.
         ACCESSO.Visible = True
+        ACCESSO.BringToFront()
         AccessoMod.Visible = False
     End Sub
     'NUOVO OPERATORE
