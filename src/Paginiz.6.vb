@@ -33,8 +33,8 @@ Partial Public Class Paginiz
         UserPrimo = Trim(UCase(TextBox14.Text))
         PassPrimo = TextBox13.Text
         ConfermaPassPrimo = TextBox12.Text
-        If UserPrimo = "" Or PassPrimo = "" Or PassPrimo <> ConfermaPassPrimo Then
-            MsgBox("Inserire User, Password e la stessa Password di Controllo", MsgBoxStyle.Exclamation, " PRIMO ACCESSO ")
+        If UserPrimo = "" Or PassPrimo = "" Or PassPrimo <> ConfermaPassPrimo Or Len(PassPrimo) <> 8 Or Not PassPrimo.All(AddressOf Char.IsLetterOrDigit) Or Not PassPrimo.Any(AddressOf Char.IsDigit) Or Not PassPrimo.Any(AddressOf Char.IsLetter) Then
+            MsgBox("Inserire User, Password di otto caratteri (Numeri e Lettere) e la stessa Password di Controllo", MsgBoxStyle.Exclamation, " PRIMO ACCESSO ")
             TextBox14.Focus()
             Exit Sub
         End If

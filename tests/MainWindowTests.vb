@@ -11,12 +11,12 @@ Public Class MainWindowTests
     End Sub
 
     ' First start as a new user: the centre in Personaliz, then the MASTER from the first-access panel.
-    Private Sub CentroEMaster()
+    Private Sub CentroEMaster(Optional password As String = "Segreta1")
         Dim pz = Maschere.Personaliz
         pz.TextBox1.Text = "CENTRO PROVA" : pz.TextBox2.Text = "VIA ROMA 1"
         Evento(pz.Button1)
         Evento(pz.Button2)
-        p.TextBox14.Text = "MARIO" : p.TextBox13.Text = "Segreta1" : p.TextBox12.Text = "Segreta1"
+        p.TextBox14.Text = "MARIO" : p.TextBox13.Text = password : p.TextBox12.Text = password
         Evento(p.Button59)
     End Sub
 
@@ -49,6 +49,19 @@ Public Class MainWindowTests
         Assert.Equal("MARIO", p.Label90.Text)
         Assert.True(p.Soci.Enabled And p.Contabil.Enabled And p.Utilita.Enabled And p.Documenti.Enabled)
         Assert.False(p.ACCESSOPRIMO.Visible Or p.ACCESSO.Visible)
+    End Sub
+
+    ' The first-access panel asks for eight characters, numbers and letters.
+    <Fact>
+    Public Sub PrimoAccessoRifiutaLaPasswordFuoriRegola()
+        CentroEMaster("abc")
+        For Each password In {"abcdefgh", "12345678", "Segreta12", "Segret_1"}
+            p.TextBox13.Text = password : p.TextBox12.Text = password
+            Evento(p.Button59)
+        Next
+        Assert.Equal(5, TestEnv.Messaggi.Where(Function(m) m.Contains("otto caratteri")).Count())
+        Assert.Empty(TestEnv.Leggi("Gestione_Utenti.mdb", "SELECT Username FROM Utenti"))
+        Assert.True(p.ACCESSOPRIMO.Visible)
     End Sub
 
     <Fact>
