@@ -53,10 +53,9 @@ Public Class CambiaIndirizzo
         If dir Is Nothing Then
             Exit Sub
         End If
-        ' Disco holds the drive name, which already ends in "\", so "C:\" plus "Dati" gives
-        ' "C:\Dati\".
-        CartNuova = Disco + dir.ToString + "\"
-        TextBox2.Text = Disco + dir.ToString + "\"
+        ' The folder's full path plus "\", e.g. "C:\Dati\" (under Mono "/elsavo\").
+        CartNuova = dir.FullName + "\"
+        TextBox2.Text = dir.FullName + "\"
         For Each Cartsotto In dir.GetDirectories()
 
             ListBox1.Items.Add(Cartsotto)
@@ -72,8 +71,8 @@ Public Class CambiaIndirizzo
         End If
         ' CartNuova comes from the folder list, so a folder must be picked before a subfolder,
         ' e.g. "C:\Dati\" plus "Soci" gives "C:\Dati\Soci\".
-        Cart1Nuova = CartNuova + sott.ToString + "\"
-        TextBox2.Text = CartNuova + sott.ToString + "\"
+        Cart1Nuova = CartNuova + sott.Name + "\"
+        TextBox2.Text = CartNuova + sott.Name + "\"
     End Sub
 
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
@@ -90,9 +89,8 @@ Public Class CambiaIndirizzo
             Exit Sub
         End If
 
-        CartellaOrig = TextBox1.Text
         FILE = "\indirizzo_dati.txt"
-        ' The old address file is looked up in the path shown at load.
+        ' The address file is the one the start read (CartellaOrig, set by ControlloIndirizzoDati).
         fullPath = CartellaOrig & FILE
         If Not IO.File.Exists(fullPath) Then
             MessageBox.Show("Il fiale non esiste!")
@@ -100,7 +98,7 @@ Public Class CambiaIndirizzo
             IO.File.Delete(fullPath)
         End If
 
-        If Dir(percorso, vbDirectory) = "" Then
+        If Not IO.Directory.Exists(percorso) Then
             MkDir(percorso)
         End If
 

@@ -109,6 +109,7 @@ Partial Module Module1
                 fullPath = CartellaOrig & FILE
             Else
                 fullPath = percorso & FILE
+                CartellaOrig = percorso
             End If
 
             Paginiz.Label23.Text = fullPath
@@ -141,7 +142,7 @@ Partial Module Module1
             If (Mid(percorso, 4, 5)) = "Users" Then
                 percorso = indirizzo
             Else
-                percorso = elem(0) & "\" & elem(1)
+                percorso = Left(linea, InStrRev(linea, "\archivio\") - 1)
             End If
             Do While Not linea Is Nothing
                 linee.Add(linea) ' aggiungo la linea letta alla List(Of String)

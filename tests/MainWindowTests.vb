@@ -178,6 +178,27 @@ Public Class MainWindowTests
         Next
     End Sub
 
+    ' SCEGLI CARTELLA DATI: the picker gives the path of the folder picked; an existing folder typed as the program
+    ' writes paths ("\tmp\...") is confirmed, and the centre personalized there is what the next start shows.
+    <Fact>
+    Public Sub CartellaDatiSceltaUsataAlProssimoAvvio()
+        CentroEMaster()
+        Dim cartella = percorso, parti = cartella.Split("/"c)
+        Directory.CreateDirectory(cartella & "/Nuova")
+        Evento(p.ScegliCartella)
+        Dim c = Maschere.CambiaIndirizzo
+        c.DriveList.SelectedItem = c.DriveList.Items.Cast(Of DriveInfo).First(Function(d) d.Name = "/")
+        c.FoldersList.SelectedItem = c.FoldersList.Items.Cast(Of DirectoryInfo).First(Function(d) d.Name = parti(1))
+        Assert.Equal("/" & parti(1) & "\", c.TextBox2.Text)
+        c.TextBox2.Text = cartella.Replace("/", "\") & "\Nuova"
+        Evento(c.Spunta)
+        Maschere.Personaliz.TextBox1.Text = "CENTRO NUOVO"
+        Evento(Maschere.Personaliz.Button1)
+        TestEnv.Avvia(cartella)
+        Assert.Equal(cartella & "/Nuova", percorso.Replace("\", "/"))
+        Assert.Equal("CENTRO NUOVO", Maschere.Paginiz.Label41.Text)
+    End Sub
+
     <Fact>
     Public Sub CreaLogoStampaScriveIlFileDelleStampe()
         CentroEMaster()

@@ -18,11 +18,11 @@ Friend Module TestEnv
         End Get
     End Property
 
-    ''' <summary>Starts the program on a new, empty folder, as a new user would (culture it-IT, as its own start sets).</summary>
-    Public Function Avvia() As String
+    ''' <summary>Starts the program on a new, empty folder (or again on the one given), as a new user would (culture it-IT, as its own start sets).</summary>
+    Public Function Avvia(Optional cartella As String = Nothing) As String
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("it-IT")
-        Dim cartella = Path.Combine(Path.GetTempPath(), "elsavo-test-" & Guid.NewGuid().ToString("N"))
+        If cartella Is Nothing Then cartella = Path.Combine(Path.GetTempPath(), "elsavo-test-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(cartella)
         Messaggi.Clear()
         Risposte.Clear()
