@@ -208,7 +208,7 @@ L0:
             ComboBox1.Text = "USCITA"
         End If
         If st = "E" Then
-            ComboBox1.Text = "ENTRATA"
+            ComboBox1.Text = "ENTRATA "
         End If
         ' Setting ComboBox1 can raise its event, which numbers TextBox6 as a new entry; the loaded number is put back.
         TextBox6.Text = numerox
@@ -450,7 +450,7 @@ L0:
             ComboBox1.Text = "USCITA"
         End If
         If st = "E" Then
-            ComboBox1.Text = "ENTRATA"
+            ComboBox1.Text = "ENTRATA "
         End If
         ' Setting ComboBox1 can raise its event, which numbers TextBox6 as a new entry; the loaded number is put back.
         TextBox6.Text = numerox

@@ -197,8 +197,9 @@ Public Class OfficeTests
         p.ComboBox1.SelectedIndex = 1
         Evento(p.SALVACLI, "Click")
         Assert.Empty(Righe(Connessione, "SELECT * From Protocolli"))
+        ' RICHIESTA comes in (ENTRATA), RISPOSTA goes out (USCITA); editing the incoming one keeps it incoming.
         For Each oggetto In {"RICHIESTA", "RISPOSTA"}
-            p.ComboBox1.SelectedIndex = 1
+            p.ComboBox1.SelectedIndex = If(oggetto = "RICHIESTA", 0, 1)
             p.TextBox3.Text = "COMUNE" : Evento(p.TextBox3, "Validated")
             p.TextBox4.Text = oggetto : Evento(p.TextBox4, "Validated")
             p.ComboBox2.SelectedIndex = 0
@@ -211,7 +212,7 @@ Public Class OfficeTests
         Dim prot = Righe(Connessione, "SELECT * From Protocolli Where AnnoProt=?", CStr(Now.Year))
         Assert.Equal({"001-" & aa, "002-" & aa}, prot.Select(Function(r) CStr(r("NumeroProt"))))
         Assert.Equal({"RICHIESTA DATI", "RISPOSTA"}, prot.Select(Function(r) CStr(r("OggettoProt"))))
-        Assert.All(prot, Sub(r) Assert.Equal("U", r("SituazioneProt")))
+        Assert.Equal({"E", "U"}, prot.Select(Function(r) CStr(r("SituazioneProt"))))
     End Sub
 
     <Fact>
