@@ -181,7 +181,7 @@ Partial Public Class Paginiz
         provenienza = "COMPLEANNI"
         controllo_compleanni()
         d = Now()
-        TITOLO.Text = " Prossimi Ccompleanni "
+        TITOLO.Text = " Prossimi Compleanni "
         TITOLO.Location = New System.Drawing.Point(15, 4)
         Compleanni.Location = New System.Drawing.Point(605, 140)
         Compleanni.Size = New System.Drawing.Point(367, 320)
@@ -278,7 +278,7 @@ Partial Public Class Paginiz
         ' Only an error in the lines below reaches label 7, which falls back to FotoEve.jpg in the
         ' logo folder and copies it in first if it is missing.
         On Error GoTo 7
-        TITOLO.Text = " Prossimi Ccompleanni "
+        TITOLO.Text = " Prossimi Compleanni "
         Compleanni.Height = 5415
         Compleanni.Left = 9000
         Compleanni.Top = 2160
