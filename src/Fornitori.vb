@@ -266,6 +266,7 @@ Public Class Fornitori
         HScrollBar1.Minimum = 1
         ' The range follows the count loaded by CARICA_FORNITORI.
         HScrollBar1.Maximum = TextBox1.Text
+        HScrollBar1.LargeChange = 1
         Dim i As Integer
         For i = 2 To 7
             Controls("TextBox" & i).Enabled = False
