@@ -11,12 +11,12 @@ Public Class MainWindowTests
     End Sub
 
     ' First start as a new user: the centre in Personaliz, then the MASTER from the first-access panel.
-    Private Sub CentroEMaster()
+    Private Sub CentroEMaster(Optional password As String = "Segreta1")
         Dim pz = Maschere.Personaliz
         pz.TextBox1.Text = "CENTRO PROVA" : pz.TextBox2.Text = "VIA ROMA 1"
         Evento(pz.Button1)
         Evento(pz.Button2)
-        p.TextBox14.Text = "MARIO" : p.TextBox13.Text = "Segreta1" : p.TextBox12.Text = "Segreta1"
+        p.TextBox14.Text = "MARIO" : p.TextBox13.Text = password : p.TextBox12.Text = password
         Evento(p.Button59)
     End Sub
 
@@ -49,6 +49,19 @@ Public Class MainWindowTests
         Assert.Equal("MARIO", p.Label90.Text)
         Assert.True(p.Soci.Enabled And p.Contabil.Enabled And p.Utilita.Enabled And p.Documenti.Enabled)
         Assert.False(p.ACCESSOPRIMO.Visible Or p.ACCESSO.Visible)
+    End Sub
+
+    ' The first-access panel asks for eight characters, numbers and letters.
+    <Fact>
+    Public Sub PrimoAccessoRifiutaLaPasswordFuoriRegola()
+        CentroEMaster("abc")
+        For Each password In {"abcdefgh", "12345678", "Segreta12", "Segret_1"}
+            p.TextBox13.Text = password : p.TextBox12.Text = password
+            Evento(p.Button59)
+        Next
+        Assert.Equal(5, TestEnv.Messaggi.Where(Function(m) m.Contains("otto caratteri")).Count())
+        Assert.Empty(TestEnv.Leggi("Gestione_Utenti.mdb", "SELECT Username FROM Utenti"))
+        Assert.True(p.ACCESSOPRIMO.Visible)
     End Sub
 
     <Fact>
@@ -163,6 +176,27 @@ Public Class MainWindowTests
             Next
             p.Show()
         Next
+    End Sub
+
+    ' SCEGLI CARTELLA DATI: the picker gives the path of the folder picked; an existing folder typed as the program
+    ' writes paths ("\tmp\...") is confirmed, and the centre personalized there is what the next start shows.
+    <Fact>
+    Public Sub CartellaDatiSceltaUsataAlProssimoAvvio()
+        CentroEMaster()
+        Dim cartella = percorso, parti = cartella.Split("/"c)
+        Directory.CreateDirectory(cartella & "/Nuova")
+        Evento(p.ScegliCartella)
+        Dim c = Maschere.CambiaIndirizzo
+        c.DriveList.SelectedItem = c.DriveList.Items.Cast(Of DriveInfo).First(Function(d) d.Name = "/")
+        c.FoldersList.SelectedItem = c.FoldersList.Items.Cast(Of DirectoryInfo).First(Function(d) d.Name = parti(1))
+        Assert.Equal("/" & parti(1) & "\", c.TextBox2.Text)
+        c.TextBox2.Text = cartella.Replace("/", "\") & "\Nuova"
+        Evento(c.Spunta)
+        Maschere.Personaliz.TextBox1.Text = "CENTRO NUOVO"
+        Evento(Maschere.Personaliz.Button1)
+        TestEnv.Avvia(cartella)
+        Assert.Equal(cartella & "/Nuova", percorso.Replace("\", "/"))
+        Assert.Equal("CENTRO NUOVO", Maschere.Paginiz.Label41.Text)
     End Sub
 
     <Fact>
