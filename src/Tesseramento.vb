@@ -85,7 +85,7 @@ Partial Public Class Tesserament
         ' The year advances by one for the renewal; an empty box becomes 1.
         TextBox9.Text = Val(TextBox9.Text) + 1
         TextBox15.Text = ""
-        nome = ""
+        nome = TextBox1.Text
         ControllaSocio()
 
         ' ControllaSocio sets Tesseram; "OK" ends here without pricing the card.

@@ -103,6 +103,22 @@ Public Class MembersTests
     End Sub
 
     <Fact>
+    Public Sub AnnoSeguenteControllatoPerIlSocio()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
+        Evento(t.SALVACLI, "Click")
+        t.ListBox1.SelectedItem = "ROSSI MARIO"
+        Evento(t.Button2, "Click")
+        Assert.Equal({"tessera non rinnovata per l'anno " & Now.Year + 1, "", "True"}, {t.Label1.Text, t.TextBox15.Text, t.RegTess.Visible.ToString()})
+        Evento(t.Button1, "Click")
+        Assert.Equal({"Socio già tesserato per l'anno " & Now.Year, "101"}, {t.Label1.Text, t.TextBox15.Text})
+        Evento(t.Button2, "Click")
+        Assert.Equal("tessera non rinnovata per l'anno " & Now.Year + 1, t.Label1.Text)
+    End Sub
+
+    <Fact>
     Public Sub NumeroTesseraGiaAssegnatoRifiutato()
         Avvia()
         NuovoSocio("ROSSI MARIO")
