@@ -71,7 +71,7 @@ Partial Public Class InsNomi
             provenienza = "VIA"
             Call leggisoc()
         End If
-        If TextBox3.Text <> "" Then
+        If TextBox4.Text <> "" Then
             If TextBox1.Text <> "" Then
                 Exit Sub
             End If
