@@ -166,6 +166,9 @@ sait:
                     NumElem = UBound(elem)
                     nnt = Trim(elem(0))
                     nome = Trim(elem(1))
+                    ' The card and its renewal date of this year, as the other lists carry them.
+                    CODICE = nnt : anno = Now.Year : NumTessAff = "" : ConnessioneS.Close() : ConnessioneS.Open()
+                    ElencoTessere.Controllo_Tesseramento() : ConnessioneS.Close() : DRinnovo = DataRinn
                     If nome = "-" Then
                         GoTo next_person
                     End If
