@@ -338,6 +338,7 @@ Partial Public Class Resocont
         evento.Visible = True
         Scelta.Visible = True
         Command10.Visible = True : Command11.Visible = True
+        TextBox6.Text = Format(d.Month, "00") & " - " & nmese(d.Month)
         ResocGruppiLineare()
     End Sub
 
@@ -512,7 +513,7 @@ Partial Public Class Resocont
             If UBound(elem) < 1 Then Exit Sub
             vocex = Trim(elem(1))
             ResocontoVoce()
-        ElseIf Label7.Text = "MENSILE" Then
+        ElseIf Label7.Text = "MENSILE" And InStr(MioDato, "|") > 0 Then
             singolo_mese()
         End If
     End Sub

@@ -203,7 +203,6 @@ Partial Class Resocont
         Me.ListBox1.Size = New System.Drawing.Size(970, 360)
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.Font = New System.Drawing.Font("Courier New", 8.25!)
-        Me.Controls.Add(Me.ListBox1)
         Me.ListBox2.Location = New System.Drawing.Point(530, 40)
         Me.ListBox2.Size = New System.Drawing.Size(430, 370)
         Me.ListBox2.Name = "ListBox2"
@@ -216,6 +215,7 @@ Partial Class Resocont
         Me.ListBox3.Font = New System.Drawing.Font("Courier New", 8.25!)
         Me.ListBox3.Visible = False
         Me.Controls.Add(Me.ListBox3)
+        Me.Controls.Add(Me.ListBox1)
         Me.RifAnno.Location = New System.Drawing.Point(10, 410)
         Me.RifAnno.Size = New System.Drawing.Size(230, 60)
         Me.RifAnno.Name = "RifAnno"

@@ -140,6 +140,26 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
+    Public Sub J8_MensileEGruppiConIlDettaglioDavanti()
+        Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Dim r = Maschere.Resocont
+        Clic(r, "Command4_Click")
+        Dim righe = r.ListBox1.Items.Cast(Of String).ToList()
+        r.ListBox1.SelectedIndex = righe.FindIndex(Function(l) Not l.Contains("|"))
+        Evento(r.ListBox1)
+        r.ListBox1.SelectedIndex = righe.FindIndex(Function(l) l.Contains(nmese(Now.Month)))
+        Evento(r.ListBox1)
+        Assert.True(r.ListBox2.Visible)
+        Assert.True(r.Controls.GetChildIndex(r.ListBox2) < r.Controls.GetChildIndex(r.ListBox1) And r.Controls.GetChildIndex(r.ListBox3) < r.Controls.GetChildIndex(r.ListBox1))
+        Clic(r, "Command3_Click")
+        For Each b In {r.RadioButton7, r.RadioButton3, r.RadioButton2}
+            Evento(b)
+        Next
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Incasso BAR"))
+    End Sub
+
+    <Fact>
     Public Sub J9_ResocontoGiornalieroCancellaUnMovimento()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton3)
