@@ -49,7 +49,7 @@ Partial Public Class Frequenze
     ''' <summary>
     ''' Lists the fees of the season: the member's rows go to ListBox1 as
     ''' "n-card-activity-code-month-amount", TextBox20 gets the number of rows of the season. It also
-    ''' reads the member's card activities into Attiviti(1..5).
+    ''' reads the member's card activities into Attiviti(1..5) and its affiliation number into TextBox14.
     ''' </summary>
     Sub controlla_freguenz()
         SocioAtt = TextBox7.Text
@@ -79,8 +79,9 @@ Partial Public Class Frequenze
         ConnessioneS.Open()
         Comt.Connection = ConnessioneS
         rst1 = Comt.ExecuteReader
-        Attiviti(1) = "" : Attiviti(2) = "" : Attiviti(3) = "" : Attiviti(4) = "" : Attiviti(5) = ""
+        Attiviti(1) = "" : Attiviti(2) = "" : Attiviti(3) = "" : Attiviti(4) = "" : Attiviti(5) = "" : TextBox14.Text = ""
         While rst1.Read
+            TextBox14.Text = rst1.Item("TesseraAff")
             Attiviti(1) = rst1.Item("AttPiscina")
             Attiviti(2) = rst1.Item("AttPalestra")
             Attiviti(3) = rst1.Item("AttBallo")
