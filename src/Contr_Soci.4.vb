@@ -292,7 +292,7 @@ SALT2:
             End If
 
             Stampa.Visible = True
-            TextBox19.Text = G
+            TextBox19.Text = DatVersEve
 
             If capcli <> cap_Ce Then
                 If NumRegPriNot = "NO" Or NumRegPriNot = "-" Then CheckBox7.Checked = False

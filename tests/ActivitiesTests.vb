@@ -240,6 +240,23 @@ Public Class ActivitiesTests
     End Sub
 
     <Fact>
+    Public Sub RicevutaRistampataConLaDataDelVersamento()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        TestEnv.Scrivi("GITA.mdb", "UPDATE MovimentiEV SET DataVersamentoEV = '02/03/" & Now.Year & "'")
+        Evento(c.Button1, "Click")
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.Stampa, "Click")
+        c.ListBox3.SelectedIndex = 0
+        Evento(c.ListBox3, "Click")
+        Dim pagina = IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max())
+        Assert.Contains(" Li 02/03/" & Now.Year, pagina)
+    End Sub
+
+    <Fact>
     Public Sub RistampaSpentaSenzaLicenza()
         Avvia()
         StatoLice = "NOATTIVA"
