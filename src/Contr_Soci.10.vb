@@ -280,9 +280,12 @@ Partial Public Class Contr_Soci
                 ' NomeNonSocio instead of the members' table.
                 If CodClieEve = "NONS" Then
                     nome = NomeNonSoc
-                    Call TrovaNonSocio()
-                    nomecli = NomeNCli
-                    CodFisCli = CodfisNCli
+                    ' Name and tax code for the list only: TrovaNonSocio would write this person over
+                    ' the booking shown in the form (the refund's name, phone, tax code).
+                    Dim cmdN As New OleDbCommand("SELECT * From NonSoci Where NonSoci.NomeNSocio=?")
+                    cmdN.Parameters.AddWithValue("?", nome & "")
+                    ConnessioneS.Open() : cmdN.Connection = ConnessioneS : rst2 = cmdN.ExecuteReader
+                    nomecli = nome : CodFisCli = "" : While rst2.Read : CodFisCli = rst2("CodFisNSocio") : End While
                 Else
                     ConnessioneS.Open()
                     NumSoc = CodClieEve
