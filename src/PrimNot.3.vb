@@ -470,9 +470,11 @@ Partial Public Class PrimNot
             Connessione.Open()
             cmd.Connection = Connessione
             rst1 = cmd.ExecuteReader
+            RemoveHandler TextBox34.TextChanged, AddressOf TextBox34_TextChanged
             While rst1.Read
                 TextBox34.Text = rst1("NomeFornitore")
             End While
+            AddHandler TextBox34.TextChanged, AddressOf TextBox34_TextChanged
             Connessione.Close()
             Scontrino.Visible = True
             Exit Sub

@@ -68,6 +68,19 @@ Public Class AccountingTests
         Assert.Equal({"I001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
     End Sub
 
+    ' A cash expense with the shop's receipt opens again from the list with its supplier and receipt number.
+    <Fact>
+    Public Sub J2_MovimentoConScontrinoSiRiapreConIlFornitore()
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Dim p = Maschere.PrimNot
+        TestEnv.Risposte.Enqueue(DialogResult.Yes)
+        p.TextBox34.Text = "ZETA" : p.TextBox35.Text = "123"
+        Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3)
+        Clic(p, "Button1_Click")
+        p.ListBox2.SelectedIndex = 0
+        Assert.Equal({"ZETA", "123"}, {p.TextBox34.Text, p.TextBox35.Text})
+    End Sub
+
     <Fact>
     Public Sub J3_ControlloCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
