@@ -22,6 +22,7 @@ Partial Module Module1
         Dim I As Integer
         Dim col As Integer
         Dim rig As Integer
+        Dim Totale As Double
 
         ''DA VERIFICARE NON RICORDO PERCHE'
         Totale = 0
@@ -317,21 +318,21 @@ Partial Module Module1
                 ' into no column, so it can differ from the column totals.
                 Totale = Totale + ImMov
                 If docMov = "Contanti" Then
-                    entramese(1) = Val(entramese(1)) + Val(ImMov)
-                    EntrTot(nvt, 1) = EntrTot(nvt, 1) + Val(ImMov)
+                    entramese(1) = CSng(entramese(1)) + CSng(ImMov)
+                    EntrTot(nvt, 1) = EntrTot(nvt, 1) + CSng(ImMov)
 
 
                 ElseIf docMov = "Bonifico" Then
 
 
-                    entramese(2) = Val(entramese(2)) + Val(ImMov)
-                    EntrTot(nvt, 2) = EntrTot(nvt, 2) + Val(ImMov)
+                    entramese(2) = CSng(entramese(2)) + CSng(ImMov)
+                    EntrTot(nvt, 2) = EntrTot(nvt, 2) + CSng(ImMov)
 
 
                 ElseIf docMov = "Vers.Cont." Then
 
-                    entramese(3) = Val(entramese(3)) + Val(ImMov)
-                    EntrTot(nvt, 3) = EntrTot(nvt, 3) + Val(ImMov)
+                    entramese(3) = CSng(entramese(3)) + CSng(ImMov)
+                    EntrTot(nvt, 3) = EntrTot(nvt, 3) + CSng(ImMov)
 
                 End If
 
@@ -343,25 +344,25 @@ Partial Module Module1
                 Totale = Totale - ImMov
                 If docMov = "Contanti" Then
 
-                    usciemese(4) = Val(usciemese(4)) + Val(ImMov)
-                    UsciTot(nvt, 4) = UsciTot(nvt, 4) + Val(ImMov)
+                    usciemese(4) = CSng(usciemese(4)) + CSng(ImMov)
+                    UsciTot(nvt, 4) = UsciTot(nvt, 4) + CSng(ImMov)
 
 
                 ElseIf docMov = "Bonifico" Or docMov = "Carta Credito" Then
 
 
-                    usciemese(5) = Val(usciemese(5)) + Val(ImMov)
-                    UsciTot(nvt, 5) = UsciTot(nvt, 5) + Val(ImMov)
+                    usciemese(5) = CSng(usciemese(5)) + CSng(ImMov)
+                    UsciTot(nvt, 5) = UsciTot(nvt, 5) + CSng(ImMov)
 
                 ElseIf docMov = "Assegno" Then
 
-                    usciemese(6) = Val(usciemese(6)) + Val(ImMov)
-                    UsciTot(nvt, 6) = UsciTot(nvt, 6) + Val(ImMov)
+                    usciemese(6) = CSng(usciemese(6)) + CSng(ImMov)
+                    UsciTot(nvt, 6) = UsciTot(nvt, 6) + CSng(ImMov)
 
                 ElseIf docMov = "Vers.Cont." Then
 
-                    entramese(4) = Val(entramese(4)) + Val(ImMov)
-                    EntrTot(nvt, 4) = EntrTot(nvt, 4) + Val(ImMov)
+                    entramese(4) = CSng(entramese(4)) + CSng(ImMov)
+                    EntrTot(nvt, 4) = EntrTot(nvt, 4) + CSng(ImMov)
 
 
                 Else
@@ -442,7 +443,7 @@ Partial Module Module1
             liguidita(j) = Val(EntrTot(j, 2)) + Val(EntrTot(j, 3)) - (Val(UsciTot(j, 5)) + Val(UsciTot(j, 6)))
 
 
-            ResidMese(j) = Val(residuomese(j)) + Val(liguidita(j))
+            ResidMese(j) = CSng(residuomese(j)) + CSng(liguidita(j))
 
 
             ' Row 0 shows the carry-over instead of its own movements, so the TOTALI residuo
