@@ -21,7 +21,7 @@ Partial Module ModuloStampe
 
         XLSheet = XLBook.Worksheets("Foglio1")
         XLRow = 1
-        TotC = InsGruppiSpesa.TextBox3.Text
+        TotC = Val(InsGruppiSpesa.TextBox3.Text)
 
         Inizio = 1
         SaltoRiga = 1
