@@ -230,6 +230,7 @@ Partial Public Class SITUBAR
 
         ListBox1.Items.Clear()
         TextBox31.Text = ""
+        ComboBox1.SelectedIndex = -1 : ComboBox1.Visible = True
     End Sub
 
     Sub trovanomesocio()
@@ -397,6 +398,7 @@ Partial Public Class SITUBAR
     Private Sub VediElenco_Click(sender As System.Object, e As System.EventArgs) Handles VediElenco.Click, RadioButton6.Click, RadioButton7.Click
         Dim tot As Double = 0
         VisuRimb.Visible = True
+        VisuRimb.BringToFront()
         SituFatt.Visible = False
         Button5.Visible = True
         ListBox2.Items.Clear()
