@@ -16,6 +16,7 @@ Public Class TrasfPrimNota
     ''''TRASFERIMENTO PRIMA NOTA E CONTO CORRENTE DELL'ANNO IN ArchivioConteggi<anno>.mdb
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command1.Click
         CreaDbPrimNotaArch()
+        provenienza = "RESOCONTO" ' CreaDbPrimNotaArch sets "creazione" when it creates the archive
         Connessione.Close()
         Dim cmd As New OleDbCommand("SELECT * From PrimaNota Where PrimaNota.AnnoGestione=?")
         cmd.Parameters.AddWithValue("?", Trim(TextBox1.Text))

@@ -190,6 +190,7 @@ Public Class AccountingTests
         Clic(Maschere.TrasfPrimNota, "Command1_Click")
         Assert.Equal({"I001"}, TestEnv.Leggi("ArchivioConteggi" & Now.Year & ".mdb", "SELECT Movimento From PrimaNota"))
         Clic(Maschere.TrasfPrimNota, "USCITA_Click")
+        Assert.True(Maschere.Resocont.Visible)
         Clic(Maschere.Resocont, "Button1_Click")
         Assert.Equal(CStr(Now.Year), Maschere.RendicontoCassa.Label249.Text)
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
