@@ -47,7 +47,15 @@ Partial Public Class Resocont
         TextBox5.Text = CDate(DateTimePicker1.Text)
     End Sub
 
+    ''''UNA DATA SCRITTA A MANO SI CARICA UNA VOLTA, ALL'USCITA DALLA CASELLA
+    Private Sub TextBox5_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.Validated
+        If Not TextBox5.Modified Then Exit Sub
+        TextBox5.Modified = False
+        TextBox5_TextChanged(sender, e)
+    End Sub
+
     Private Sub TextBox5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox5.TextChanged
+        If TextBox5.Modified Then Exit Sub
         da = TextBox5.Text
         LannoA = "NO"
         TextBox2.Text = da.Year
