@@ -146,9 +146,7 @@ Partial Module ModuloStampe
                 .Selection.Font.Bold = True
 
                 .ActiveCell.FormulaR1C1 = Impor
-                ' Val reads only a leading number with a period as decimal separator, so "12.50"
-                ' adds 12.5 but "12,50" adds 12.
-                importomaster = importomaster + Val(Impor)
+                importomaster = importomaster + CSng(Impor)
 
                 cont7 = cont7 + 1
                 ' The progressive number is not reset at a page break, so numbering continues
