@@ -26,7 +26,7 @@ Public Class VisuScadenzario
         Connessione.Close()
         TextBox5.Text = ListBox1.Items.Count
         TextBox2.Text = Format(tot, "##,##0.00")
-        messaggioostampa = "ELENCO FATTURE ANNO " & TextBox6.Text
+        messaggioostampa = "ELENCO FATTURE ANNO " & TextBox6.Text & " "
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
@@ -44,7 +44,7 @@ Public Class VisuScadenzario
         TextBox5.Text = Rigal2
         TextBox2.Text = Format(tot, "##,##0.00")
         ListBox2.Visible = True
-        messaggioostampa = "ELENCO FATTURE " & ComboBox1.SelectedItem & " ANNO " & TextBox6.Text
+        messaggioostampa = "ELENCO FATTURE " & ComboBox1.SelectedItem & " ANNO " & TextBox6.Text & " "
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
