@@ -68,6 +68,19 @@ Public Class AccountingTests
         Assert.Equal({"I001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
     End Sub
 
+    ' A cash expense with the shop's receipt opens again from the list with its supplier and receipt number.
+    <Fact>
+    Public Sub J2_MovimentoConScontrinoSiRiapreConIlFornitore()
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Dim p = Maschere.PrimNot
+        TestEnv.Risposte.Enqueue(DialogResult.Yes)
+        p.TextBox34.Text = "ZETA" : p.TextBox35.Text = "123"
+        Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3)
+        Clic(p, "Button1_Click")
+        p.ListBox2.SelectedIndex = 0
+        Assert.Equal({"ZETA", "123"}, {p.TextBox34.Text, p.TextBox35.Text})
+    End Sub
+
     <Fact>
     Public Sub J3_ControlloCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
@@ -139,6 +152,21 @@ Public Class AccountingTests
         Assert.Contains(r.ListBox2.Items.Cast(Of String), Function(l) l.Contains("TOTALE") And l.Contains("100,00"))
     End Sub
 
+    ' The monthly report keeps the cents in December's cash and transfer expenses and in the balances.
+    <Fact>
+    Public Sub J8_ResocontoMensileConICentesimi()
+        Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
+        Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3, dic)
+        Registra("Francobolli", "Gestione Centro", "25", p.RadioButton3, dic)
+        Registra("Francobolli", "Gestione Centro", "200", p.RadioButton5, dic, "1,50")
+        Registra("Francobolli", "Gestione Centro", "16", p.RadioButton5, dic)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Dim r = Maschere.Resocont
+        Clic(r, "Command4_Click")
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 37,50 |") And l.Contains(" 217,50 |") And l.Contains(" -255,00 |"))
+        Assert.Equal({"-255,00", "-37,50"}, {r.TextBox13.Text, r.TextBox10.Text})
+    End Sub
+
     <Fact>
     Public Sub J8_MensileEGruppiConIlDettaglioDavanti()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
@@ -182,6 +210,7 @@ Public Class AccountingTests
         Clic(Maschere.TrasfPrimNota, "Command1_Click")
         Assert.Equal({"I001"}, TestEnv.Leggi("ArchivioConteggi" & Now.Year & ".mdb", "SELECT Movimento From PrimaNota"))
         Clic(Maschere.TrasfPrimNota, "USCITA_Click")
+        Assert.True(Maschere.Resocont.Visible)
         Clic(Maschere.Resocont, "Button1_Click")
         Assert.Equal(CStr(Now.Year), Maschere.RendicontoCassa.Label249.Text)
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
