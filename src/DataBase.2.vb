@@ -71,10 +71,10 @@ Partial Module DataBase
         anog = oggi.Year
         ' Padding to two digits keeps MMDD comparable as a number, so 7 March becomes "0307".
         Do While Len(Trim(meo)) < 2
-            meo = "0" + meo
+            meo = "0" & meo
         Loop
         Do While Len(Trim(gio)) < 2
-            gio = "0" + gio
+            gio = "0" & gio
         Loop
         datacontr1 = meo + gio
         dopo = datadopo
@@ -82,10 +82,10 @@ Partial Module DataBase
         med = dopo.Month
         ando = dopo.Year
         Do While Len(Trim(med)) < 2
-            med = "0" + med
+            med = "0" & med
         Loop
         Do While Len(Trim(gid)) < 2
-            gid = "0" + gid
+            gid = "0" & gid
         Loop
         datacontr2 = med + gid
         If anog < ando Then
@@ -122,10 +122,10 @@ Partial Module DataBase
             men = ipo.Month
             anna = ipo.Year
             Do While Len(Trim(gin)) < 2
-                gin = "0" + gin
+                gin = "0" & gin
             Loop
             Do While Len(Trim(men)) < 2
-                men = "0" + men
+                men = "0" & men
             Loop
             datanasci = men + gin
             ' Birthdays up to 13 January (MMDD below 0114) get the month shifted by 12, so 5
