@@ -119,18 +119,19 @@ Partial Public Class InsNomi
         ' A failing image load jumps to label 2, skipping the remaining logo loads but still
         ' filling the centre details.
         On Error GoTo 2
-        Width = 1000
-        Height = 700
+        ' Not smaller than the form as scaled to its font (Times New Roman measures wider under Mono).
+        Width = Math.Max(1000, Width)
+        Height = Math.Max(700, Height)
 
         ' Dir returns an empty string for a missing file, so the built-in logo is used instead.
         If Dir(cartel) <> "" Then
-            Logo1.Image = Image.FromFile(cartel)
+            Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo1.Image = My.Resources.LogoCentro
         End If
 
         If Dir(carte1) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If
@@ -144,7 +145,7 @@ Partial Public Class InsNomi
         TextBox1.Focus()
         PictureBox1.Image = My.Resources.IconaBaseV
         If Dir(carte2) <> "" Then
-            PictureBox2.Image = Image.FromFile(carte2)
+            PictureBox2.Image = Image.FromFile(Replace(carte2, "\", IO.Path.DirectorySeparatorChar))
         Else
             PictureBox2.Image = My.Resources.IconaBaseV
         End If
