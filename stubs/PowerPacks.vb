@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (Visual Basic Power Packs), which is not available here.
-' Only the members the form designers use: a ShapeContainer control that draws its lines and rectangles.
+' Only the members the form designers use: a ShapeContainer that draws its lines and rectangles on its parent.
 Imports System.Drawing.Drawing2D
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks
@@ -24,7 +24,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             End Get
             Set(value As Boolean)
                 _visible = value
-                If Holder IsNot Nothing Then Holder.Invalidate()
+                If Holder IsNot Nothing Then Holder.Redraw()
             End Set
         End Property
 
@@ -83,31 +83,43 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 s.Holder = _owner
                 Add(s)
             Next
-            _owner.Invalidate()
+            _owner.Redraw()
         End Sub
     End Class
 
-    ''' <summary>A transparent control kept behind its siblings that draws the shapes it holds.</summary>
+    ''' <summary>
+    ''' A hidden control (no window of its own, so it covers none of its siblings) that draws the shapes it holds
+    ''' on its parent's surface, behind all the parent's controls, whenever they were added.
+    ''' </summary>
     Public Class ShapeContainer
         Inherits Control
+        Private _parent As Control
         Public ReadOnly Property Shapes As ShapeCollection
 
         Public Sub New()
             Shapes = New ShapeCollection(Me)
-            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            BackColor = Color.Transparent
+            Visible = False
+        End Sub
+
+        Friend Sub Redraw()
+            If _parent IsNot Nothing Then _parent.Invalidate(Bounds)
         End Sub
 
         Protected Overrides Sub OnParentChanged(e As EventArgs)
             MyBase.OnParentChanged(e)
-            If Parent IsNot Nothing Then SendToBack()
+            If _parent IsNot Nothing Then RemoveHandler _parent.Paint, AddressOf DrawShapes
+            _parent = Parent
+            If _parent IsNot Nothing Then AddHandler _parent.Paint, AddressOf DrawShapes
         End Sub
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
+        Private Sub DrawShapes(sender As Object, e As PaintEventArgs)
+            Dim state = e.Graphics.Save()
+            e.Graphics.TranslateTransform(Left, Top)
+            e.Graphics.IntersectClip(New Rectangle(Point.Empty, Size))
             For Each s In Shapes
                 If s.Visible Then s.Draw(e.Graphics)
             Next
+            e.Graphics.Restore(state)
         End Sub
     End Class
 End Namespace
