@@ -14,7 +14,7 @@ Partial Public Class Contr_Soci
         ' instead.
         If Dir(strFileF) <> "" Then
             ' Il percorso esiste.
-            Me.EVENTOSCELTO.Image = Image.FromFile(strFileF)
+            Me.EVENTOSCELTO.Image = Image.FromFile(Replace(strFileF, "\", IO.Path.DirectorySeparatorChar))
         Else
             ' Il percorso non esiste.
             Me.EVENTOSCELTO.Image = My.Resources.Resources.FotoEve

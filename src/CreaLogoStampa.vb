@@ -8,7 +8,7 @@ Public Class CreaLogoStampa
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The centre logo with the two lines beside it, saved as LogoStampa.jpg, the header of the prints.
         Dim logo As Image
-        If Dir(cartelloghi & "\Logo.jpg") <> "" Then logo = Image.FromFile(cartelloghi & "\Logo.jpg") Else logo = My.Resources.LogoCentro
+        If Dir(cartelloghi & "\logo.jpg") <> "" Then logo = Image.FromFile(Replace(cartelloghi & "\logo.jpg", "\", IO.Path.DirectorySeparatorChar)) Else logo = My.Resources.LogoCentro
         Dim immagine As New Bitmap(1000, 200)
         Using g As Graphics = Graphics.FromImage(immagine)
             g.Clear(Color.White)
@@ -17,7 +17,7 @@ Public Class CreaLogoStampa
             g.DrawString(TextBox2.Text, New Font("Arial", 24), Brushes.Black, 220, 110)
         End Using
         logo.Dispose()
-        immagine.Save(cartelloghi & "\LogoStampa.jpg", Imaging.ImageFormat.Jpeg)
+        immagine.Save(Replace(cartelloghi & "\LogoStampa.jpg", "\", IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Jpeg)
         PictureBox1.Image = immagine
         MsgBox("Logo per le stampe creato: " & cartelloghi & "\LogoStampa.jpg", MsgBoxStyle.Information, "CREA LOGO STAMPA")
     End Sub

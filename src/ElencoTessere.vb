@@ -136,9 +136,9 @@ Partial Public Class ElencoTessere
         Me.Height = 730
         ' Dir returns an empty string when the file does not exist, so the built-in LogoCentro is
         ' used instead.
-        If Dir(cartel, vbNormal) <> "" Then Logo1.Image = Image.FromFile(cartel) Else Logo1.Image = My.Resources.LogoCentro
+        If Dir(cartel, vbNormal) <> "" Then Logo1.Image = Image.FromFile(Strings.Replace(cartel, "\", IO.Path.DirectorySeparatorChar)) Else Logo1.Image = My.Resources.LogoCentro
         If Dir(carte1, vbNormal) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Strings.Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If

@@ -16,12 +16,12 @@ Public Class Fornitori
         ' Dir$ returns an empty string when the file is missing, and the embedded logo is used
         ' instead.
         If Dir$(cartel, FileAttribute.Normal) <> "" Then
-            Logo1.Image = Image.FromFile(cartel)
+            Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo1.Image = My.Resources.LogoCentro
         End If
         If Dir$(carte1, FileAttribute.Normal) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If

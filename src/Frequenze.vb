@@ -81,12 +81,12 @@ l0:
         Me.Height = 700
         ' Each logo falls back to the built-in resource when its file is not found.
         If Dir(cartel, FileAttribute.Normal) <> "" Then
-            Logo1.Image = Image.FromFile(cartel)
+            Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo1.Image = My.Resources.LogoCentro
         End If
         If Dir(carte1, FileAttribute.Normal) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If

@@ -133,12 +133,12 @@ Partial Public Class GestTessAff
         ' Dir returns an empty string when the file is missing, so the logo falls back to the
         ' embedded resource.
         If Dir(cartel) <> "" Then
-            Logo1.Image = Image.FromFile(cartel)
+            Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo1.Image = My.Resources.LogoCentro
         End If
         If Dir(carte1) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If

@@ -162,12 +162,12 @@ TryAgain: On Error GoTo Riprova
 
         ' The photo path is the folder plus the trimmed member name plus ".bmp". If the file is
         ' missing, the error handler skips the partner photo and does not hide ListBox2.
-        PictureBox11.Image = Image.FromFile(CartelFoto & Trim(TextBox1.Text) & ".bmp")
+        PictureBox11.Image = Image.FromFile(Replace(CartelFoto & Trim(TextBox1.Text) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
 
 
         ' Only "-" counts as having no partner.
         If TextBox18.Text <> "-" Then
-            PictureBox1.Image = Image.FromFile(CartelFoto & Trim(TextBox18.Text) & ".bmp")
+            PictureBox1.Image = Image.FromFile(Replace(CartelFoto & Trim(TextBox18.Text) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
             NomConiu = TextBox18.Text
         End If
 

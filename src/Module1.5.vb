@@ -133,7 +133,7 @@ Partial Module Module1
                 If Dir(CartelFoto & Trim(nome) & ".bmp") <> "" Then
                     ' Image.FromFile keeps the file locked while the image is in use, so the photo
                     ' cannot be replaced while the card shows it.
-                    SchedaSocio.PictureBox1.Image = Image.FromFile(CartelFoto & Trim(nome) & ".bmp")
+                    SchedaSocio.PictureBox1.Image = Image.FromFile(Replace(CartelFoto & Trim(nome) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
                     foto = "SI"
                 End If
 
@@ -142,7 +142,7 @@ Partial Module Module1
             If Len(nome2) > 1 Then
                 foto1 = "NO"
                 If Dir(CartelFoto & Trim(nome2) & ".bmp") <> "" Then
-                    SchedaSocio.PictureBox2.Image = Image.FromFile(CartelFoto & Trim(nome2) & ".bmp")
+                    SchedaSocio.PictureBox2.Image = Image.FromFile(Replace(CartelFoto & Trim(nome2) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
                     foto1 = "SI"
                 Else
                     ' Only the partner falls back to the default icon; a member without a photo
@@ -221,9 +221,9 @@ Partial Module Module1
 32:     On Error GoTo 44
         nome = SchedaSocio.Label2.Text
         nome2 = SchedaSocio.Label25.Text
-        SchedaSocio.PictureBox1.Image = Image.FromFile(CartelFoto & Trim(nome) & ".bmp")
+        SchedaSocio.PictureBox1.Image = Image.FromFile(Replace(CartelFoto & Trim(nome) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
         Na = Val(nome2)
-        SchedaSocio.PictureBox2.Image = Image.FromFile(CartelFoto & Trim(nome2) & ".bmp")
+        SchedaSocio.PictureBox2.Image = Image.FromFile(Replace(CartelFoto & Trim(nome2) & ".bmp", "\", IO.Path.DirectorySeparatorChar))
 
 44:     If Azione = "SOCI" Then
             InsNomi.Hide()

@@ -74,26 +74,26 @@ Partial Public Class Paginiz
     ''' </summary>
     Public Sub Legge_Icone()
         Dim Icona1 As Image, Icona2 As Image, FotoEvento As Image
-        cartel = cartelloghi & "\Logo.jpg"
-        carte1 = cartelloghi & "\LogoCom.jpg"
+        cartel = cartelloghi & "\logo.jpg"
+        carte1 = cartelloghi & "\logocom.jpg"
         carte2 = cartelloghi & "\IconaBase.jpg"         'carte2 immagine sul Pelvebex
         carte3 = cartelloghi & "\FotoEve.jpg"
         If Dir(cartel) <> "" Then
-            Icona1 = Image.FromFile(cartel)                 ' logo presente cartella immagini logo
+            Icona1 = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))                 ' logo presente cartella immagini logo
             Logo1.Image = Icona1
         Else
             Icona1 = My.Resources.LogoCentro
             Logo1.Image = Icona1
         End If
         If Dir(carte1) <> "" Then
-            Icona2 = Image.FromFile(carte1)                 ' logo presente cartella immagini logo
+            Icona2 = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))                 ' logo presente cartella immagini logo
             Logo2.Image = Icona2
         Else
             Icona2 = My.Resources.LogoCentro
             Logo2.Image = Icona2
         End If
         If Dir(carte3) <> "" Then
-            FotoEvento = Image.FromFile(carte3)
+            FotoEvento = Image.FromFile(Replace(carte3, "\", IO.Path.DirectorySeparatorChar))
             EventoPross.Image = FotoEvento
         Else
             FotoEvento = My.Resources.FotoEve                          ' carica immagine di default
@@ -298,7 +298,7 @@ Partial Public Class Paginiz
 7:
         If Dir(cartelloghi & "\FotoEve.jpg") = "" Then copiaeventi()
         PercorsoFile = cartelloghi & "\FotoEve.jpg"
-        EventoPross.Image = Image.FromFile(PercorsoFile)
+        EventoPross.Image = Image.FromFile(Replace(PercorsoFile, "\", IO.Path.DirectorySeparatorChar))
     End Sub
     Public Sub copiaeventi()
         ' A failed copy or image load jumps to label 1 and asks the user about eventi.jpg.
@@ -308,7 +308,7 @@ Partial Public Class Paginiz
         FileFinale = cartelloghi & "\FotoEve.jpg"
         FileCopy(FileName, FileFinale)
         PercorsoFile = cartelloghi & "\FotoEve.jpg"
-        EventoPross.Image = Image.FromFile(PercorsoFile)
+        EventoPross.Image = Image.FromFile(Replace(PercorsoFile, "\", IO.Path.DirectorySeparatorChar))
         Exit Sub
 1:
         risposta = MsgBox("Nel percorso " & Cartella & " il File eventi.jpg non si è trovato.  " & vbCr & " Vuoi inserire una immagine con nome eventi.jpg ? " & vbCr & "  ", MsgBoxStyle.YesNo, "CONTROLLO EVENTO")
@@ -384,7 +384,7 @@ Partial Public Class Paginiz
         ' If the logo file cannot be loaded, the customisation form still opens.
         On Error GoTo 1
         PercorsoFile = cartelloghi & "\iconabase2.jpg"
-        Logo3.Image = Image.FromFile(PercorsoFile)
+        Logo3.Image = Image.FromFile(Replace(PercorsoFile, "\", IO.Path.DirectorySeparatorChar))
 1:
         Personaliz.Show()
         ' The form is hidden, not closed, so its state stays in place while Personaliz is open.

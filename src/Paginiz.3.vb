@@ -340,7 +340,7 @@ tappo:
         provenienza = ""
         TITOLO.Text = "Prossimi Compleanni"
         controllo_compleanni()
-        Logo3.Image = Image.FromFile(cartelloghi & "\iconabase.jpg")
+        Logo3.Image = Image.FromFile(Replace(cartelloghi & "\iconabase.jpg", "\", IO.Path.DirectorySeparatorChar))
         Exit Sub
 errore:
 

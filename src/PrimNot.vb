@@ -68,8 +68,8 @@ Partial Public Class PrimNot
 
         ' Dir returns an empty string when the file is missing, so the embedded logo is used
         ' instead of failing on Image.FromFile.
-        If Dir(cartel) <> "" Then Logo1.Image = Image.FromFile(cartel) Else Logo1.Image = My.Resources.LogoCentro
-        If Dir(carte1) <> "" Then Logo2.Image = Image.FromFile(carte1) Else Logo2.Image = My.Resources.LogoCentro
+        If Dir(cartel) <> "" Then Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar)) Else Logo1.Image = My.Resources.LogoCentro
+        If Dir(carte1) <> "" Then Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar)) Else Logo2.Image = My.Resources.LogoCentro
 
 1:
         Label41.Text = NomeCentro

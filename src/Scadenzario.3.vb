@@ -16,12 +16,12 @@ Partial Public Class Scadenzario
         ' Dir returns an empty string when the file is missing; in that case the built-in logo is
         ' shown.
         If Dir(cartel) <> "" Then
-            Me.Logo1.Image = Image.FromFile(cartel)
+            Me.Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Me.Logo1.Image = My.Resources.LogoCentro
         End If
         If Dir(carte1) <> "" Then
-            Me.Logo2.Image = Image.FromFile(carte1)
+            Me.Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Me.Logo2.Image = My.Resources.LogoCentro
         End If

@@ -170,7 +170,10 @@ Public Class MainWindowTests
         CentroEMaster()
         Evento(p.Button56)
         Evento(Maschere.CreaLogoStampa.Button1)
-        Assert.True(IO.File.Exists(Path.Combine(percorso, "Logo-stampe", "LogoStampa.jpg")))
+        ' The logo made now (1000 wide), not the blank one the start put there.
+        Using logo = Drawing.Image.FromFile(Path.Combine(percorso, "Logo-stampe", "LogoStampa.jpg"))
+            Assert.Equal(1000, logo.Width)
+        End Using
     End Sub
 
     <Fact>

@@ -36,6 +36,9 @@ Public Class OfficeTests
         Assert.Equal("122,00", f("ImportoFattura"))
         Assert.Equal("0", f("Pagato"))
         Assert.Equal("1", s.TextBox5.Text)
+        ' The year's unpaid total is listed, and nothing of its group lies over the list.
+        Assert.Contains(Now.Year & " - 122,00", s.ListBox1.Items.Cast(Of String))
+        Assert.Empty(s.FattInsol.Controls.Cast(Of Control).TakeWhile(Function(c) c IsNot s.ListBox1).Where(Function(c) c.Visible And c.Bounds.IntersectsWith(s.ListBox1.Bounds)))
         ' The same number again is offered for editing, with the due date in TextBox20 and the invoice date in TextBox21.
         Evento(s.scrivi, "Click")
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
@@ -271,6 +274,22 @@ Public Class OfficeTests
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("il File esiste"))
         Assert.True(IO.File.Exists(copia))
         Assert.False(IO.File.Exists(Path.Combine(cartella, "Logo-stampe", "IconaBase-.jpg")))
+    End Sub
+
+    ' The event picture chosen is copied into the logo folder and loaded again by the start (Legge_Icone).
+    <Fact>
+    Public Sub J20_ImmagineEventoSceltaRicaricataAllAvvio()
+        Dim cartella = TestEnv.Avvia()
+        AttivoFlag12 = "SI"
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(Path.Combine(cartella, "gita.jpg"), Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Evento(Maschere.Paginiz.Button52, "Click")
+        Maschere.CaricaLoghi.TextBox1.Text = Path.Combine(cartella, "gita.jpg")
+        Evento(Maschere.CaricaLoghi.Immag_EVE, "Click")
+        Maschere.Paginiz.EventoPross.Image = Nothing
+        Maschere.Paginiz.Legge_Icone()
+        Assert.Equal(New Drawing.Size(40, 30), Maschere.Paginiz.EventoPross.Image.Size)
     End Sub
 
     <Fact>
