@@ -422,7 +422,7 @@ L0:
                 ' Image.FromFile keeps the file open while the image lives, and Paginiz shows
                 ' these files, so the old one has to be deleted by hand after leaving the program.
                 MsgBox("cancella manualmente il file, USCENDO DAL PROGRAMMA " & vbCr & " dalla cartella LOGHI-STAMPA eliminare il file " & filedachiude & "", MsgBoxStyle.Information, "")
-                Process.Start(cartelloghi)
+                CreateObject("Shell.Application").ShellExecute(cartelloghi)
             Else
                 Exit Sub
             End If

@@ -391,7 +391,7 @@ L0:
         End If
         TextBox8.Text = MioFile
         ' Opens the file with the program associated with its type.
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
 
     End Sub
 

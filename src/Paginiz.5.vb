@@ -90,44 +90,44 @@ L0:
 
     Private Sub Label26_Click(sender As System.Object, e As System.EventArgs) Handles Label26.Click
         MioFile = Label26.Text
-        ' The 3 becomes the argument string "3" for the program associated with the file.
-        Process.Start(MioFile, 3)
+        ' The shell opens the file with its associated program, or tells the user it is missing.
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label48_Click(sender As System.Object, e As System.EventArgs) Handles Label48.Click
         MioFile = Label48.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
 
     End Sub
 
     Private Sub Label50_Click(sender As System.Object, e As System.EventArgs) Handles Label50.Click
         MioFile = Label50.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label52_Click(sender As System.Object, e As System.EventArgs) Handles Label52.Click
         MioFile = Label52.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label61_Click(sender As System.Object, e As System.EventArgs) Handles Label61.Click
         MioFile = Label61.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label66_Click(sender As System.Object, e As System.EventArgs) Handles Label66.Click
         MioFile = Label66.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label92_Click(sender As System.Object, e As System.EventArgs) Handles Label92.Click
         MioFile = Label92.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label21_Click(sender As System.Object, e As System.EventArgs) Handles Label21.Click
         MioFile = Label21.Text
-        Process.Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Label76_Click(sender As System.Object, e As System.EventArgs) Handles Label76.Click

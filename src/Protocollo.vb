@@ -31,12 +31,12 @@ Public Class Protocollo
         Width = 1000
         Height = 700
         If Dir(cartel) <> "" Then
-            Logo1.Image = Image.FromFile(cartel)
+            Logo1.Image = Image.FromFile(Replace(cartel, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo1.Image = My.Resources.LogoCentro
         End If
         If Dir(carte1) <> "" Then
-            Logo2.Image = Image.FromFile(carte1)
+            Logo2.Image = Image.FromFile(Replace(carte1, "\", IO.Path.DirectorySeparatorChar))
         Else
             Logo2.Image = My.Resources.LogoCentro
         End If
@@ -176,7 +176,7 @@ L0:
         If Not File.Exists(MioFile) Then
             Exit Sub
         Else
-            Start(MioFile, 3)
+            CreateObject("Shell.Application").ShellExecute(MioFile)
         End If
     End Sub
 
@@ -466,7 +466,7 @@ L0:
         NomeFile = Replace(NomeFile, "/", "-")
         NomeFile = Replace(NomeFile, ".", "-")
         MioFile = CartelProt & NomeFile & ".pdf"
-        Start(MioFile, 3)
+        CreateObject("Shell.Application").ShellExecute(MioFile)
     End Sub
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command2.Click

@@ -221,13 +221,13 @@ Partial Public Class Scadenzario
             La = Replace(La, ".", "-")
             fullpath = Cartelpdf & La & ".pdf"
         End If
-        ' If provenienza is neither value, fullpath stays Nothing when Process.Start is called.
+        ' If provenienza is neither value, fullpath stays Nothing and the shell reports no such file.
         If provenienza = "DOCUMENTI" Then
             fullpath = Paginiz.TextBox8.Text
         End If
 
 
-        Process.Start(fullpath, 3)
+        CreateObject("Shell.Application").ShellExecute(fullpath)
     End Sub
 
     Private Sub schermo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles schermo.Click
