@@ -33,6 +33,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         End Function
 
         Friend MustOverride Sub Draw(g As Graphics)
+        Friend MustOverride Sub Scale(f As SizeF)
     End Class
 
     Public Class LineShape
@@ -46,6 +47,10 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Using p = MakePen()
                 g.DrawLine(p, X1, Y1, X2, Y2)
             End Using
+        End Sub
+
+        Friend Overrides Sub Scale(f As SizeF)
+            X1 = CInt(X1 * f.Width) : X2 = CInt(X2 * f.Width) : Y1 = CInt(Y1 * f.Height) : Y2 = CInt(Y2 * f.Height)
         End Sub
     End Class
 
@@ -67,6 +72,11 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Using p = MakePen()
                 g.DrawRectangle(p, r)
             End Using
+        End Sub
+
+        Friend Overrides Sub Scale(f As SizeF)
+            Location = New Point(CInt(Location.X * f.Width), CInt(Location.Y * f.Height))
+            Size = New Size(CInt(Size.Width * f.Width), CInt(Size.Height * f.Height))
         End Sub
     End Class
 
@@ -110,6 +120,14 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             If _parent IsNot Nothing Then RemoveHandler _parent.Paint, AddressOf DrawShapes
             _parent = Parent
             If _parent IsNot Nothing Then AddHandler _parent.Paint, AddressOf DrawShapes
+        End Sub
+
+        ' The shapes follow the form's scaling to its font, as the controls around them do.
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s In Shapes
+                s.Scale(factor)
+            Next
         End Sub
 
         Private Sub DrawShapes(sender As Object, e As PaintEventArgs)
