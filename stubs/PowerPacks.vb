@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft.VisualBasic.PowerPacks (Visual Basic Power Packs), which is not available here.
-' Only the members the form designers use: a ShapeContainer control that draws its lines and rectangles.
+' Only the members the form designers use: a ShapeContainer that draws its lines and rectangles on its parent.
 Imports System.Drawing.Drawing2D
 
 Namespace Global.Microsoft.VisualBasic.PowerPacks
@@ -24,7 +24,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             End Get
             Set(value As Boolean)
                 _visible = value
-                If Holder IsNot Nothing Then Holder.Invalidate()
+                If Holder IsNot Nothing Then Holder.Redraw()
             End Set
         End Property
 
@@ -33,6 +33,7 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
         End Function
 
         Friend MustOverride Sub Draw(g As Graphics)
+        Friend MustOverride Sub Scale(f As SizeF)
     End Class
 
     Public Class LineShape
@@ -46,6 +47,10 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
             Using p = MakePen()
                 g.DrawLine(p, X1, Y1, X2, Y2)
             End Using
+        End Sub
+
+        Friend Overrides Sub Scale(f As SizeF)
+            X1 = CInt(X1 * f.Width) : X2 = CInt(X2 * f.Width) : Y1 = CInt(Y1 * f.Height) : Y2 = CInt(Y2 * f.Height)
         End Sub
     End Class
 
@@ -68,6 +73,11 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 g.DrawRectangle(p, r)
             End Using
         End Sub
+
+        Friend Overrides Sub Scale(f As SizeF)
+            Location = New Point(CInt(Location.X * f.Width), CInt(Location.Y * f.Height))
+            Size = New Size(CInt(Size.Width * f.Width), CInt(Size.Height * f.Height))
+        End Sub
     End Class
 
     Public Class ShapeCollection
@@ -83,31 +93,51 @@ Namespace Global.Microsoft.VisualBasic.PowerPacks
                 s.Holder = _owner
                 Add(s)
             Next
-            _owner.Invalidate()
+            _owner.Redraw()
         End Sub
     End Class
 
-    ''' <summary>A transparent control kept behind its siblings that draws the shapes it holds.</summary>
+    ''' <summary>
+    ''' A hidden control (no window of its own, so it covers none of its siblings) that draws the shapes it holds
+    ''' on its parent's surface, behind all the parent's controls, whenever they were added.
+    ''' </summary>
     Public Class ShapeContainer
         Inherits Control
+        Private _parent As Control
         Public ReadOnly Property Shapes As ShapeCollection
 
         Public Sub New()
             Shapes = New ShapeCollection(Me)
-            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
-            BackColor = Color.Transparent
+            Visible = False
+        End Sub
+
+        Friend Sub Redraw()
+            If _parent IsNot Nothing Then _parent.Invalidate(Bounds)
         End Sub
 
         Protected Overrides Sub OnParentChanged(e As EventArgs)
             MyBase.OnParentChanged(e)
-            If Parent IsNot Nothing Then SendToBack()
+            If _parent IsNot Nothing Then RemoveHandler _parent.Paint, AddressOf DrawShapes
+            _parent = Parent
+            If _parent IsNot Nothing Then AddHandler _parent.Paint, AddressOf DrawShapes
         End Sub
 
-        Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
+        ' The shapes follow the form's scaling to its font, as the controls around them do.
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            For Each s In Shapes
+                s.Scale(factor)
+            Next
+        End Sub
+
+        Private Sub DrawShapes(sender As Object, e As PaintEventArgs)
+            Dim state = e.Graphics.Save()
+            e.Graphics.TranslateTransform(Left, Top)
+            e.Graphics.IntersectClip(New Rectangle(Point.Empty, Size))
             For Each s In Shapes
                 If s.Visible Then s.Draw(e.Graphics)
             Next
+            e.Graphics.Restore(state)
         End Sub
     End Class
 End Namespace
