@@ -306,8 +306,8 @@ Partial Module Module1
             End If
 
 
-            ' An amount whose Val is 0 is replaced by "0", so the sums below add nothing for it.
-            If Val(ImMov) = 0 Then
+            ' An amount that is no number is replaced by "0", so the sums below add nothing for it.
+            If Not IsNumeric(ImMov) Then
                 ImMov = "0"
             End If
 

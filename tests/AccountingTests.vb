@@ -152,7 +152,7 @@ Public Class AccountingTests
         Assert.Contains(r.ListBox2.Items.Cast(Of String), Function(l) l.Contains("TOTALE") And l.Contains("100,00"))
     End Sub
 
-    ' The monthly report keeps the cents in December's cash and transfer expenses and in the balances.
+    ' The monthly report keeps the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00.
     <Fact>
     Public Sub J8_ResocontoMensileConICentesimi()
         Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
@@ -160,11 +160,12 @@ Public Class AccountingTests
         Registra("Francobolli", "Gestione Centro", "25", p.RadioButton3, dic)
         Registra("Francobolli", "Gestione Centro", "200", p.RadioButton5, dic, "1,50")
         Registra("Francobolli", "Gestione Centro", "16", p.RadioButton5, dic)
+        Registra("Francobolli", "Gestione Centro", "0,50", p.RadioButton3, dic)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
         Dim r = Maschere.Resocont
         Clic(r, "Command4_Click")
-        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 37,50 |") And l.Contains(" 217,50 |") And l.Contains(" -255,00 |"))
-        Assert.Equal({"-255,00", "-37,50"}, {r.TextBox13.Text, r.TextBox10.Text})
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 38,00 |") And l.Contains(" 217,50 |") And l.Contains(" -255,50 |"))
+        Assert.Equal({"-255,50", "-38,00"}, {r.TextBox13.Text, r.TextBox10.Text})
     End Sub
 
     <Fact>
