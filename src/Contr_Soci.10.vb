@@ -219,6 +219,9 @@ Partial Public Class Contr_Soci
         TextBox45.Text = elem(0)
         TextBox1.Text = Trim(elem(1))
 
+        ' A new lookup: what the last one left (a booking found, inser "SI"; a non-member's "NONS")
+        ' would stop a non-member's booking being read, or take a member for a non-member.
+        inser = "NO" : TextBox7.Text = ""
         trovanomesocio()
 
         ListBox4.Visible = False

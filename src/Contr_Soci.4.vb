@@ -176,6 +176,8 @@ SALT2:
                 CamSing.Visible = True
             End If
             TextBox30.Text = numprenot
+            ' A non-member's booking is saved again by its own NumNonSocio (as ControlloInserimento shows it).
+            If CodClieEve = "NONS" Then TextBox31.Text = rst.Item("NumNonSocio")
             TextBox8.Text = DatVersEve
             cifra = ImpContEve
             TextBox15.Text = ImpContEve

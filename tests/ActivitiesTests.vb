@@ -239,6 +239,25 @@ Public Class ActivitiesTests
         Assert.Equal({"RP01|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
     End Sub
 
+    ' The member picked first (the last booking was the non-member's), then the non-member: each
+    ' booking of the cancelled event is refunded on its own row, the non-member's by her NumNonSocio.
+    <Fact>
+    Public Sub EventoAnnullatoRimborsatoAncheAlNonSocio()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        Evento(c.NonSoc)
+        c.TextBox2.Text = "VIA PO 2" : c.TextBox5.Text = "02/02/1960" : c.TextBox6.Text = "FRRPLA60B42I480D" : c.TextBox21.Text = "333"
+        Prenota(c, "FERRARI PAOLA")
+        Evento(c.AnnStra)
+        Evento(c.CONFERMA)
+        c.ListBox4.SelectedIndex = 0
+        c.ListBox4.SelectedIndex = 0
+        Assert.Equal({"0001|RP01|0,00", "NONS|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
+        Assert.Equal({"0001|RP01/001", "NONS/0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
+    End Sub
+
     <Fact>
     Public Sub RicevuteDaRistampareEIscrittiElencati()
         Avvia()
