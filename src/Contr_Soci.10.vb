@@ -219,9 +219,10 @@ Partial Public Class Contr_Soci
         TextBox45.Text = elem(0)
         TextBox1.Text = Trim(elem(1))
 
-        ' A new lookup: what the last one left (a booking found, inser "SI"; a non-member's "NONS")
-        ' would stop a non-member's booking being read, or take a member for a non-member.
-        inser = "NO" : TextBox7.Text = ""
+        ' A new lookup: what the last one left (a booking found, inser "SI"; a non-member's "NONS"; a
+        ' member's card on the receipt) would stop a non-member's booking being read, or take a member
+        ' for a non-member.
+        inser = "NO" : TextBox7.Text = "" : TextBox35.Text = ""
         trovanomesocio()
 
         ListBox4.Visible = False

@@ -256,6 +256,8 @@ Public Class ActivitiesTests
         c.ListBox4.SelectedIndex = 0
         Assert.Equal({"0001|RP01|0,00", "NONS|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
         Assert.Equal({"0001|RP01/001", "NONS/0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
+        ' Her refund receipt, made out to her with no member's card.
+        Assert.Matches("FERRARI PAOLA  -  tessera n° : NONS/\s", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
     End Sub
 
     <Fact>
