@@ -425,6 +425,8 @@ XXX:
         End If
         If risposta = vbYes Then
             AnnullaEvento.Visible = True
+            ' From the bookings (Annulla Ev) the event panel with the message and the confirm is hidden.
+            TitoloEvent.Visible = True
             Label54.Text = "Si è scelto di annullare l'attività " & evento & " è in corso il controllo delle eventuali prenotazioni ....  "
             risposta = ""
             risposta = MsgBox(" -SI- per la Cancellazione " & vbCr & "  -NO- per annullare", MsgBoxStyle.YesNo, " ANNULLAMENTO EVENTO")
@@ -441,6 +443,7 @@ XXX:
                 ' Nothing is cancelled here. The cancellation runs only after CONFERMA, which is
                 ' re-enabled here.
                 CONFERMA.Enabled = True
+                CONFERMA.Visible = True
             End If
         End If
     End Sub

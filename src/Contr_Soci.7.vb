@@ -404,6 +404,8 @@ Partial Public Class Contr_Soci
             Button2.Visible = False
             Button1.Visible = False
             Stampa.Visible = False
+            ' The refund is saved: a second Salva would refund the booking again.
+            SALVACLI.Visible = False
             Label37.Text = " La Prenotazione del socio  " & TextBox1.Text & "  è stata REVOCATA "
             Label37.Visible = True
         Else

@@ -251,9 +251,11 @@ Public Class ActivitiesTests
         c.TextBox2.Text = "VIA PO 2" : c.TextBox5.Text = "02/02/1960" : c.TextBox6.Text = "FRRPLA60B42I480D" : c.TextBox21.Text = "333"
         Prenota(c, "FERRARI PAOLA")
         Evento(c.AnnStra)
+        Assert.True(c.CONFERMA.Visible)
         Evento(c.CONFERMA)
         c.ListBox4.SelectedIndex = 0
         c.ListBox4.SelectedIndex = 0
+        Assert.False(c.SALVACLI.Visible)
         Assert.Equal({"0001|RP01|0,00", "NONS|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
         Assert.Equal({"0001|RP01/001", "NONS/0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
         ' Her refund receipt, made out to her with no member's card.
