@@ -1427,7 +1427,7 @@ Partial Class Contr_Soci
         Me.Label58.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label58.Location = New System.Drawing.Point(269, 11)
         Me.Label58.Name = "Label58"
-        Me.Label58.Size = New System.Drawing.Size(80, 16)
+        Me.Label58.Size = New System.Drawing.Size(80, 17)
         Me.Label58.TabIndex = 132
         '
         'Label57
@@ -1435,7 +1435,7 @@ Partial Class Contr_Soci
         Me.Label57.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label57.Location = New System.Drawing.Point(103, 11)
         Me.Label57.Name = "Label57"
-        Me.Label57.Size = New System.Drawing.Size(63, 16)
+        Me.Label57.Size = New System.Drawing.Size(63, 17)
         Me.Label57.TabIndex = 131
         '
         'ListBox6

@@ -89,7 +89,7 @@ Partial Class Fornitori
         Me.Label76.Font = New System.Drawing.Font("Times New Roman", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label76.Location = New System.Drawing.Point(84, 45)
         Me.Label76.Name = "Label76"
-        Me.Label76.Size = New System.Drawing.Size(512, 18)
+        Me.Label76.Size = New System.Drawing.Size(512, 20)
         Me.Label76.TabIndex = 114
         Me.Label76.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -109,7 +109,7 @@ Partial Class Fornitori
         Me.Label42.Font = New System.Drawing.Font("Cooper Black", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label42.Location = New System.Drawing.Point(84, 27)
         Me.Label42.Name = "Label42"
-        Me.Label42.Size = New System.Drawing.Size(512, 19)
+        Me.Label42.Size = New System.Drawing.Size(512, 20)
         Me.Label42.TabIndex = 112
         Me.Label42.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -119,7 +119,7 @@ Partial Class Fornitori
         Me.Label41.Font = New System.Drawing.Font("Cooper Black", 24.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label41.Location = New System.Drawing.Point(84, -2)
         Me.Label41.Name = "Label41"
-        Me.Label41.Size = New System.Drawing.Size(512, 29)
+        Me.Label41.Size = New System.Drawing.Size(512, 33)
         Me.Label41.TabIndex = 111
         Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '

@@ -926,7 +926,7 @@ Partial Class Frequenze
         Me.Label30.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label30.Location = New System.Drawing.Point(413, 73)
         Me.Label30.Name = "Label30"
-        Me.Label30.Size = New System.Drawing.Size(45, 13)
+        Me.Label30.Size = New System.Drawing.Size(45, 15)
         Me.Label30.TabIndex = 135
         Me.Label30.Text = "0.00"
         'Label27
@@ -942,21 +942,21 @@ Partial Class Frequenze
         Me.Label21.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label21.Location = New System.Drawing.Point(182, 27)
         Me.Label21.Name = "Label21"
-        Me.Label21.Size = New System.Drawing.Size(45, 13)
+        Me.Label21.Size = New System.Drawing.Size(45, 15)
         Me.Label21.TabIndex = 133
         Me.Label21.Text = "0.00"
         'Label26
         Me.Label26.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label26.Location = New System.Drawing.Point(182, 49)
         Me.Label26.Name = "Label26"
-        Me.Label26.Size = New System.Drawing.Size(45, 13)
+        Me.Label26.Size = New System.Drawing.Size(45, 15)
         Me.Label26.TabIndex = 132
         Me.Label26.Text = "0.00"
         'Label24
         Me.Label24.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label24.Location = New System.Drawing.Point(182, 71)
         Me.Label24.Name = "Label24"
-        Me.Label24.Size = New System.Drawing.Size(45, 13)
+        Me.Label24.Size = New System.Drawing.Size(45, 15)
         Me.Label24.TabIndex = 131
         Me.Label24.Text = "0.00"
         'Label23

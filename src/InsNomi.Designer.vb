@@ -434,7 +434,7 @@ Partial Class InsNomi
         Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label1.Location = New System.Drawing.Point(20, 128)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(807, 29)
+        Me.Label1.Size = New System.Drawing.Size(807, 33)
         Me.Label1.TabIndex = 101
         Me.Label1.Text = "INSERIMENTO / MODIFICA SOCI"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopCenter

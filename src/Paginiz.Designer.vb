@@ -456,7 +456,7 @@ Partial Class Paginiz
         Me.Label19.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label19.Location = New System.Drawing.Point(178, 177)
         Me.Label19.Name = "Label19"
-        Me.Label19.Size = New System.Drawing.Size(240, 12)
+        Me.Label19.Size = New System.Drawing.Size(240, 14)
         Me.Label19.TabIndex = 116
         '
         'Label93
@@ -473,7 +473,7 @@ Partial Class Paginiz
         Me.Label27.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.Label27.Location = New System.Drawing.Point(178, 163)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(240, 12)
+        Me.Label27.Size = New System.Drawing.Size(240, 14)
         Me.Label27.TabIndex = 98
         '
         'ACCESSO
@@ -2428,7 +2428,7 @@ Partial Class Paginiz
         '
         Me.Label56.Location = New System.Drawing.Point(262, 137)
         Me.Label56.Name = "Label56"
-        Me.Label56.Size = New System.Drawing.Size(87, 12)
+        Me.Label56.Size = New System.Drawing.Size(87, 13)
         Me.Label56.TabIndex = 5
         Me.Label56.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '

@@ -338,7 +338,7 @@ Partial Class Protocollo
         Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label7.Location = New System.Drawing.Point(24, 402)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(187, 20)
+        Me.Label7.Size = New System.Drawing.Size(187, 22)
         Me.Label7.TabIndex = 127
         Me.Label7.Text = "Modalità di invio"
         '
@@ -357,7 +357,7 @@ Partial Class Protocollo
         Me.Label8.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label8.Location = New System.Drawing.Point(366, 401)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(158, 20)
+        Me.Label8.Size = New System.Drawing.Size(158, 22)
         Me.Label8.TabIndex = 129
         Me.Label8.Text = "Indiriz. Email"
         '
