@@ -173,7 +173,7 @@ L0:
         NomeFile = Replace(NomeFile, "/", "-")
         NomeFile = Replace(NomeFile, ".", "-")
         MioFile = CartelProt & NomeFile & ".pdf"
-        If Not File.Exists(MioFile) Then
+        If Not IO.File.Exists(MioFile) Then
             Exit Sub
         Else
             CreateObject("Shell.Application").ShellExecute(MioFile)

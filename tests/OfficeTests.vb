@@ -210,6 +210,8 @@ Public Class OfficeTests
         Next
         Evento(p.VediElenco, "Click")
         p.ListBox1.SelectedIndex = 0
+        ' A double-click opens the row's PDF where there is one; with none it does nothing.
+        Evento(p.ListBox1, "DoubleClick")
         p.TextBox4.Text = "RICHIESTA DATI"
         Evento(p.SALVACLI, "Click")
         Dim prot = Righe(Connessione, "SELECT * From Protocolli Where AnnoProt=?", CStr(Now.Year))
