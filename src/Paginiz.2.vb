@@ -383,7 +383,7 @@ Partial Public Class Paginiz
         If AttivoFlag11 <> "SI" Then NoAutorizzazione() : Exit Sub
         ' If the logo file cannot be loaded, the customisation form still opens.
         On Error GoTo 1
-        PercorsoFile = cartelloghi & "\iconabase2.jpg"
+        PercorsoFile = cartelloghi & "\IconaBase2.jpg"
         Logo3.Image = Image.FromFile(Replace(PercorsoFile, "\", IO.Path.DirectorySeparatorChar))
 1:
         Personaliz.Show()

@@ -340,7 +340,7 @@ tappo:
         provenienza = ""
         TITOLO.Text = "Prossimi Compleanni"
         controllo_compleanni()
-        Logo3.Image = Image.FromFile(Replace(cartelloghi & "\iconabase.jpg", "\", IO.Path.DirectorySeparatorChar))
+        Logo3.Image = Image.FromFile(Replace(cartelloghi & "\IconaBase.jpg", "\", IO.Path.DirectorySeparatorChar))
         Exit Sub
 errore:
 
