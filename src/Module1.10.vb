@@ -292,7 +292,7 @@ TOT:
             While Len(NotePre(j, Indice)) < 50
                 NotePre(j, Indice) = NotePre(j, Indice) + " "
             End While
-            If Val(EntrTot(j, Indice)) = 0 And Val(UsciTot(j, Indice)) = 0 Then
+            If CSng(EntrTot(j, Indice)) = 0 And CSng(UsciTot(j, Indice)) = 0 Then
                 GoTo Nopermovimento50a
             End If
 
@@ -338,10 +338,10 @@ nonvis:
             GoTo T12
         End If
 
-        ' A total that formats as zero is reset to "0" before being added to the grand totals.
-        If Val(TotaleEn(j)) = 0 Then TotaleEn(j) = "0"
+        ' A total that is no number is reset to "0" before being added to the grand totals.
+        If Not IsNumeric(TotaleEn(j)) Then TotaleEn(j) = "0"
         TotaleEntrate = TotaleEntrate + TotaleEn(j)
-        If Val(TotaleUs(j)) = 0 Then TotaleUs(j) = "0"
+        If Not IsNumeric(TotaleUs(j)) Then TotaleUs(j) = "0"
         TotaleUscite = TotaleUscite + TotaleUs(j)
 
 Nopermovimento50a:

@@ -112,8 +112,8 @@ Partial Module Module1
             nvt = Val(CodGrup)
             CodGr(nvt) = CodGrup
             lun = Len(TipMov)
-            ' Values that evaluate to zero, including empty ones, become "0" so they can be added.
-            If Val(ImMov) = 0 Then ImMov = "0"
+            ' Values that are no number, such as empty ones, become "0" so they can be added.
+            If Not IsNumeric(ImMov) Then ImMov = "0"
             ' The last character of TipMov decides the side: "E" is income, "U" is expense. Any
             ' other type, or an unlisted document, adds nothing.
             If Mid(TipMov, lun, 1) = "E" Then

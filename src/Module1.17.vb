@@ -158,7 +158,7 @@ Partial Module Module1
 
                     ' Zero amounts are dropped from the listing after they have already been added
                     ' to the carried-over balance.
-                    If Val(importo) = 0 Then Continue While
+                    If Not IsNumeric(importo) OrElse CSng(importo) = 0 Then Continue While
                     ' The views are RadioButton1 for both sides, RadioButton2 for income only,
                     ' RadioButton3 for expenses only and RadioButton7 for "F" expenses only.
                     If Resocont.RadioButton1.Checked Then

@@ -156,9 +156,8 @@ Partial Module Module1
                     lun = Len(TipMov)
                     ImPentr(np) = 0
                     ImpUscit(np) = 0
-                    ' Val returns 0 for empty or non-numeric text, so such amounts become "0" and
-                    ' add nothing to any total.
-                    If Val(ImMov) = 0 Then ImMov = "0"
+                    ' Empty or non-numeric amounts become "0" and add nothing to any total.
+                    If Not IsNumeric(ImMov) Then ImMov = "0"
 
                     ' The last character of the type decides the direction: "E" counts as income
                     ' and "U" as outflow. Any other ending is ignored by every total.

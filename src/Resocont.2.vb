@@ -128,8 +128,8 @@ rst6:
         CdMovimento(nvt, nmt) = Movim
         If Val(ImMov) > 0 Then nnv(nvt) = nnv(nvt) + 1
 4444555:
-        ' A zero amount is replaced by "0" so the sums below add a number.
-        If Val(ImMov) = 0 Then ImMov = "0"
+        ' An amount that is no number is replaced by "0" so the sums below add a number.
+        If Not IsNumeric(ImMov) Then ImMov = "0"
         ' The last character of TipMov decides the side: "E" is income and "U" is expense. Any
         ' other ending is ignored. An empty TipMov gives a Mid start of 0, which raises an error.
         lun = Len(TipMov)
@@ -199,10 +199,10 @@ rst6:
             w = "              TOTALE                                         * " & TotaleEn(j) & " * " & TotaleUs(j)
             ListBox1.Items.Add(w) : RigA = RigA + 1
 
-            ' A formatted zero is replaced by "0" before it is added to the grand total.
-            If Val(TotaleEn(j)) = 0 Then TotaleEn(j) = "0"
+            ' A total that is no number is replaced by "0" before it is added to the grand total.
+            If Not IsNumeric(TotaleEn(j)) Then TotaleEn(j) = "0"
             TotaleEntrate = TotaleEntrate + TotaleEn(j)
-            If Val(TotaleUs(j)) = 0 Then TotaleUs(j) = "0"
+            If Not IsNumeric(TotaleUs(j)) Then TotaleUs(j) = "0"
             TotaleUscite = TotaleUscite + TotaleUs(j)
         Next j
 

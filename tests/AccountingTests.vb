@@ -152,20 +152,32 @@ Public Class AccountingTests
         Assert.Contains(r.ListBox2.Items.Cast(Of String), Function(l) l.Contains("TOTALE") And l.Contains("100,00"))
     End Sub
 
-    ' The monthly report keeps the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00.
+    ' The reports keep the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00
+    ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close.
     <Fact>
-    Public Sub J8_ResocontoMensileConICentesimi()
+    Public Sub J8_ResocontiConICentesimi()
         Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
         Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3, dic)
         Registra("Francobolli", "Gestione Centro", "25", p.RadioButton3, dic)
         Registra("Francobolli", "Gestione Centro", "200", p.RadioButton5, dic, "1,50")
         Registra("Francobolli", "Gestione Centro", "16", p.RadioButton5, dic)
-        Registra("Francobolli", "Gestione Centro", "0,50", p.RadioButton3, dic)
+        Registra("SIAE - per Tratt", "Tesseramento", "0,50", p.RadioButton3, dic)
+        Registra("Addebito penale", "Tesseramento", "0,50", p.RadioButton3, dic)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
-        Dim r = Maschere.Resocont
+        Dim r = Maschere.Resocont, generale = Function() r.ListBox1.Items.Cast(Of String).Single(Function(l) l.Contains("GENERALE"))
         Clic(r, "Command4_Click")
-        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 38,00 |") And l.Contains(" 217,50 |") And l.Contains(" -255,50 |"))
-        Assert.Equal({"-255,50", "-38,00"}, {r.TextBox13.Text, r.TextBox10.Text})
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 38,00 |") And l.Contains(" 217,50 |") And l.Contains(" -255,00 |"))
+        Assert.Equal({"-255,00", "-37,50"}, {r.TextBox13.Text, r.TextBox10.Text})
+        r.TextBox6.Text = "12 - Dicembre" : r.RadioButton3.Checked = True : Clic(r, "RadioButton2_Click", r.RadioButton3)
+        Assert.Equal("-255,50", r.TextBox13.Text)
+        Clic(r, "Command3_Click")
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("TOTALI") And l.Contains(" 0,50 |") And l.Contains(" 38,00 |"))
+        Clic(r, "Command10_Click")
+        Assert.EndsWith(" 0,50 *     255,50", generale())
+        Clic(r, "Command5_Click") : r.RadioButton11.Checked = True : Clic(r, "RadioButton8_Click", r.RadioButton11)
+        Assert.EndsWith(" 0,50 *     255,50", generale())
+        Clic(r, "Chiudigestione_Click") : Clic(Maschere.TrasfPrimNota, "Command2_Click")
+        Assert.Equal({"0,50", "38,00"}, {Maschere.TrasfPrimNota.TextBox2.Text, Maschere.TrasfPrimNota.TextBox3.Text})
     End Sub
 
     <Fact>
