@@ -95,7 +95,7 @@ Partial Public Class SITUBAR
                 totrimb = totrimb + ImMov
             End If
             If Val(AnnoGest) = Val(ANNOCORR) Then
-                If Val(ImMov) = 0 Then ImMov = "0"
+                If Not IsNumeric(ImMov) Then ImMov = "0"
                 If Mid(TipMov, lun, 1) = "E" Then TotaleEntrateA = TotaleEntrateA + ImMov
                 If Mid(TipMov, lun, 1) = "U" Then TotaleUsciteA = TotaleUsciteA + ImMov
             End If
@@ -106,18 +106,18 @@ Partial Public Class SITUBAR
             ' Only the month number is compared. The year is already limited by the AnnoGestione
             ' filter in the query.
             If Val(MeseMovi) = Val(MeseCorr) Then
-                If Val(ImMov) = 0 Then ImMov = "0"
+                If Not IsNumeric(ImMov) Then ImMov = "0"
                 If Mid(TipMov, lun, 1) = "E" Then TotaleEntrateM = TotaleEntrateM + ImMov
                 If Mid(TipMov, lun, 1) = "U" Then TotaleUsciteM = TotaleUsciteM + ImMov
                 ' Days 1 to 15 go to the first half and 16 to 31 to the second. A movement on the
                 ' 15th lands in Q1 and one on the 16th in Q2, so each movement counts once.
                 If Val(GiornoMovi) > 0 And Val(GiornoMovi) < 16 Then
-                    If Val(ImMov) = 0 Then ImMov = "0"
+                    If Not IsNumeric(ImMov) Then ImMov = "0"
                     If Mid(TipMov, lun, 1) = "E" Then TotaleEntrateQ1 = TotaleEntrateQ1 + ImMov
                     If Mid(TipMov, lun, 1) = "U" Then TotaleUsciteQ1 = TotaleUsciteQ1 + ImMov
                 End If
                 If Val(GiornoMovi) > 15 And Val(GiornoMovi) <= 31 Then
-                    If Val(ImMov) = 0 Then ImMov = "0"
+                    If Not IsNumeric(ImMov) Then ImMov = "0"
                     If Mid(TipMov, lun, 1) = "E" Then TotaleEntrateQ2 = TotaleEntrateQ2 + ImMov
                     If Mid(TipMov, lun, 1) = "U" Then TotaleUsciteQ2 = TotaleUsciteQ2 + ImMov
                 End If

@@ -249,6 +249,22 @@ Public Class AccountingTests
         Assert.False(s.RadioButton1.Enabled)
     End Sub
 
+    ' The bar's expenses of the year, of the month and of each half-month keep an amount under 1,00.
+    <Fact>
+    Public Sub J11_SituazioneBarConICentesimi()
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Clic(Maschere.PrimNot, "Button8_Click")
+        Maschere.InsGruppiSpesa.TextBox1.Text = "019" : Maschere.InsGruppiSpesa.TextBox2.Text = "Bar"
+        Clic(Maschere.InsGruppiSpesa, "Command1_Click") : Clic(Maschere.InsGruppiSpesa, "USCITA_Click")
+        For Each g In {"05", "20"}
+            Registra("Prodotti per il bar", "Bar", "0,50", Maschere.PrimNot.RadioButton3, g & "/12/" & Now.Year)
+        Next
+        Clic(Maschere.Paginiz, "MovimentiBar_Click")
+        Dim s = Maschere.SITUBAR
+        s.Label5.Text = "11" : Clic(s, "Command3_Click", s.Command4)
+        Assert.Equal({"1,00", "1,00", "0,50", "0,50"}, {s.TextBox3.Text, s.TextBox6.Text, s.TextBox9.Text, s.TextBox10.Text})
+    End Sub
+
     ' The bar fee receipt takes its period from Label11 and its end date from Label20.
     <Fact>
     Public Sub J11_RicevutaCompensoBarConPeriodoEData()
