@@ -189,7 +189,7 @@ Partial Public Class Contr_Soci
         End If
 
         If provenienza <> "RIMBORSO" Then
-            If Val(ImMov) = 0 Then
+            If Not IsNumeric(ImMov) OrElse CSng(ImMov) = 0 Then
 
             Else
                 ' The ledger is only touched when the entered amount differs from the expected

@@ -120,7 +120,7 @@ sonotellocagasa:
             annorif = AnnoGest
 
             If Movim = CODICE And Val(annorif) = Val(ANNOCORR) Then
-                If Val(ImMov) = 0 Then
+                If Not IsNumeric(ImMov) Then
                     ImMov = "0"
                 End If
             End If

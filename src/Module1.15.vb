@@ -45,9 +45,8 @@ INIZ:
                 ' TextBox2, compared numerically through Val.
                 If Movim = CODICE And Val(annorif) = Val(ANNOCORR) Then   'cerco in Movim il codice seguente
                     lun = Len(TipMov)
-                    ' A zero or non-numeric amount becomes "0" so the sums below always add a
-                    ' number.
-                    If Val(ImMov) = 0 Then ImMov = "0"
+                    ' A non-numeric amount becomes "0" so the sums below always add a number.
+                    If Not IsNumeric(ImMov) Then ImMov = "0"
                     ' The last character of TipMov decides the side: "E" income, "U" expense,
                     ' anything else is skipped.
                     If Mid(TipMov, lun, 1) = "E" Then
@@ -127,9 +126,9 @@ prosk:
             w = "              TOTALE                                         * " & TotaleEn(nv) & " * " & TotaleUs(nv)
             Resocont.ListBox1.Items.Add(w)
             RigA = RigA + 1
-            If Val(TotaleEn(nv)) = 0 Then TotaleEn(nv) = "0"
+            If Not IsNumeric(TotaleEn(nv)) Then TotaleEn(nv) = "0"
             TotaleEntrate += TotaleEn(nv)
-            If Val(TotaleUs(nv)) = 0 Then TotaleUs(nv) = "0"
+            If Not IsNumeric(TotaleUs(nv)) Then TotaleUs(nv) = "0"
             TotaleUscite += TotaleUs(nv)
 prose:
         Next j

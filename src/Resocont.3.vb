@@ -224,7 +224,7 @@ Partial Public Class Resocont
 
                 ' An empty or non-numeric amount is turned into "0" so the sums below get a
                 ' number.
-                If Val(ImMov) = 0 Then ImMov = "0"
+                If Not IsNumeric(ImMov) Then ImMov = "0"
 
                 ' The last character of TipMov decides the side: "E" adds to income, "U" to
                 ' expenses, and any other ending is counted in neither. TipMov must not be empty,
