@@ -237,6 +237,8 @@ Partial Public Class InsNomi
         ComunDive = If(NumTessAff = "NO", TextBox26.Text, "-") : NAffDive = If(NumTessAff = "NO", TextBox27.Text, "-")
         RegistraTessere()
         With Tesserament
+            ' A booking box left ticked by the last member shown there would book TP01 for this card.
+            .CheckBox13.Checked = False
             .TextBox7.Text = CodSoc : .TextBox8.Text = DataRinn : .TextBox9.Text = annotessera
             .Label15.Text = Label26.Text : .Label17.Text = Label27.Text : .TextBox19.Text = Label10.Text : .Label11.Text = Label23.Text
             .Label22.Text = Label32.Text : .Label23.Text = Label33.Text : .TextBox20.Text = Label14.Text : .Label21.Text = Label31.Text

@@ -70,6 +70,12 @@ Public Class MembersTests
     Public Sub CostoTesseraDelNuovoSocio()
         Avvia()
         Blocco()
+        ' The renewal left on a member who booked: its "Prenotazione" box stays ticked there.
+        InserisciSocio(1, "VERDI LUCA")
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Tessere SET TesseraAff = 'PROPOSTA'")
+        Evento(Maschere.Paginiz.RinnovoTess)
+        Maschere.Tesserament.ListBox1.SelectedItem = "VERDI LUCA"
+        Evento(Maschere.Tesserament.USCITA)
         Evento(Maschere.Paginiz.Button1, "Click")
         Dim i = Maschere.InsNomi
         Evento(i.NuovoIns, "Click")
@@ -79,8 +85,9 @@ Public Class MembersTests
         ' Saved, the member has the card and its fees in the cash book as a renewal writes them.
         i.TextBox1.Text = "ROSSI MARIO"
         Evento(i.SalvaCli, "Click")
-        Assert.Equal({"0001|" & Now.Year & "|101"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff FROM tessere"))
-        Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+        Assert.Equal({"0002|" & Now.Year & "|101"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff FROM tessere WHERE TesseraAff = '101'"))
+        ' The new centre has no fee codes of its own: the card's is empty, a booking's TP01.
+        Assert.Equal({"002||20,00", "003||10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
     End Sub
 
     ' A member saved without birth date and tax code is left out of the age and sex figures.
