@@ -247,7 +247,8 @@ Riprova:
         dd = d.Date
         oggi = dd
 
-        NTA = TextBox22.Text
+        ' A booking ("PROPOSTA") has no card number to look up.
+        NTA = If(CheckBox6.Checked, "", TextBox22.Text)
 
         AnnoR = TextBox12.Text
 
@@ -274,13 +275,14 @@ Riprova:
             ts = ts + 1
 
             ' A row whose range holds the entered number stores its cost in CostTessAffi and its
-            ' block in nblo. Every other row puts CostTessAffi back into CostTessAff.
+            ' block in nblo. With a number, every other row puts CostTessAffi back into CostTessAff;
+            ' without one (a booking) the row's own cost is kept.
             ' CostoTotaleTessera, DatMagCost and ImpMag always come from the last row read.
             If NTA <> "" And (NTA >= NumeroInizio And NTA <= NumeroFine) Then
                 CostTessAffi = CostTessAff
                 nblo = NumeroBlocco
             Else
-                CostTessAff = CostTessAffi
+                If NTA <> "" Then CostTessAff = CostTessAffi
 
                 If DatMagCost = "-" Then
                     DatMagCost = "00.00.0000"

@@ -291,12 +291,13 @@ Partial Public Class InsNomi
     End Sub
 
     Private Sub CheckBox6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox6.CheckedChanged
-        ' A booking uses the proposal card type TP01 instead of the affiliation card.
+        ' A booking uses the proposal card type TP01 instead of the affiliation card, priced as the
+        ' card renewal prices a booking (the fees of the year's block, no card number).
         If CheckBox6.Checked Then CODICE = "TP01" Else CODICE = CodTesAFF
         trovadescrizioni()
         Label32.Text = CODICE
         Label14.Text = TipoPre
-        If CheckBox6.Checked Then Label33.Text = NotaPre : TextBox22.Text = "PROPOSTA" Else Label33.Text = DesTesAFF : TextBox22.Text = ""
+        If CheckBox6.Checked Then Label33.Text = NotaPre : TextBox22.Text = "PROPOSTA" : ControlloCostoAff() Else Label33.Text = DesTesAFF : TextBox22.Text = ""
         TextBox22.Enabled = Not CheckBox6.Checked
     End Sub
 

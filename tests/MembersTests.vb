@@ -90,6 +90,25 @@ Public Class MembersTests
         Assert.Equal({"002||20,00", "003||10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
     End Sub
 
+    ' An unknown card number, the member booked instead: priced and booked as a renewal's booking,
+    ' and the save (which validates the card box again) goes through.
+    <Fact>
+    Public Sub PrenotazioneDelNuovoSocio()
+        Avvia()
+        Blocco()
+        Evento(Maschere.Paginiz.Button1, "Click")
+        Dim i = Maschere.InsNomi
+        Evento(i.NuovoIns, "Click")
+        i.TextBox1.Text = "ROSSI MARIO"
+        i.TextBox22.Text = "999"
+        Risposte.Enqueue(DialogResult.No) : Risposte.Enqueue(DialogResult.Yes)
+        Evento(i.TextBox22, "Validated")
+        Evento(i.TextBox22, "Validated")
+        Evento(i.SalvaCli, "Click")
+        Assert.Equal({"0001|PROPOSTA"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || TesseraAff FROM tessere"))
+        Assert.Equal({"002||20,00", "003|TP01|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+    End Sub
+
     ' A member saved without birth date and tax code is left out of the age and sex figures.
     <Fact>
     Public Sub StatisticaSenzaDataNeCodiceFiscale()
