@@ -193,6 +193,9 @@ Partial Public Class InsNomi
             If TextBox11.Text <> "" Then
                 Exit Sub
             End If
+            If TextBox4.Text <> "" Then
+                Exit Sub
+            End If
 
             ' The membership number search is refused when its value is greater than TextBox8. For
             ' example, 120 against 100 is refused. Val gives 0 for text that is not a number.

@@ -109,6 +109,20 @@ Public Class MembersTests
         Assert.Equal({"002||20,00", "003|TP01|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
     End Sub
 
+    ' The town search lists the members of the town, and only that.
+    <Fact>
+    Public Sub RicercaPerComune()
+        Avvia()
+        InserisciSocio(1, "ROSSI MARIO") : InserisciSocio(2, "VERDI LUCA")
+        Evento(Maschere.Paginiz.Button1)
+        Dim i = Maschere.InsNomi
+        Evento(i.NuovoIns)
+        i.TextBox4.Text = "SAV"
+        Evento(i.Button3)
+        Assert.Equal({"ROSSI MARIO", "VERDI LUCA"}, i.ListBox2.Items.Cast(Of String))
+        Assert.DoesNotContain(" Devi riempier almeno un campo per la ricerca !!", TestEnv.Messaggi)
+    End Sub
+
     ' A member saved without birth date and tax code is left out of the age and sex figures.
     <Fact>
     Public Sub StatisticaSenzaDataNeCodiceFiscale()
