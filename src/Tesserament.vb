@@ -454,11 +454,13 @@ Partial Public Class Tesserament
     End Sub
 
     ''' <summary>
-    ''' Ticking CheckBox10 zeroes the fee; unticking restores CostoTotaleTessera.
+    ''' Ticking CheckBox10 zeroes the fee; unticking restores CostoTotaleTessera. The total paid and
+    ''' its words follow, as ControlloCostoTessera adds the card cost to the fee.
     ''' </summary>
     Private Sub CheckBox10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox10.Click
         If CheckBox10.Checked = True Then cifra = "0" : Label11.Text = Format(cifra, "##,##0.00")
         If CheckBox10.Checked = False Then cifra = CostoTotaleTessera : Label11.Text = Format(cifra, "##,##0.00")
+        cifra = cifra + CostTessAff : Label32.Text = NumeroInLettere(cifra) : TextBox11.Text = cifra
     End Sub
 
     ''' <summary>

@@ -160,6 +160,17 @@ Public Class MembersTests
         Assert.Equal("Socio già tesserato per l'anno " & Now.Year, t.Label1.Text)
     End Sub
 
+    ' "Tessera gratuita": no association fee, the total paid (and its words, on the receipt) is the card alone.
+    <Fact>
+    Public Sub TesseraGratuita()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
+        Evento(t.CheckBox10)
+        Assert.Equal({"0,00", "10", "dieci/00"}, {t.Label11.Text, t.TextBox11.Text, t.Label32.Text})
+    End Sub
+
     <Fact>
     Public Sub AnnoSeguenteControllatoPerIlSocio()
         Avvia()
