@@ -20,7 +20,8 @@ Module ModuloStampe
             numRighe = Val(ElencoTessere.Label5.Text)
         End If
 
-        Azione = ElencoTessere.Label6.Text
+        ' The Comun_Soci list is titled with its own choice and count, not ElencoTessere's.
+        Azione = If(provenienza = "COMUNICAZIONI", Comun_Soci.ComboBox1.Text, ElencoTessere.Label6.Text)
 
         nuric = 1
         Dip = nuric
@@ -101,7 +102,7 @@ nuo:
         newAppPath.Cells(4, 1).Select
         newAppPath.Selection.Font.Size = 14
         newAppPath.Selection.Font.Bold = True
-        newAppPath.ActiveCell.FormulaR1C1 = " N° " & ElencoTessere.Label5.Text
+        newAppPath.ActiveCell.FormulaR1C1 = " N° " & If(provenienza = "COMUNICAZIONI", Comun_Soci.TextBox11.Text, ElencoTessere.Label5.Text)
         newAppPath.Cells(3, 10).Select
         newAppPath.Selection.Font.Size = 14
         newAppPath.Selection.Font.Bold = True
@@ -283,6 +284,8 @@ rese:
                 datrinnovo = rst("DataRinnovo")
             End While
             ConnessioneS.Close()
+            ' A member with no birth date gets no age (not the one of the row before).
+            etacli = ""
             If datnasccli <> "" Then
                 'Calcola l'eta
                 etacli = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(Now.Date))

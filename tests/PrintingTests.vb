@@ -35,7 +35,7 @@ Public Class PrintingTests
         Avvia()
         Dim p = Maschere.Paginiz
         For n = 1 To 25
-            InserisciSocio(n, "SOCIO " & n.ToString("00"))
+            InserisciSocio(n, "SOCIO " & n.ToString("00"), If(n = 2, "-", "01/01/1950"))
             p.ListBox3.Items.Add(n.ToString("0000") & " - SOCIO " & n.ToString("00"))
         Next
         p.TextBox10.Text = "25"
@@ -43,6 +43,9 @@ Public Class PrintingTests
         Dim pag = Pagine()
         Assert.Equal(2, pag.Count)
         Assert.StartsWith("0001" & vbTab & "SOCIO 01" & vbTab & "VIA ROMA 1" & vbTab & "SAVONA" & vbTab & "01/01/1950", pag(0)(7))
+        ' No birth date, no age (not the row before's).
+        Dim riga = pag(0)(8).Split(ChrW(9))
+        Assert.Equal({"SOCIO 02", "-", ""}, {riga(1), riga(4), riga(8)})
         Assert.StartsWith("0023" & vbTab & "SOCIO 23", pag(0)(29))
         Assert.Equal(30, pag(0).Length)
         Assert.StartsWith("0024" & vbTab & "SOCIO 24", pag(1)(7))
