@@ -237,6 +237,8 @@ Partial Public Class InsNomi
         ComunDive = If(NumTessAff = "NO", TextBox26.Text, "-") : NAffDive = If(NumTessAff = "NO", TextBox27.Text, "-")
         RegistraTessere()
         With Tesserament
+            ' A booking box left ticked by the last member shown there would book TP01 for this card.
+            .CheckBox13.Checked = False
             .TextBox7.Text = CodSoc : .TextBox8.Text = DataRinn : .TextBox9.Text = annotessera
             .Label15.Text = Label26.Text : .Label17.Text = Label27.Text : .TextBox19.Text = Label10.Text : .Label11.Text = Label23.Text
             .Label22.Text = Label32.Text : .Label23.Text = Label33.Text : .TextBox20.Text = Label14.Text : .Label21.Text = Label31.Text
@@ -289,12 +291,13 @@ Partial Public Class InsNomi
     End Sub
 
     Private Sub CheckBox6_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox6.CheckedChanged
-        ' A booking uses the proposal card type TP01 instead of the affiliation card.
+        ' A booking uses the proposal card type TP01 instead of the affiliation card, priced as the
+        ' card renewal prices a booking (the fees of the year's block, no card number).
         If CheckBox6.Checked Then CODICE = "TP01" Else CODICE = CodTesAFF
         trovadescrizioni()
         Label32.Text = CODICE
         Label14.Text = TipoPre
-        If CheckBox6.Checked Then Label33.Text = NotaPre : TextBox22.Text = "PROPOSTA" Else Label33.Text = DesTesAFF : TextBox22.Text = ""
+        If CheckBox6.Checked Then Label33.Text = NotaPre : TextBox22.Text = "PROPOSTA" : ControlloCostoAff() Else Label33.Text = DesTesAFF : TextBox22.Text = ""
         TextBox22.Enabled = Not CheckBox6.Checked
     End Sub
 

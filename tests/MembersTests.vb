@@ -70,6 +70,12 @@ Public Class MembersTests
     Public Sub CostoTesseraDelNuovoSocio()
         Avvia()
         Blocco()
+        ' The renewal left on a member who booked: its "Prenotazione" box stays ticked there.
+        InserisciSocio(1, "VERDI LUCA")
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Tessere SET TesseraAff = 'PROPOSTA'")
+        Evento(Maschere.Paginiz.RinnovoTess)
+        Maschere.Tesserament.ListBox1.SelectedItem = "VERDI LUCA"
+        Evento(Maschere.Tesserament.USCITA)
         Evento(Maschere.Paginiz.Button1, "Click")
         Dim i = Maschere.InsNomi
         Evento(i.NuovoIns, "Click")
@@ -79,8 +85,42 @@ Public Class MembersTests
         ' Saved, the member has the card and its fees in the cash book as a renewal writes them.
         i.TextBox1.Text = "ROSSI MARIO"
         Evento(i.SalvaCli, "Click")
-        Assert.Equal({"0001|" & Now.Year & "|101"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff FROM tessere"))
-        Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+        Assert.Equal({"0002|" & Now.Year & "|101"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff FROM tessere WHERE TesseraAff = '101'"))
+        ' The new centre has no fee codes of its own: the card's is empty, a booking's TP01.
+        Assert.Equal({"002||20,00", "003||10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+    End Sub
+
+    ' An unknown card number, the member booked instead: priced and booked as a renewal's booking,
+    ' and the save (which validates the card box again) goes through.
+    <Fact>
+    Public Sub PrenotazioneDelNuovoSocio()
+        Avvia()
+        Blocco()
+        Evento(Maschere.Paginiz.Button1, "Click")
+        Dim i = Maschere.InsNomi
+        Evento(i.NuovoIns, "Click")
+        i.TextBox1.Text = "ROSSI MARIO"
+        i.TextBox22.Text = "999"
+        Risposte.Enqueue(DialogResult.No) : Risposte.Enqueue(DialogResult.Yes)
+        Evento(i.TextBox22, "Validated")
+        Evento(i.TextBox22, "Validated")
+        Evento(i.SalvaCli, "Click")
+        Assert.Equal({"0001|PROPOSTA"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || TesseraAff FROM tessere"))
+        Assert.Equal({"002||20,00", "003|TP01|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || Movimento || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+    End Sub
+
+    ' The town search lists the members of the town, and only that.
+    <Fact>
+    Public Sub RicercaPerComune()
+        Avvia()
+        InserisciSocio(1, "ROSSI MARIO") : InserisciSocio(2, "VERDI LUCA")
+        Evento(Maschere.Paginiz.Button1)
+        Dim i = Maschere.InsNomi
+        Evento(i.NuovoIns)
+        i.TextBox4.Text = "SAV"
+        Evento(i.Button3)
+        Assert.Equal({"ROSSI MARIO", "VERDI LUCA"}, i.ListBox2.Items.Cast(Of String))
+        Assert.DoesNotContain(" Devi riempier almeno un campo per la ricerca !!", TestEnv.Messaggi)
     End Sub
 
     ' A member saved without birth date and tax code is left out of the age and sex figures.
@@ -118,6 +158,17 @@ Public Class MembersTests
         Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
         t.ListBox1.SelectedItem = "ROSSI MARIO"
         Assert.Equal("Socio già tesserato per l'anno " & Now.Year, t.Label1.Text)
+    End Sub
+
+    ' "Tessera gratuita": no association fee, the total paid (and its words, on the receipt) is the card alone.
+    <Fact>
+    Public Sub TesseraGratuita()
+        Avvia()
+        NuovoSocio("ROSSI MARIO")
+        Blocco()
+        Dim t = Rinnovo("ROSSI MARIO", "101")
+        Evento(t.CheckBox10)
+        Assert.Equal({"0,00", "10", "dieci/00"}, {t.Label11.Text, t.TextBox11.Text, t.Label32.Text})
     End Sub
 
     <Fact>
