@@ -113,12 +113,7 @@ Public Class CambiaIndirizzo
         ELSAVO.Paginiz.Legge_Icone()
         controlloDBdati()
         verifica_personaliz()
-        ' In this case the window stays open and the main screen is not shown.
-        If Azione = "PERSONALIZZA" Then
-            Exit Sub
-        End If
-
-        If Azione = "CAMBIOINDI" Then
+        If Azione = "CAMBIOINDI" Or Azione = "PERSONALIZZA" Then
 
             ELSAVO.Paginiz.MenuContabilita.Visible = False
             ELSAVO.Paginiz.MenuSoci.Visible = False
@@ -129,6 +124,10 @@ Public Class CambiaIndirizzo
             ELSAVO.Paginiz.ACCESSO.Visible = True
             ELSAVO.Paginiz.PannelloEventi.Visible = True
 
+        End If
+        ' A new folder asks for the centre's data first: the main screen is shown when Personaliz closes.
+        If Azione = "PERSONALIZZA" Then
+            Exit Sub
         End If
         ELSAVO.Paginiz.Show()
         Me.Hide()
