@@ -229,7 +229,11 @@ Partial Public Class Contr_Soci
         TextBox13.Text = ImMov
         ' The amount in words is built from the text in TextBox13, not from the numeric value.
         Label13.Text = NumeroInLettere(TextBox13.Text)
+        ' Printed as a reprint (its own number and deposit), then the booking shown goes on as it was.
+        Dim prov = provenienza
+        provenienza = "RISTAMPA"
         stampa_ricevuta()
+        provenienza = prov
 
     End Sub
 

@@ -269,30 +269,30 @@ Partial Module ModuloStampe
                     If provenienza = "RISTAMPA" Then
                         ' On reprint the deposit total is Label47 as shown. On a new receipt this
                         ' payment is added to it, e.g. 100 + 50 = 150.
-                        VettCella(20) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format(Val(Contr_Soci.Label47.Text), "##,##0.00")
+                        VettCella(20) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format(CSng("0" & Contr_Soci.Label47.Text), "##,##0.00")
                     Else
-                        ' Val reads only a leading number with "." as decimal mark. It stops at a
-                        ' comma, so "12,50" counts as 12, and empty text counts as 0.
-                        VettCella(20) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format((Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text)), "##,##0.00")
+                        ' Label47 is empty before the first deposit, an event's surcharge or discount may be
+                        ' blank: "0" & makes them count 0.
+                        VettCella(20) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format((CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text)), "##,##0.00")
                     End If
                     If Contr_Soci.CheckBox7.Checked = False Then
                         If Contr_Soci.CheckBox4.Checked = True Then
                             If provenienza = "RISTAMPA" Then
                                 ' On reprint only this receipt's amount is subtracted; Label47 is
                                 ' left out of the balance.
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format(Val(Contr_Soci.TextBox20.Text) + Val(MaggiorCam) - (Val(Contr_Soci.TextBox13.Text)), "##,##0.00")
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format(CSng(Contr_Soci.TextBox20.Text) + CSng("0" & MaggiorCam) - (CSng(Contr_Soci.TextBox13.Text)), "##,##0.00")
                             Else
                                 ' The balance still due is the total price (TextBox20) plus the
                                 ' single-room surcharge, minus this payment and the deposits
                                 ' already made (Label47). Example: 300 + 40 - (100 + 50) = 190.
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) + Val(MaggiorCam)) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text)), "##,##0.00")
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) + CSng("0" & MaggiorCam)) - (CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text)), "##,##0.00")
                             End If
                         Else
                             If provenienza = "RISTAMPA" Then
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text))), "##,##0.00")
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text))), "##,##0.00")
                                 VettCella(22) = NomeCentro + "  Riferimento  IBAN " + NumIban
                             Else
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text))), "##,##0.00")
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text))), "##,##0.00")
                                 VettCella(22) = NomeCentro + "  Riferimento  IBAN " + NumIban
                             End If
                         End If
@@ -301,14 +301,15 @@ Partial Module ModuloStampe
                         If Contr_Soci.CheckBox4.Checked = True Then
                             ' With the discount checked, ScontSocio is subtracted as well: 300 +
                             ' 40 - (100 + 50 + 20) = 170. The bank line follows in row 22, while
-                            ' the lower copy in row 49 shows only the balance.
-                            VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) + Val(MaggiorCam)) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text) + Val(ScontSocio)), "##,##0.00") + "  Che Potrà versare anche con bonifico intestato a: "
+                            ' the lower copy in row 49 shows only the balance. A reprint leaves
+                            ' Label47 out, as above.
+                            VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) + CSng("0" & MaggiorCam)) - (CSng(Contr_Soci.TextBox13.Text) + IIf(provenienza = "RISTAMPA", 0, CSng("0" & Contr_Soci.Label47.Text)) + CSng("0" & ScontSocio)), "##,##0.00") + "  Che Potrà versare anche con bonifico intestato a: "
                             VettCella(22) = NomeCentro + "  Riferimento  IBAN " + NumIban
                         Else
                             If provenienza = "RISTAMPA" Then
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text) + Val(ScontSocio))), "##,##0.00") + "  Che Potrà versare anche con bonifico intestato a: "
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text) + CSng("0" & ScontSocio))), "##,##0.00") + "  Che Potrà versare anche con bonifico intestato a: "
                             Else
-                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text) + Val(ScontSocio))), "##,##0.00") + "   Che Potrà versare anche con bonifico intestato a: "
+                                VettCella(21) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text) + CSng("0" & ScontSocio))), "##,##0.00") + "   Che Potrà versare anche con bonifico intestato a: "
                             End If
                             VettCella(22) = NomeCentro + "  Riferimento  IBAN " + NumIban
                         End If
@@ -321,27 +322,27 @@ Partial Module ModuloStampe
                     VettCella(47) = " "
 
                     If provenienza = "RISTAMPA" Then
-                        VettCella(48) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format(Val(Contr_Soci.Label47.Text), "##,##0.00")
+                        VettCella(48) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format(CSng("0" & Contr_Soci.Label47.Text), "##,##0.00")
                     Else
-                        VettCella(48) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format((Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text)), "##,##0.00")
+                        VettCella(48) = "Con questa ricevuta aggiorna il suo acconto ad euro " + Format((CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text)), "##,##0.00")
                     End If
 
                     If Contr_Soci.CheckBox7.Checked = False Then
                         If Contr_Soci.CheckBox4.Checked = True Then
-                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) + Val(MaggiorCam)) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text)), "##,##0.00")
+                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) + CSng("0" & MaggiorCam)) - (CSng(Contr_Soci.TextBox13.Text) + IIf(provenienza = "RISTAMPA", 0, CSng("0" & Contr_Soci.Label47.Text))), "##,##0.00")
                         Else
                             If provenienza = "RISTAMPA" Then
-                                VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text))), "##,##0.00")
+                                VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text))), "##,##0.00")
                             Else
-                                VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text))), "##,##0.00")
+                                VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text) + CSng("0" & Contr_Soci.Label47.Text))), "##,##0.00")
                             End If
                         End If
                     End If
                     If Contr_Soci.CheckBox7.Checked = True Then
                         If Contr_Soci.CheckBox4.Checked = True Then
-                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) + Val(MaggiorCam)) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text) + Val(ScontSocio)), "##,##0.00")
+                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) + CSng("0" & MaggiorCam)) - (CSng(Contr_Soci.TextBox13.Text) + IIf(provenienza = "RISTAMPA", 0, CSng("0" & Contr_Soci.Label47.Text)) + CSng("0" & ScontSocio)), "##,##0.00")
                         Else
-                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((Val(Contr_Soci.TextBox20.Text) - (Val(Contr_Soci.TextBox13.Text) + Val(Contr_Soci.Label47.Text) + Val(ScontSocio))), "##,##0.00")
+                            VettCella(49) = "RESIDUO DA VERSARE AMMONTA AD Euro :" + Format((CSng(Contr_Soci.TextBox20.Text) - (CSng(Contr_Soci.TextBox13.Text) + IIf(provenienza = "RISTAMPA", 0, CSng("0" & Contr_Soci.Label47.Text)) + CSng("0" & ScontSocio))), "##,##0.00")
                         End If
                     End If
 

@@ -275,13 +275,19 @@ Public Class ActivitiesTests
         Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
     End Sub
 
+    ' ROSSI's deposit of 20,50 reprinted after BIANCHI's (receipt 0002), the balance not asked for:
+    ' his own number, his deposit and what is left of 50,00, in both copies.
     <Fact>
     Public Sub RicevutaRistampataConLaDataDelVersamento()
         Avvia()
-        Dim c = Gita()
+        InserisciSocio(2, "BIANCHI ANNA")
+        Dim c = Gita("20,50")
         Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        Prenota(c, "BIANCHI")
         TestEnv.Scrivi("GITA.mdb", "UPDATE MovimentiEV SET DataVersamentoEV = '02/03/" & Now.Year & "'")
         Evento(c.Button1, "Click")
+        TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
         c.TextBox1.Text = "ROSSI"
         c.TextBox1.Modified = True
         Evento(c.TextBox1, "Validated")
@@ -290,6 +296,9 @@ Public Class ActivitiesTests
         Evento(c.ListBox3, "Click")
         Dim pagina = IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max())
         Assert.Contains(" Li 02/03/" & Now.Year, pagina)
+        Assert.Equal(2, Split(pagina, " Ricevuta N° 0001" & vbLf).Length - 1)
+        Assert.Equal(2, Split(pagina, "aggiorna il suo acconto ad euro 20,50").Length - 1)
+        Assert.Equal(2, Split(pagina, "AMMONTA AD Euro :29,50").Length - 1)
     End Sub
 
     <Fact>
