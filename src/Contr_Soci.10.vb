@@ -381,6 +381,10 @@ Partial Public Class Contr_Soci
         TextBox9.Text = Mid(CODICE, 1, 4)
 
         ListBox6.Visible = False
+        ' With the refund's code chosen the refund can be saved, also for a fully paid booking
+        ' (whose lookup marked it saved).
+        SALVACLI.Visible = True
+        CheckBox1.Checked = False
 
         TextBox10.Focus()
 

@@ -108,6 +108,7 @@ Partial Public Class Contr_Soci
             TextBox9.Enabled = False
             TextBox10.Enabled = False
             ListBox6.Visible = False
+            SALVACLI.Visible = False
             Exit Sub
         End If
 

@@ -595,7 +595,7 @@ SALT6:
         If Val(MaggiorCam) > 0 Then CamSing.Visible = True Else CamSing.Visible = False
         Label17.Text = provenienza
 
-        ' A fully paid booking cannot be saved again.
+        ' A fully paid booking cannot be saved again, only refunded (Rimborso Quota Parte shows Salva).
         If Sald = "SI" Then SALVACLI.Visible = False Else SALVACLI.Visible = True
     End Sub
 

@@ -215,6 +215,26 @@ Public Class ActivitiesTests
         Assert.Equal({"0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
     End Sub
 
+    ' A resident's paid booking refunded in part: with the refund's code picked Salva is shown and
+    ' the refund saved.
+    <Fact>
+    Public Sub QuotaParteRimborsataAllaPrenotazionePagata()
+        Avvia()
+        cap_Ce = "17100"
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.CheckBox9)
+        c.ListBox6.SelectedIndex = 0
+        Assert.True(c.SALVACLI.Visible)
+        c.TextBox13.Text = "10,50"
+        Evento(c.SALVACLI)
+        Assert.Equal({"RP03|10,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+    End Sub
+
     <Fact>
     Public Sub PrenotazioneDiUnNonSocio()
         Avvia()
