@@ -351,14 +351,15 @@ Partial Public Class Frequenze
 
             Label21.Text = Format(cifra, "##,##0.00")
 
-            ' The extra cost is added only for the row whose activity code equals CdAtt.
+            ' The extra cost is added only for the row whose activity code equals CdAtt (empty counts 0).
             If CodAtt = CdAtt Then
-                SommaMese = CSng(TextBox11.Text) + Val(CostMagg)
+                SommaMese = CSng(TextBox11.Text) + CSng("0" & CostMagg)
             Else
                 SommaMese = CSng(TextBox11.Text)
             End If
 
             TextBox11.Text = Format(SommaMese, "##,##0.00")
+            Label17.Text = NumeroInLettere(TextBox11.Text)
             cifra = SommaMese
 
            

@@ -206,7 +206,7 @@ Salta2:
         cifra = ImpContrAtt
         Inse_Contr.TextBox3.Text = Format(cifra, "##,##0.00")
         ' TextBox4 of Inse_Contr was emptied above, so Val gives 0 for it here.
-        TotCont = CSng(Val(Inse_Contr.TextBox3.Text) + Val(Inse_Contr.TextBox4.Text))
+        TotCont = CSng(CSng(Inse_Contr.TextBox3.Text) + Val(Inse_Contr.TextBox4.Text))
         Inse_Contr.TextBox5.Text = CodAtt
         Inse_Contr.Label6.Text = Attiv_X
         Inse_Contr.TextBox6.Text = Format(TotCont, "##,##0.00")

@@ -1,10 +1,10 @@
 Public Class Inse_Contr
 
     ''' <summary>
-    ''' The total is the contribution on file plus the added amount.
+    ''' The total is the contribution on file plus the added amount (an empty box counts 0).
     ''' </summary>
     Private Sub TextBox4_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox4.Validated
-        cifra = Val(TextBox3.Text) + Val(TextBox4.Text)
+        cifra = If(TextBox3.Text = "", 0, CSng(TextBox3.Text)) + If(TextBox4.Text = "", 0, CSng(TextBox4.Text))
         TextBox6.Text = Format(cifra, "##,##0.00")
     End Sub
 

@@ -79,13 +79,13 @@ Partial Module ModuloStampe
             ' rows 18 to 21 on the upper copy and 46 to 49 on the lower.
             If ContributoAttivo = "SI" Then
                 CellxlRangeFrom(18) = "Somma Contributo Retroattivo "
-                CellxlRangeTo(18) = " € " & Format(Val(Frequenze.Label21.Text), "##,##0.00")
+                CellxlRangeTo(18) = " € " & Format(CSng(Frequenze.Label21.Text), "##,##0.00")
                 CellxlRangeFrom(19) = "Importo presente ricevuta "
-                CellxlRangeTo(19) = " € " & Format(Val(Frequenze.Label26.Text), "##,##0.00")
+                CellxlRangeTo(19) = " € " & Format(CSng(Frequenze.Label26.Text), "##,##0.00")
                 CellxlRangeFrom(20) = "Somma pagata "
-                CellxlRangeTo(20) = " € " & Format(Val(Frequenze.Label24.Text), "##,##0.00")
+                CellxlRangeTo(20) = " € " & Format(CSng(Frequenze.Label24.Text), "##,##0.00")
                 CellxlRangeFrom(21) = "Residuo Contrib. Retroattivo "
-                CellxlRangeTo(21) = " € " & Format(Val(Frequenze.Label30.Text), "##,##0.00")
+                CellxlRangeTo(21) = " € " & Format(CSng(Frequenze.Label30.Text), "##,##0.00")
             End If
 
             If Frequenze.CheckBox12.Checked = False Then
@@ -111,13 +111,13 @@ Partial Module ModuloStampe
 
             If ContributoAttivo = "SI" Then
                 CellxlRangeFrom(46) = "Somma Contributo Retroattivo "
-                CellxlRangeTo(46) = " € " & Format(Val(Frequenze.Label21.Text), "##,##0.00")
+                CellxlRangeTo(46) = " € " & Format(CSng(Frequenze.Label21.Text), "##,##0.00")
                 CellxlRangeFrom(47) = "Importo presente ricevuta "
-                CellxlRangeTo(47) = " € " & Format(Val(Frequenze.Label26.Text), "##,##0.00")
+                CellxlRangeTo(47) = " € " & Format(CSng(Frequenze.Label26.Text), "##,##0.00")
                 CellxlRangeFrom(48) = "Somma pagata "
-                CellxlRangeTo(48) = " € " & Format(Val(Frequenze.Label24.Text), "##,##0.00")
+                CellxlRangeTo(48) = " € " & Format(CSng(Frequenze.Label24.Text), "##,##0.00")
                 CellxlRangeFrom(49) = "Residuo Contrib. Retroattivo "
-                CellxlRangeTo(49) = " € " & Format(Val(Frequenze.Label30.Text), "##,##0.00")
+                CellxlRangeTo(49) = " € " & Format(CSng(Frequenze.Label30.Text), "##,##0.00")
             End If
             '----------------selezione della data-----
             'per inserire la data************************************

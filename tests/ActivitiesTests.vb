@@ -133,11 +133,11 @@ Public Class ActivitiesTests
         Evento(f.RadioButton2, "Click")
         Dim c = Maschere.Inse_Contr
         Assert.False(f.Enabled)
-        c.TextBox4.Text = "100"
+        c.TextBox4.Text = "100,50"
         Evento(c.TextBox4, "Validated")
         Evento(c.Button1, "Click")
         Assert.True(f.Enabled)
-        Assert.Equal({"2|0001|" & Stagione & "|100,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
+        Assert.Equal({"2|0001|" & Stagione & "|100,50"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
     End Sub
 
     <Fact>
