@@ -269,11 +269,9 @@ Partial Public Class Contr_Soci
             StatoPrenot = rst("StatoPrenotazione")
 
             import = ImpContEve
-            ' Removing the dot thousands separator matters because Val reads only up to the first
-            ' character it cannot parse. For example, "1.234,50" becomes "1234,50", and Val reads
-            ' that as 1234.
+            ' The dot thousands separator is removed for the list: "1.234,50" becomes "1234,50".
             import = Replace(import, ".", "")
-            TotaIncas = TotaIncas + Val(import)
+            TotaIncas = TotaIncas + CSng(import)
 
             ' Only positive amounts are listed and counted in PrenotPag. TotaIncas adds up every
             ' row.

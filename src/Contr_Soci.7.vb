@@ -255,9 +255,9 @@ Partial Public Class Contr_Soci
         ' so the later steps update the existing booking instead of inserting a new one.
         If Acc = "SI" And Label36.Text = "SALDO" Then
             If docMov = "Pos" Then
-                TextBox13.Text = Val(ContributoAttivo) + Val(ImpContEve)
+                TextBox13.Text = CSng(ContributoAttivo) + If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
             Else
-                TextBox13.Text = Val(TextBox13.Text) + Val(ImpContEve)
+                TextBox13.Text = CSng(TextBox13.Text) + If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
             End If
             provenienza = "MODIFICA"
             Label17.Text = provenienza

@@ -204,13 +204,15 @@ Partial Public Class Contr_Soci
 
         ' With TextBox13 cleared, Val(TextBox13.Text) is 0 below, so every ">= 0" test holds and
         ' each "<" test just checks that the amount due is above zero.
+        ' Amounts keep their cents (CSng); an event's blank surcharge, discount or extra amount counts 0
+        ' ("0" &), and so does the amount paid after a save has cleared it to "-".
         TextBox13.Text = ""
 
         If CameraSing = "SI" Then
             ' Fee plus single-room surcharge, e.g. 520 + 80 = 600.
-            spesatot = Val(TextBox20.Text) + Val(MaggiorCam)
+            spesatot = CSng(TextBox20.Text) + CSng("0" & MaggiorCam)
         Else
-            spesatot = Val(TextBox20.Text)
+            spesatot = CSng(TextBox20.Text)
         End If
 
         If pre = "SI" And Tesseram = "KO" Then Tesseram = "OK"
@@ -218,10 +220,10 @@ Partial Public Class Contr_Soci
         If Tesseram = "OK" Then
             If Val(TextBox13.Text) >= 0 And Not CheckBox7.Checked And Val(TextBox13.Text) < Val(QuotaTitol) - Val(ExtImporto) Then
                 ' Fee less extra amount less already paid, e.g. 500 - 50 - 100 = 350.
-                TextBox13.Text = Val(QuotaTitol) - Val(ExtImporto) - Val(ImpContEve)
+                TextBox13.Text = CSng(QuotaTitol) - CSng("0" & ExtImporto) - If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
                 ' The text is converted to a number before the addition, so "350" with a surcharge
                 ' of 80 gives 430.
-                If CameraSing = "SI" Then TextBox13.Text = TextBox13.Text + Val(MaggiorCam)
+                If CameraSing = "SI" Then TextBox13.Text = TextBox13.Text + CSng("0" & MaggiorCam)
 
                 Label36.Text = "SALDO"
                 Label37.Text = ""
@@ -233,7 +235,7 @@ Partial Public Class Contr_Soci
 
             ElseIf Val(TextBox13.Text) >= 0 And Val(TextBox13.Text) < Val(spesatot) - Val(ScontSocio) - Val(ExtImporto) Then
                 ' Total less discount, extra amount and paid, e.g. 600 - 20 - 50 - 100 = 430.
-                TextBox13.Text = Val(spesatot) - Val(ScontSocio) - Val(ExtImporto) - Val(ImpContEve)
+                TextBox13.Text = Val(spesatot) - CSng("0" & ScontSocio) - CSng("0" & ExtImporto) - If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
                 Label36.Text = "SALDO"
                 Label37.Text = " "
                 Label37.Visible = True
@@ -272,7 +274,7 @@ Partial Public Class Contr_Soci
 
         ' Formatting comes last so the branches above compare plain numbers and NumeroInLettere
         ' gets the final figure.
-        cifra = Val(TextBox13.Text)               'Trasformo il valore di TextBox13 in Numero
+        cifra = If(TextBox13.Text = "", 0, CSng(TextBox13.Text)) 'Trasformo il valore di TextBox13 in Numero
         TextBox13.Text = Format(cifra, "##,##0.00") '               e lo formatto
         Label13.Text = NumeroInLettere(TextBox13.Text)  'Aggiorno le Spese generali  in Lettere
     End Sub

@@ -71,19 +71,19 @@ Partial Module ModuloStampe
         '
         NC(16) = "CONTEGGI: "
         NVC(16) = "Somma Pagata       "
-        VC(16) = Val(SommPagata)
+        VC(16) = CSng(SommPagata)
         NVC(17) = "Penale Addebitata  "
-        VC(17) = Val(PenaleAddebito)
+        VC(17) = CSng(PenaleAddebito)
         NNC(18) = "                  ______________________"
-        If Val(SommRestituita) > 0 Then NVC(19) = " SOMMA RESTITUITA  " : VC(19) = Val(SommRestituita)
+        If Val(SommRestituita) > 0 Then NVC(19) = " SOMMA RESTITUITA  " : VC(19) = CSng(SommRestituita)
         If Val(SommRestituita) < 0 Then
             ' VC(19) gets the amount without its minus sign, so the receipt shows a positive sum
             ' to pay.
-            NVC(19) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(19) = Val(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
+            NVC(19) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(19) = CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
         Else
             ' Also runs when the refund is zero, so H19 shows 0 even though no label is written in
             ' E19.
-            VC(19) = Val(SommRestituita)
+            VC(19) = CSng(SommRestituita)
         End If
         ' These rows repeat the block for rows 9–23 in the second copy, 28 rows lower. A text
         ' change must be made in both blocks.
@@ -120,15 +120,15 @@ Partial Module ModuloStampe
         '
         NC(44) = "CONTEGGI: "
         NVC(44) = "Somma Pagata       "
-        VC(44) = Val(SommPagata)
+        VC(44) = CSng(SommPagata)
         NVC(45) = "Penale Addebitata  "
-        VC(45) = Val(PenaleAddebito)
+        VC(45) = CSng(PenaleAddebito)
         NNC(46) = "                  ______________________"
-        If Val(SommRestituita) > 0 Then NVC(47) = " SOMMA RESTITUITA  " : VC(47) = Val(SommRestituita)
+        If Val(SommRestituita) > 0 Then NVC(47) = " SOMMA RESTITUITA  " : VC(47) = CSng(SommRestituita)
         If Val(SommRestituita) < 0 Then
-            NVC(47) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(47) = Val(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
+            NVC(47) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(47) = CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
         Else
-            VC(47) = Val(SommRestituita)
+            VC(47) = CSng(SommRestituita)
         End If
 
         NC(21) = Citta_Ce & " Li " & Contr_Soci.TextBox22.Text
