@@ -133,11 +133,11 @@ Public Class ActivitiesTests
         Evento(f.RadioButton2, "Click")
         Dim c = Maschere.Inse_Contr
         Assert.False(f.Enabled)
-        c.TextBox4.Text = "100"
+        c.TextBox4.Text = "100,50"
         Evento(c.TextBox4, "Validated")
         Evento(c.Button1, "Click")
         Assert.True(f.Enabled)
-        Assert.Equal({"2|0001|" & Stagione & "|100,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
+        Assert.Equal({"2|0001|" & Stagione & "|100,50"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
     End Sub
 
     <Fact>
@@ -215,6 +215,26 @@ Public Class ActivitiesTests
         Assert.Equal({"0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
     End Sub
 
+    ' A resident's paid booking refunded in part: with the refund's code picked Salva is shown and
+    ' the refund saved.
+    <Fact>
+    Public Sub QuotaParteRimborsataAllaPrenotazionePagata()
+        Avvia()
+        cap_Ce = "17100"
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Evento(c.CheckBox9)
+        c.ListBox6.SelectedIndex = 0
+        Assert.True(c.SALVACLI.Visible)
+        c.TextBox13.Text = "10,50"
+        Evento(c.SALVACLI)
+        Assert.Equal({"RP03|10,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+    End Sub
+
     <Fact>
     Public Sub PrenotazioneDiUnNonSocio()
         Avvia()
@@ -275,13 +295,19 @@ Public Class ActivitiesTests
         Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
     End Sub
 
+    ' ROSSI's deposit of 20,50 reprinted after BIANCHI's (receipt 0002), the balance not asked for:
+    ' his own number, his deposit and what is left of 50,00, in both copies.
     <Fact>
     Public Sub RicevutaRistampataConLaDataDelVersamento()
         Avvia()
-        Dim c = Gita()
+        InserisciSocio(2, "BIANCHI ANNA")
+        Dim c = Gita("20,50")
         Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        Prenota(c, "BIANCHI")
         TestEnv.Scrivi("GITA.mdb", "UPDATE MovimentiEV SET DataVersamentoEV = '02/03/" & Now.Year & "'")
         Evento(c.Button1, "Click")
+        TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
         c.TextBox1.Text = "ROSSI"
         c.TextBox1.Modified = True
         Evento(c.TextBox1, "Validated")
@@ -290,6 +316,9 @@ Public Class ActivitiesTests
         Evento(c.ListBox3, "Click")
         Dim pagina = IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max())
         Assert.Contains(" Li 02/03/" & Now.Year, pagina)
+        Assert.Equal(2, Split(pagina, " Ricevuta N° 0001" & vbLf).Length - 1)
+        Assert.Equal(2, Split(pagina, "aggiorna il suo acconto ad euro 20,50").Length - 1)
+        Assert.Equal(2, Split(pagina, "AMMONTA AD Euro :29,50").Length - 1)
     End Sub
 
     <Fact>
