@@ -158,7 +158,7 @@ Partial Public Class Contr_Soci
         ' deposit in Label47; for example, 50 + 30 gives 80. Otherwise it is the amount in
         ' TextBox15.
         If Acc = "SI" Then
-            ImpCont = Val(ImMov) + Val(Label47.Text)
+            ImpCont = If(IsNumeric(ImMov), CSng(ImMov), 0) + CSng("0" & Label47.Text)
         Else
             ImpCont = Val(ImMovR)
         End If

@@ -295,6 +295,23 @@ Public Class ActivitiesTests
         Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
     End Sub
 
+    ' A second deposit of 10,25 after one of 20,50 brings the booking to 30,75 (the cents kept).
+    <Fact>
+    Public Sub SecondoAccontoConICentesimi()
+        Avvia()
+        Dim c = Gita("20,50")
+        Prenota(c, "ROSSI")
+        Evento(c.Button1)
+        TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        c.TextBox13.Text = "10,25"
+        Evento(c.RadioButton3)
+        Evento(c.SALVACLI)
+        Assert.Equal({"30,75"}, Leggi("GITA.mdb", "SELECT ImportoVersatoEV FROM MovimentiEV"))
+    End Sub
+
     ' ROSSI's deposit of 20,50 reprinted after BIANCHI's (receipt 0002), the balance not asked for:
     ' his own number, his deposit and what is left of 50,00, in both copies.
     <Fact>
