@@ -229,12 +229,17 @@ Public Class AccountingTests
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
     End Sub
 
-    <Fact>
-    Public Sub J11_CompensoBarPrimaQuindicina()
+    ' The bar's expense group 019, created from Prima Nota (NUOVO gruppo).
+    Private Sub GruppoBar()
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Clic(Maschere.PrimNot, "Button8_Click")
         Maschere.InsGruppiSpesa.TextBox1.Text = "019" : Maschere.InsGruppiSpesa.TextBox2.Text = "Bar"
         Clic(Maschere.InsGruppiSpesa, "Command1_Click") : Clic(Maschere.InsGruppiSpesa, "USCITA_Click")
+    End Sub
+
+    <Fact>
+    Public Sub J11_CompensoBarPrimaQuindicina()
+        GruppoBar()
         Registra("Incasso BAR", "Bar", "200", Maschere.PrimNot.RadioButton3, "05/" & Format(Now.Month, "00") & "/" & Now.Year)
         Clic(Maschere.Paginiz, "MovimentiBar_Click")
         Dim s = Maschere.SITUBAR
@@ -252,10 +257,7 @@ Public Class AccountingTests
     ' The bar's expenses of the year, of the month and of each half-month keep an amount under 1,00.
     <Fact>
     Public Sub J11_SituazioneBarConICentesimi()
-        Clic(Maschere.Paginiz, "PrimaNota_Click")
-        Clic(Maschere.PrimNot, "Button8_Click")
-        Maschere.InsGruppiSpesa.TextBox1.Text = "019" : Maschere.InsGruppiSpesa.TextBox2.Text = "Bar"
-        Clic(Maschere.InsGruppiSpesa, "Command1_Click") : Clic(Maschere.InsGruppiSpesa, "USCITA_Click")
+        GruppoBar()
         For Each g In {"05", "20"}
             Registra("Prodotti per il bar", "Bar", "0,50", Maschere.PrimNot.RadioButton3, g & "/12/" & Now.Year)
         Next
