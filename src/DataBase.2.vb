@@ -111,9 +111,9 @@ Partial Module DataBase
             ' compared as numbers through Val.
             If Val(capcli) <> Val(cap_Ce) Then GoTo L0
             If StatoAnag = "DECEDUTO" Or StatoAnag = "DECEDUTA" Then GoTo L0
-            ' "xxx" and "-" mark a birth date or street that is not filled in, and such members
+            ' "xxx", "-" and "" mark a birth date or street that is not filled in, and such members
             ' are skipped.
-            If datnasccli = "xxx" Or datnasccli = "-" Then GoTo L0
+            If datnasccli = "xxx" Or datnasccli = "-" Or datnasccli = "" Then GoTo L0
             If viacli = "-" Then GoTo L0
             Dim pi As String = ""
             Dim ipo As New Date

@@ -90,6 +90,8 @@ Public Class PrintingTests
         InserisciSocio(1, "ROSSI MARIO", Now.Date.AddDays(7).ToString("dd/MM/") & "1950", tessera:=False)
         ' A birthday on a one-digit day, half a year away: padded to two digits, not listed.
         InserisciSocio(2, "BIANCHI ANNA", "05/" & Format((Now.Month + 5) Mod 12 + 1, "00") & "/1950", tessera:=False)
+        ' No birth date (InsNomi saves it empty): skipped.
+        InserisciSocio(3, "VERDI LUCA", "", tessera:=False)
         Evento(Maschere.Paginiz.Button38, "Click")
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
         Evento(Maschere.Paginiz.Stampa, "Click")
