@@ -100,6 +100,7 @@ cra1:
             pale = ""
             ballo = ""
             nome = ""
+            TesseraAff = ""
             If ElencoTessere.RadioButton19.Checked Then
                 DRinnovo = ""
                 Rinnovo = ""
@@ -112,7 +113,7 @@ cra1:
 
                 ' With four fields the order is date, name, number, card.
                 If NumElem <= 3 Then
-                    NumTessAff = Trim(elem(3))
+                    TesseraAff = Trim(elem(3))
                     Data = Trim(elem(0))
                     nnt = Trim(elem(2))
                     nome = Trim(elem(1))
@@ -124,7 +125,7 @@ cra1:
                     nome = Trim(elem(0))
                     nnt = Trim(elem(1))
                     Data = Trim(elem(3))
-                    NumTessAff = Trim(elem(4))
+                    TesseraAff = Trim(elem(4))
                 End If
                 ' Data is in yyyymmdd form, e.g. "20240315" becomes "15/03/2024".
                 DRinnovo = Mid(Data, 7, 2) & "/" & Mid(Data, 5, 2) & "/" & Mid(Data, 1, 4)

@@ -222,6 +222,16 @@ Public Class MembersTests
         Evento(el.RadioButton7, "Click")
         Assert.Equal({"VERDI LUCA - 0002 - * Tessera ancora non Rinnovata *"}, el.ListBox1.Items.Cast(Of String))
         Assert.Equal("1", el.Label5.Text)
+        ' The prints' TESSERA CENTRO column: VERDI's booking, and no card (not ROSSI's before him) among all members.
+        TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) VALUES ('0002','" & Now.Date & "','" & Now.Year & "','PROPOSTA','NO','NO','NO','NO','NO','-','-')")
+        For Each b In {el.RadioButton19, el.RadioButton9}
+            b.Checked = True
+            Evento(b, "Click")
+            Evento(el.Stampa, "Click")
+        Next
+        Dim verdi = Function(lista As String) IO.File.ReadAllLines(Directory.GetFiles(CartellaElab.Replace("\", "/"), "ELENCO SOCI CON TESSERE " & lista & "*").Single()).Single(Function(l) l.Contains("VERDI LUCA"))
+        Assert.EndsWith(vbTab & "PROPOSTA", verdi("PROPOSTA"))
+        Assert.EndsWith(vbTab, verdi("TUTTE"))
     End Sub
 
     <Fact>
