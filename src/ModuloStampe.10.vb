@@ -71,19 +71,19 @@ Partial Module ModuloStampe
         '
         NC(16) = "CONTEGGI: "
         NVC(16) = "Somma Pagata       "
-        VC(16) = CSng(SommPagata)
+        VC(16) = Format(CSng(SommPagata), "##,##0.00")
         NVC(17) = "Penale Addebitata  "
-        VC(17) = CSng(PenaleAddebito)
+        VC(17) = Format(CSng(PenaleAddebito), "##,##0.00")
         NNC(18) = "                  ______________________"
-        If Val(SommRestituita) > 0 Then NVC(19) = " SOMMA RESTITUITA  " : VC(19) = CSng(SommRestituita)
+        If Val(SommRestituita) > 0 Then NVC(19) = " SOMMA RESTITUITA  " : VC(19) = Format(CSng(SommRestituita), "##,##0.00")
         If Val(SommRestituita) < 0 Then
             ' VC(19) gets the amount without its minus sign, so the receipt shows a positive sum
             ' to pay.
-            NVC(19) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(19) = CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
+            NVC(19) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(19) = Format(CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1)), "##,##0.00")
         Else
-            ' Also runs when the refund is zero, so H19 shows 0 even though no label is written in
+            ' Also runs when the refund is zero, so H19 shows 0,00 even though no label is written in
             ' E19.
-            VC(19) = CSng(SommRestituita)
+            VC(19) = Format(CSng(SommRestituita), "##,##0.00")
         End If
         ' These rows repeat the block for rows 9–23 in the second copy, 28 rows lower. A text
         ' change must be made in both blocks.
@@ -120,15 +120,15 @@ Partial Module ModuloStampe
         '
         NC(44) = "CONTEGGI: "
         NVC(44) = "Somma Pagata       "
-        VC(44) = CSng(SommPagata)
+        VC(44) = Format(CSng(SommPagata), "##,##0.00")
         NVC(45) = "Penale Addebitata  "
-        VC(45) = CSng(PenaleAddebito)
+        VC(45) = Format(CSng(PenaleAddebito), "##,##0.00")
         NNC(46) = "                  ______________________"
-        If Val(SommRestituita) > 0 Then NVC(47) = " SOMMA RESTITUITA  " : VC(47) = CSng(SommRestituita)
+        If Val(SommRestituita) > 0 Then NVC(47) = " SOMMA RESTITUITA  " : VC(47) = Format(CSng(SommRestituita), "##,##0.00")
         If Val(SommRestituita) < 0 Then
-            NVC(47) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(47) = CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1))
+            NVC(47) = " DIFFERENZA DA VERSARE  " : i4 = Len(SommRestituita) : VC(47) = Format(CSng(Microsoft.VisualBasic.Right(SommRestituita, i4 - 1)), "##,##0.00")
         Else
-            VC(47) = CSng(SommRestituita)
+            VC(47) = Format(CSng(SommRestituita), "##,##0.00")
         End If
 
         NC(21) = Citta_Ce & " Li " & Contr_Soci.TextBox22.Text

@@ -53,12 +53,12 @@ Partial Module ModuloStampe
             ElencoDescrizioni(9) = "     Io Sottoscritto/a  " + Trim(Contr_Soci.TextBox1.Text) + "  -  tessera n° : " + Contr_Soci.TextBox35.Text
             ElencoDescrizioni(12) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + Contr_Soci.TextBox13.Text
             ElencoDescrizioni(13) = " come - " + Contr_Soci.TextBox10.Text
-            ElencoDescrizioni(14) = "Con la presente si aggiorna ad € " & ImpContEve & " l'importo versato... " & Contr_Soci.Label37.Text
+            ElencoDescrizioni(14) = "Con la presente si aggiorna ad € " & Format(cifra, "##,##0.00") & " l'importo versato... " & Contr_Soci.Label37.Text
             ElencoDescrizioni(15) = " Per l'attivita' " + Contr_Soci.TextBox16.Text + "   "
             ElencoDescrizioni(37) = "     Io Sottoscritto/a  " + Trim(Contr_Soci.TextBox1.Text) + "  -  tessera n° : " + Contr_Soci.TextBox35.Text
             ElencoDescrizioni(40) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + Contr_Soci.TextBox13.Text
             ElencoDescrizioni(41) = " come - " + Contr_Soci.TextBox10.Text
-            ElencoDescrizioni(42) = "Con la presente si aggiorna ad € " & ImpContEve & " l'importo versato... " & Contr_Soci.Label37.Text
+            ElencoDescrizioni(42) = "Con la presente si aggiorna ad € " & Format(cifra, "##,##0.00") & " l'importo versato... " & Contr_Soci.Label37.Text
             ElencoDescrizioni(43) = " Per l'attivita' " + Contr_Soci.TextBox16.Text + "   "
 
             ElencoDescrizioni(20) = Citta_Ce + " Li.  " + Contr_Soci.TextBox8.Text

@@ -233,6 +233,8 @@ Public Class ActivitiesTests
         c.TextBox13.Text = "10,50"
         Evento(c.SALVACLI)
         Assert.Equal({"RP03|10,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        ' The receipt gives the booking's new amount.
+        Assert.Contains("si aggiorna ad € 39,50 l'importo", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
     End Sub
 
     <Fact>
@@ -257,6 +259,8 @@ Public Class ActivitiesTests
         c.ListBox4.SelectedIndex = 0
         Assert.Equal({"0001|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT Prenotazione || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
         Assert.Equal({"RP01|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        ' The refund receipt's CONTEGGI, formatted.
+        Assert.Matches("Somma Pagata\s+50,00\n\s+Penale Addebitata\s+0,00\n", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
     End Sub
 
     ' The member picked first (the last booking was the non-member's), then the non-member: each
