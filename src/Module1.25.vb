@@ -61,10 +61,10 @@ Partial Module Module1
             importo = ImMovCont
             ' Positive amounts add to income (appoggio), and negative ones are negated into
             ' expense (utile). For rows +100 and -30: income 100, expense 30, balance 70.
-            If Val(importo) > 0 Then
+            If CSng(importo) > 0 Then
                 appoggio = appoggio + ImMovCont
             End If
-            If Val(importo) < 0 Then
+            If CSng(importo) < 0 Then
                 utile = utile + (ImMovCont * -1)
             End If
             differenza = appoggio - utile

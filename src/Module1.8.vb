@@ -569,13 +569,13 @@ Partial Module Module1
             w = "              TOTALE                                         * " & TotaleEn(j) & " * " & TotaleUs(j)
             Resocont.ListBox1.Items.Add(w)
             RigA = RigA + 1
-            If Val(TotaleEn(j)) = 0 Then
+            If Not IsNumeric(TotaleEn(j)) Then
                 TotaleEn(j) = "0"
             End If
             ' The grand totals include each voce's carried-over residual, because that residual
             ' was already added into TotaleEn and TotaleUs.
             TotaleEntrate = TotaleEntrate + TotaleEn(j)
-            If Val(TotaleUs(j)) = 0 Then
+            If Not IsNumeric(TotaleUs(j)) Then
                 TotaleUs(j) = "0"
             End If
             TotaleUscite = TotaleUscite + TotaleUs(j)

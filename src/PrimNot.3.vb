@@ -36,10 +36,10 @@ Partial Public Class PrimNot
         ElseIf CheckBox1.Checked Then
         Else
             Azione = Label6.Text
-            ' A blank transfer cost is written back as 0 so that Val and the later TextBox32.Text
+            ' A blank transfer cost is written back as 0 so that spbn and the later TextBox32.Text
             ' > 0 test both get a number.
             If TextBox32.Text = "" Then TextBox32.Text = 0
-            spbn = Val(TextBox32.Text)
+            spbn = If(IsNumeric(TextBox32.Text), CSng(TextBox32.Text), 0)
             If RadioButton5.Checked And Bonifico.Visible = True And spbn <= 0 Then
                 ' Style 4 is Yes/No. 7 is No, which leaves before anything is written.
                 risposta = MsgBox("IL COSTO DEL BONIFICO E' A ZERO" & vbCr & " -SI- Conferma    -NO- Correggi", 4, "COSTO BONIFICO")

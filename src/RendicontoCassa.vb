@@ -35,7 +35,7 @@ Public Class RendicontoCassa
             cmd1.Connection = Connessione
             rst = cmd1.ExecuteReader
             While rst.Read
-                If Val(rst("ImportoMov")) = 0 Then Continue While
+                If Not IsNumeric(rst("ImportoMov")) Then Continue While
                 If Trim(rst("AnnoGestione")) = Trim(Label249.Text) Then impA = impA + rst("ImportoMov") Else impP = impP + rst("ImportoMov")
             End While
             Connessione.Close()

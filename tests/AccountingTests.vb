@@ -31,10 +31,11 @@ Public Class AccountingTests
     <Fact>
     Public Sub J1_EntrataInContantiEUscitaConBonificoEDIlSuoCosto()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
-        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5, costoBonifico:="1,50")
-        Assert.Equal({"I001 100,00 E Contanti", "VB01 20,00 U Bonifico", "0043 1,50 U Bonifico"},
+        Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5, costoBonifico:="0,50")
+        Assert.Equal({"I001 100,00 E Contanti", "VB01 20,00 U Bonifico", "0043 0,50 U Bonifico"},
                      Db("SELECT Movimento||' '||ImportoMov||' '||TipoMov||' '||DocumentoMov From PrimaNota ORDER BY NumeroMov"))
-        Assert.Equal({"VB01 -20,00", "0043 -1,50"}, Db("SELECT MovimentoConto||' '||ImpoertMovContoC From ContoCorrente"))
+        Assert.Equal({"VB01 -20,00", "0043 -0,50"}, Db("SELECT MovimentoConto||' '||ImpoertMovContoC From ContoCorrente"))
+        Assert.DoesNotContain(TestEnv.Messaggi, Function(m) m.Contains("COSTO DEL BONIFICO E' A ZERO"))
         Assert.Equal("PRIMANOTA", Maschere.PrimNot.Label6.Text)
     End Sub
 
@@ -153,31 +154,35 @@ Public Class AccountingTests
     End Sub
 
     ' The reports keep the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00
-    ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close.
+    ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close with its bank row, the Cassa view.
     <Fact>
     Public Sub J8_ResocontiConICentesimi()
         Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
         Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3, dic)
         Registra("Francobolli", "Gestione Centro", "25", p.RadioButton3, dic)
-        Registra("Francobolli", "Gestione Centro", "200", p.RadioButton5, dic, "1,50")
+        Registra("Francobolli", "Gestione Centro", "200", p.RadioButton5, dic, "0,50")
         Registra("Francobolli", "Gestione Centro", "16", p.RadioButton5, dic)
         Registra("SIAE - per Tratt", "Tesseramento", "0,50", p.RadioButton3, dic)
         Registra("Addebito penale", "Tesseramento", "0,50", p.RadioButton3, dic)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
         Dim r = Maschere.Resocont, generale = Function() r.ListBox1.Items.Cast(Of String).Single(Function(l) l.Contains("GENERALE"))
         Clic(r, "Command4_Click")
-        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 38,00 |") And l.Contains(" 217,50 |") And l.Contains(" -255,00 |"))
-        Assert.Equal({"-255,00", "-37,50"}, {r.TextBox13.Text, r.TextBox10.Text})
+        Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Dicembre") And l.Contains(" 38,00 |") And l.Contains(" 216,50 |") And l.Contains(" -254,00 |"))
+        Assert.Equal({"-254,00", "-37,50"}, {r.TextBox13.Text, r.TextBox10.Text})
         r.TextBox6.Text = "12 - Dicembre" : r.RadioButton3.Checked = True : Clic(r, "RadioButton2_Click", r.RadioButton3)
-        Assert.Equal("-255,50", r.TextBox13.Text)
+        Assert.Equal("-254,50", r.TextBox13.Text)
         Clic(r, "Command3_Click")
         Assert.Contains(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("TOTALI") And l.Contains(" 0,50 |") And l.Contains(" 38,00 |"))
         Clic(r, "Command10_Click")
-        Assert.EndsWith(" 0,50 *     255,50", generale())
+        Assert.EndsWith(" 0,50 *     254,50", generale())
         Clic(r, "Command5_Click") : r.RadioButton11.Checked = True : Clic(r, "RadioButton8_Click", r.RadioButton11)
-        Assert.EndsWith(" 0,50 *     255,50", generale())
+        Assert.EndsWith(" 0,50 *     254,50", generale())
         Clic(r, "Chiudigestione_Click") : Clic(Maschere.TrasfPrimNota, "Command2_Click")
         Assert.Equal({"0,50", "38,00"}, {Maschere.TrasfPrimNota.TextBox2.Text, Maschere.TrasfPrimNota.TextBox3.Text})
+        ' The bank row (bank movements -200,00, -16,00 and the fee -0,50) and the Cassa view's grand total.
+        Assert.Equal({"0,00", "216,50", "-216,50"}, {Maschere.TrasfPrimNota.TextBox8.Text, Maschere.TrasfPrimNota.TextBox9.Text, Maschere.TrasfPrimNota.TextBox10.Text})
+        Clic(Maschere.TrasfPrimNota, "USCITA_Click") : Clic(r, "Command8_Click")
+        Assert.EndsWith(" 0,50 *     254,50", generale())
     End Sub
 
     <Fact>
@@ -218,15 +223,19 @@ Public Class AccountingTests
     <Fact>
     Public Sub J10_TrasferimentoInArchivioERendicontoPerCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
+        Registra("Incasso BAR", "Gestione Centro", "0,50", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
         Clic(Maschere.Resocont, "Chiudigestione_Click")
         Clic(Maschere.TrasfPrimNota, "Command1_Click")
-        Assert.Equal({"I001"}, TestEnv.Leggi("ArchivioConteggi" & Now.Year & ".mdb", "SELECT Movimento From PrimaNota"))
+        Assert.Equal({"I001", "I001"}, TestEnv.Leggi("ArchivioConteggi" & Now.Year & ".mdb", "SELECT Movimento From PrimaNota"))
         Clic(Maschere.TrasfPrimNota, "USCITA_Click")
         Assert.True(Maschere.Resocont.Visible)
+        ' Both bar takings under the rendiconto's heading A2.1E, as a note with that cash code gives them.
+        TestEnv.Scrivi("DatiCentro.mdb", "UPDATE PrimaNota SET TipoMov = 'A2.1E'")
         Clic(Maschere.Resocont, "Button1_Click")
         Assert.Equal(CStr(Now.Year), Maschere.RendicontoCassa.Label249.Text)
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
+        Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("A2.1E") And l.Contains(" 100,50 "))
     End Sub
 
     ' The bar's expense group 019, created from Prima Nota (NUOVO gruppo).
