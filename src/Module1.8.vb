@@ -386,6 +386,7 @@ Partial Module Module1
                             Resocont.TextBox19.Text = EUR
                         End If
                     End If
+                    lun = Len(TipMov)
                     ' A movement code already recorded for this voce is not recorded again and is
                     ' not counted in nnv. Its amount is still added below.
                     For k As Integer = 1 To nmt
@@ -395,7 +396,6 @@ Partial Module Module1
 
                     ' nnv counts distinct movement codes with a positive amount per voce.
                     If Val(ImMov) > 0 Then nnv(nvt) = nnv(nvt) + 1
-                    lun = Len(TipMov)
 10:                 If Mid(TipMov, lun, 1) = "E" Then
 
                         CodiceCa(nvt) = TipMov

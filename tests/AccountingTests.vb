@@ -236,6 +236,9 @@ Public Class AccountingTests
         Assert.Equal(CStr(Now.Year), Maschere.RendicontoCassa.Label249.Text)
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("TOTALE ENTRATE"))
         Assert.Contains(Maschere.RendicontoCassa.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("A2.1E") And l.Contains(" 100,50 "))
+        ' The Cassa view lists them under their code too.
+        Clic(Maschere.Resocont, "Command8_Click")
+        Assert.Contains(Maschere.Resocont.ListBox1.Items.Cast(Of String), Function(l) l.StartsWith("A2.1E") And l.Contains(" 100,50 *"))
     End Sub
 
     ' The bar's expense group 019, created from Prima Nota (NUOVO gruppo).
