@@ -257,6 +257,8 @@ Partial Module Module1
 
 
         B = 0
+        ' The movement codes met are counted afresh on every run (nnv, which the Cassa print reads).
+        Array.Clear(CdMovimento, 0, CdMovimento.Length)
         ANNOCORR = Resocont.TextBox2.Text
         rst3 = ""
         TOTUS = 0
@@ -395,7 +397,7 @@ Partial Module Module1
                     CdMovimento(nvt, nmt) = Movim
 
                     ' nnv counts distinct movement codes with a positive amount per voce.
-                    If Val(ImMov) > 0 Then nnv(nvt) = nnv(nvt) + 1
+                    If CSng(ImMov) > 0 Then nnv(nvt) = nnv(nvt) + 1
 10:                 If Mid(TipMov, lun, 1) = "E" Then
 
                         CodiceCa(nvt) = TipMov

@@ -166,10 +166,9 @@ Module ModuloStampe
                 EXapp.ActiveCell.FormulaR1C1 = DifferenzaP(whilecont)
             End If
             pagattiva = pagattiva + 1
-            For ele = 1 To nnv(whilecont)
-                ' Val stops at the first comma, so "12,50" reads as 12 and "0,50" as 0; a line
-                ' whose two amounts both read as zero is left out.
-                If Val(EntrTot(whilecont, ele)) = 0 And Val(UsciTot(whilecont, ele)) = 0 Then GoTo 2
+            For ele = 1 To B
+                ' Every note of the voce, as on screen; a line whose two amounts are both zero is left out.
+                If CSng(EntrTot(whilecont, ele)) = 0 And CSng(UsciTot(whilecont, ele)) = 0 Then GoTo 2
                 EXapp.Cells(pagattiva, 2).Select
                 With EXapp.Selection.Font
                     .Size = 14

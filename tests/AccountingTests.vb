@@ -154,7 +154,7 @@ Public Class AccountingTests
     End Sub
 
     ' The reports keep the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00
-    ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close with its bank row, the Cassa view.
+    ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close with its bank row, the Cassa view and its Pdf.
     <Fact>
     Public Sub J8_ResocontiConICentesimi()
         Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
@@ -183,6 +183,9 @@ Public Class AccountingTests
         Assert.Equal({"0,00", "216,50", "-216,50"}, {Maschere.TrasfPrimNota.TextBox8.Text, Maschere.TrasfPrimNota.TextBox9.Text, Maschere.TrasfPrimNota.TextBox10.Text})
         Clic(Maschere.TrasfPrimNota, "USCITA_Click") : Clic(r, "Command8_Click")
         Assert.EndsWith(" 0,50 *     254,50", generale())
+        ' Its Pdf lists each voce's notes, the 0,50 one too.
+        r.RadioButton5.Checked = True : Clic(r, "RadioButton4_Click", r.RadioButton5)
+        Assert.Matches("Attività interne\n[^\n]*\n\tSIAE[^\n]*\t +0,00\t +0,50\n", IO.File.ReadAllText(Directory.GetFiles(Cartelpdf.Replace("\", "/"), "resoconto Voci*").Single()))
     End Sub
 
     <Fact>
