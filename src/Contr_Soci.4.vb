@@ -574,7 +574,7 @@ SALTN:
                         cifra = Val(cifra) - Val(TextBox28.Text)
                     End If
                 End If
-                cifra = Val(TextBox13.Text)
+                cifra = If(IsNumeric(TextBox13.Text), CSng(TextBox13.Text), 0)
                 TextBox13.Text = Format(cifra, "##,##0.00")
                 Label13.Text = NumeroInLettere(TextBox13.Text)
 

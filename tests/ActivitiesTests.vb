@@ -299,6 +299,19 @@ Public Class ActivitiesTests
         Assert.StartsWith("ROSSI MARIO - 0001 - 0001 - ", l.ListBox1.Items(0))
     End Sub
 
+    ' A member without this year's card booked anyway (Yes): the amount offered keeps its cents.
+    <Fact>
+    Public Sub PrenotazioneSenzaTesseraConICentesimi()
+        Avvia()
+        InserisciSocio(2, "BIANCHI ANNA", tessera:=False)
+        Dim c = Gita(quota:="60,50")
+        c.TextBox1.Text = "BIANCHI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Assert.Contains(TestEnv.Messaggi, Function(m) m.StartsWith("TESSERA Non rinnovata"))
+        Assert.Equal({"60,50", "sessanta/50"}, {c.TextBox13.Text, c.Label13.Text})
+    End Sub
+
     ' A second deposit of 10,25 after one of 20,50 brings the booking to 30,75 (the cents kept).
     <Fact>
     Public Sub SecondoAccontoConICentesimi()

@@ -158,14 +158,14 @@ Friend Module TestEnv
     ''' "CONTRIBUTI DEI SOCI": a new event GITA costing 50,00 (with the deposit given) saved, confirmed
     ''' (its file is created), chosen again and confirmed for the bookings.
     ''' </summary>
-    Public Function Gita(Optional acconto As String = "0,00") As Contr_Soci
+    Public Function Gita(Optional acconto As String = "0,00", Optional quota As String = "50,00") As Contr_Soci
         Evento(Maschere.Paginiz.EventiSTRA)
         Dim c = Maschere.Contr_Soci
         Evento(c.NUOVOEVE)
         c.TextBox16.Text = "GITA"
         c.ComboBox3.SelectedItem = c.ComboBox3.Items.Cast(Of String).First(Function(n) n.StartsWith("0004"))
         c.ComboBox4.SelectedIndex = 0
-        c.TextBox20.Text = "50,00"
+        c.TextBox20.Text = quota
         c.TextBox37.Text = acconto
         Evento(c.Salvaeve)
         Evento(c.CONFERMA)
