@@ -438,7 +438,7 @@ XXX:
                 PrenotPag = 0
                 Call trovapaganti()
                 Label54.ForeColor = Color.Red
-                Label54.Text = "Per questa attivita ci sono n° " & PrenotPag & " prenotazioni per un importo di € " & TotaIncas & "   Clicca sulla SPUNTA per Confermare " & vbCr & vbCr & " Oppure su STOP per annullare "
+                Label54.Text = "Per questa attivita ci sono n° " & PrenotPag & " prenotazioni per un importo di € " & Format(TotaIncas, "##,##0.00") & "   Clicca sulla SPUNTA per Confermare " & vbCr & vbCr & " Oppure su STOP per annullare "
                 AnnIns.Enabled = True
                 ' Nothing is cancelled here. The cancellation runs only after CONFERMA, which is
                 ' re-enabled here.
