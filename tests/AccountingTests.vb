@@ -185,7 +185,7 @@ Public Class AccountingTests
         Assert.EndsWith(" 0,50 *     254,50", generale())
         ' Its Pdf lists each voce's notes, the 0,50 one too.
         r.RadioButton5.Checked = True : Clic(r, "RadioButton4_Click", r.RadioButton5)
-        Assert.Matches("Attività interne\n[^\n]*\n\tSIAE[^\n]*\t +0,00\t +0,50\n", IO.File.ReadAllText(Directory.GetFiles(Cartelpdf.Replace("\", "/"), "resoconto Voci*").Single()))
+        Assert.Matches("Attività interne\n[^\n]*\n\tSIAE[^\n]*\t +0,00\t +0,50\n", Uscita(Cartelpdf, "resoconto Voci"))
     End Sub
 
     <Fact>
@@ -291,7 +291,7 @@ Public Class AccountingTests
         s.RadioButton1.Checked = True : Clic(s, "RadioButton1_Click")
         s.TextBox16.Text = "ROSSI MARIO" : s.TextBox15.Text = "0001" : s.TextBox13.Text = "60,00"
         Clic(s, "Stampa_Click")
-        Dim pdf = IO.File.ReadAllText(IO.Directory.GetFiles(CartellaElab.Replace("\", "/"), " Ricevuta per compenzo Bar - ROSSI MARIO - Prima Quindicina*").Single())
+        Dim pdf = Uscita(CartellaElab, " Ricevuta per compenzo Bar - ROSSI MARIO - Prima Quindicina")
         Assert.Contains("15/" & Format(Now.Month, "00") & "/" & Now.Year, pdf)
         Assert.DoesNotContain("USCITE", pdf)
     End Sub

@@ -234,7 +234,7 @@ Public Class ActivitiesTests
         Evento(c.SALVACLI)
         Assert.Equal({"RP03|10,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
         ' The receipt gives the booking's new amount.
-        Assert.Contains("si aggiorna ad € 39,50 l'importo", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
+        Assert.Contains("si aggiorna ad € 39,50 l'importo", UltimaStampa())
     End Sub
 
     <Fact>
@@ -260,7 +260,7 @@ Public Class ActivitiesTests
         Assert.Equal({"0001|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT Prenotazione || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
         Assert.Equal({"RP01|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
         ' The refund receipt's CONTEGGI, formatted.
-        Assert.Matches("Somma Pagata\s+50,00\n\s+Penale Addebitata\s+0,00\n", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
+        Assert.Matches("Somma Pagata\s+50,00\n\s+Penale Addebitata\s+0,00\n", UltimaStampa())
     End Sub
 
     ' The member picked first (the last booking was the non-member's), then the non-member: each
@@ -283,7 +283,7 @@ Public Class ActivitiesTests
         Assert.Equal({"0001|RP01|0,00", "NONS|RP01|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || CodiveMovimentoEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
         Assert.Equal({"0001|RP01/001", "NONS/0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
         ' Her refund receipt, made out to her with no member's card.
-        Assert.Matches("FERRARI PAOLA  -  tessera n° : NONS/\s", IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max()))
+        Assert.Matches("FERRARI PAOLA  -  tessera n° : NONS/\s", UltimaStampa())
     End Sub
 
     <Fact>
@@ -348,7 +348,7 @@ Public Class ActivitiesTests
         Evento(c.Stampa, "Click")
         c.ListBox3.SelectedIndex = 0
         Evento(c.ListBox3, "Click")
-        Dim pagina = IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max())
+        Dim pagina = UltimaStampa()
         Assert.Contains(" Li 02/03/" & Now.Year, pagina)
         Assert.Equal(2, Split(pagina, " Ricevuta N° 0001" & vbLf).Length - 1)
         Assert.Equal(2, Split(pagina, "aggiorna il suo acconto ad euro 20,50").Length - 1)

@@ -229,7 +229,7 @@ Public Class MembersTests
             Evento(b, "Click")
             Evento(el.Stampa, "Click")
         Next
-        Dim verdi = Function(lista As String) IO.File.ReadAllLines(Directory.GetFiles(CartellaElab.Replace("\", "/"), "ELENCO SOCI CON TESSERE " & lista & "*").Single()).Single(Function(l) l.Contains("VERDI LUCA"))
+        Dim verdi = Function(lista As String) Uscita(CartellaElab, "ELENCO SOCI CON TESSERE " & lista).Split(ChrW(10)).Single(Function(l) l.Contains("VERDI LUCA"))
         Assert.EndsWith(vbTab & "PROPOSTA", verdi("PROPOSTA"))
         Assert.EndsWith(vbTab, verdi("TUTTE"))
     End Sub

@@ -25,11 +25,6 @@ Public Class PrintingTests
         Return Directory.GetFiles(c).OrderBy(Function(f) f).Select(Function(f) IO.File.ReadAllLines(f)).ToList()
     End Function
 
-    ' A file a job wrote (PDF or copy), found by the start of its name in the folder given.
-    Private Shared Function Uscita(cartella As String, inizio As String) As String
-        Return IO.File.ReadAllText(Directory.GetFiles(cartella.Replace("\", "/"), inizio & "*").Single())
-    End Function
-
     <Fact>
     Public Sub ElencoSociVentitrePerPagina()
         Avvia()

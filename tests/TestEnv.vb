@@ -62,6 +62,16 @@ Friend Module TestEnv
         GC.WaitForPendingFinalizers()
     End Sub
 
+    ''' <summary>A file a job wrote (PDF or copy), found by the start of its name in the folder given.</summary>
+    Public Function Uscita(cartella As String, inizio As String) As String
+        Return IO.File.ReadAllText(Directory.GetFiles(cartella.Replace("\", "/"), inizio & "*").Single())
+    End Function
+
+    ''' <summary>The newest page printed (Stampe\Stampati), whole.</summary>
+    Public Function UltimaStampa() As String
+        Return IO.File.ReadAllText(Directory.GetFiles(Path.Combine(percorso, "Stampe", "Stampati")).Max())
+    End Function
+
     ''' <summary>The values of the first column of a query on one of the data folder's databases.</summary>
     Public Function Leggi(db As String, sql As String) As List(Of String)
         Dim file = Path.Combine(CartelArchiv.Replace("\", "/"), db)
