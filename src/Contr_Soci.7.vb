@@ -30,7 +30,7 @@ Partial Public Class Contr_Soci
         If provenienza <> "REVOCA" Then
             ' A single room is refused with a zero amount, and the box is cleared so the user must
             ' choose again.
-            If Val(TextBox13.Text) = 0 And CheckBox4.Checked = True Then
+            If (Not IsNumeric(TextBox13.Text) OrElse CSng(TextBox13.Text) = 0) And CheckBox4.Checked = True Then
                 MESSAGGIO = ""
                 MESSAGGIO = MsgBox("Non si può inserire la camera SINGOLA" & Chr(13) & _
                                    " Con l'importo a Zero ")
@@ -39,7 +39,7 @@ Partial Public Class Contr_Soci
             End If
             ' A zero amount needs explicit confirmation, and the single-room option is then
             ' cleared.
-            If Val(TextBox13.Text) = 0 Then
+            If Not IsNumeric(TextBox13.Text) OrElse CSng(TextBox13.Text) = 0 Then
                 MESSAGGIO = ""
                 MESSAGGIO = MsgBox("NESSUN IMPORTO INSERITO " & Chr(13) & _
                                    " Confermi l'importo a Zero ?", MsgBoxStyle.YesNo)
@@ -163,7 +163,7 @@ Partial Public Class Contr_Soci
             ImpCont = Val(ImMovR)
         End If
         If provenienza = "RIMBORSO" Then
-            If Val(ImMov) > 0 Then
+            If IsNumeric(ImMov) AndAlso CSng(ImMov) > 0 Then
                 tx13dif = ImMov
                 trascrivi_primanota()
                 scrivi_CreditoSoci()

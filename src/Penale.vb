@@ -3,7 +3,7 @@ Public Class Penale
         Contr_Soci.TextBox13.Text = TextBox4.Text
 
         If Val(PenaleAddebito) > 0 Then
-            cifra = Val(TextBox5.Text) - Val(TextBox3.Text)
+            cifra = CSng(TextBox5.Text) - CSng(TextBox3.Text)
             TextBox4.Text = Format(cifra, "##,##0.00")
             SommRestituita = TextBox4.Text
             Contr_Soci.TextBox44.Text = SommRestituita
@@ -17,7 +17,7 @@ Public Class Penale
             TextBox2.Text = "0"
             TextBox3.Text = "0"
 
-            cifra = Val(TextBox5.Text) - Val(TextBox3.Text)
+            cifra = CSng(TextBox5.Text) - CSng(TextBox3.Text)
             TextBox4.Text = Format(cifra, "##,##0.00")
             SommRestituita = TextBox4.Text
             Contr_Soci.TextBox44.Text = SommRestituita
@@ -43,7 +43,7 @@ Public Class Penale
         TextBox2.Text = "0"
         TextBox3.Text = "0"
 
-        cifra = Val(TextBox5.Text) - Val(TextBox3.Text)
+        cifra = CSng(TextBox5.Text) - CSng(TextBox3.Text)
         TextBox4.Text = Format(cifra, "##,##0.00")
         SommRestituita = TextBox4.Text
         Contr_Soci.TextBox44.Text = SommRestituita
@@ -107,7 +107,7 @@ Public Class Penale
             Button1.Visible = True
 
         End If
-        cifra = Val(TextBox5.Text) - Val(TextBox3.Text)
+        cifra = CSng(TextBox5.Text) - CSng(TextBox3.Text)
         TextBox4.Text = Format(cifra, "##,##0.00")
 
         Contr_Soci.TextBox44.Text = TextBox4.Text

@@ -206,12 +206,15 @@ Public Class ActivitiesTests
     <Fact>
     Public Sub PrenotazioneRevocataConPenale()
         Avvia()
-        Dim c = Gita()
+        Dim c = Gita(quota:="60,50")
         Prenota(c, "ROSSI")
         RevocaConPenale(c)
-        ' 10 % of 50,00 is kept and 45,00 goes back; the revoke is recorded as the member's credit.
-        Assert.Equal({"RP01|5,00|" & Now.Date.ToString("dd/MM/yyyy")}, TestEnv.Leggi("GITA.mdb", "SELECT CodiveMovimentoEV || '|' || ImportoVersatoEV || '|' || StatoPrenotazione FROM MovimentiEV"))
-        Assert.Equal({"RP01|45,00|A5U"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        ' 10 % of 60,50, in whole euros, is kept and 54,50 goes back, on the form and the receipt; the
+        ' revoke is recorded as the member's credit.
+        Assert.Equal("54,50", Maschere.Penale.TextBox4.Text)
+        Assert.Matches("SOMMA RESTITUITA\s+54,50\n", UltimaStampa())
+        Assert.Equal({"RP01|6,00|" & Now.Date.ToString("dd/MM/yyyy")}, TestEnv.Leggi("GITA.mdb", "SELECT CodiveMovimentoEV || '|' || ImportoVersatoEV || '|' || StatoPrenotazione FROM MovimentiEV"))
+        Assert.Equal({"RP01|54,50|A5U"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
         Assert.Equal({"0001|RP01/001"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT SocioCredito || '|' || CodiceCredito FROM CreditoSoci"))
     End Sub
 
@@ -230,11 +233,14 @@ Public Class ActivitiesTests
         Evento(c.CheckBox9)
         c.ListBox6.SelectedIndex = 0
         Assert.True(c.SALVACLI.Visible)
-        c.TextBox13.Text = "10,50"
+        c.TextBox13.Text = "0,50"
         Evento(c.SALVACLI)
-        Assert.Equal({"RP03|10,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        ' 0,50 is not a zero amount: no question, and the refund's cash-book and credit rows.
+        Assert.DoesNotContain(Messaggi, Function(m) m.Contains("NESSUN IMPORTO"))
+        Assert.Equal({"RP03|0,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
+        Assert.Equal({"0,50"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT InportoCredito FROM CreditoSoci"))
         ' The receipt gives the booking's new amount.
-        Assert.Contains("si aggiorna ad € 39,50 l'importo", UltimaStampa())
+        Assert.Contains("si aggiorna ad € 49,50 l'importo", UltimaStampa())
     End Sub
 
     <Fact>
