@@ -165,7 +165,7 @@ Friend Module TestEnv
     End Function
 
     ''' <summary>
-    ''' "CONTRIBUTI DEI SOCI": a new event GITA costing 50,00 (with the deposit given) saved, confirmed
+    ''' "CONTRIBUTI DEI SOCI": a new event GITA costing the quota given (50,00 unless told), with the deposit given, saved, confirmed
     ''' (its file is created), chosen again and confirmed for the bookings.
     ''' </summary>
     Public Function Gita(Optional acconto As String = "0,00", Optional quota As String = "50,00") As Contr_Soci
