@@ -9,6 +9,11 @@ Public Class CODFIS
         RadioButton1.Checked = True
         RadioButton2.Checked = False
     End Sub
+    Private Function etaAnni(ByVal nascita As Date, ByVal oggi As Date) As Integer
+        Dim anni As Integer = oggi.Year - nascita.Year
+        If nascita.AddYears(anni) > oggi Then anni = anni - 1
+        Return anni
+    End Function
     Public Sub inizia()
 
         ' Only the member contribution and registration actions fill in the names here; any other
@@ -19,8 +24,10 @@ Public Class CODFIS
                 elem = Split(Trim(nmecli))
                 nl = UBound(elem)
                 ' Words are split on single spaces: two words give surname and name, three give a
-                ' one-word surname and a two-word name; any other count leaves cgcli and nmcli at
-                ' whatever values they last held.
+                ' one-word surname and a two-word name; any other count leaves cgcli and nmcli
+                ' empty.
+                cgcli = ""
+                nmcli = ""
                 If nl = 1 Then
 
                     cgcli = elem(0)
@@ -42,6 +49,8 @@ Public Class CODFIS
                 Azione = "NOMINATIVI"
                 elem = Split(Trim(nmecli))
                 nl = UBound(elem)
+                cgcli = ""
+                nmcli = ""
 
                 If nl = 1 Then
 
@@ -95,10 +104,9 @@ Public Class CODFIS
             datnasccli = Contr_Soci.TextBox5.Text
             If datnasccli <> "" Then
 
-                ' DateDiff with DateInterval.Year counts calendar-year boundaries, not birthdays:
-                ' born 31/12/1980 and measured on 01/01/2020 gives 40. With no birth date, etacli
-                ' keeps its previous value.
-                etacli = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(Now.Date))
+                ' The age counts completed birthdays: born 31/12/1980 and measured on 01/01/2020
+                ' gives 39. With no birth date, etacli keeps its previous value.
+                etacli = etaAnni(Date.Parse(datnasccli), Now.Date)
 
             End If
             Contr_Soci.TextBox12.Text = etacli
@@ -123,7 +131,7 @@ Public Class CODFIS
             datnasccli = InsNomi.TextBox13.Text
             If datnasccli <> "" Then
 
-                etacli = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(Now.Date))
+                etacli = etaAnni(Date.Parse(datnasccli), Now.Date)
 
             End If
             InsNomi.TextBox21.Text = etacli
