@@ -53,7 +53,7 @@ Partial Public Class Contr_Soci
                 End If
                 If provenienza = "NUOVO" And Val(Label47.Text) > 0 Then
 
-                    ' cifra is shared by the whole form and is reset only here. In other branches
+                    ' cifra is shared by the whole form and is reset only in some branches. In other branches
                     ' where no condition matches, the previous value is shown again.
                     cifra = 0
                     MaggiorCam = MaggiorCam
@@ -72,6 +72,7 @@ Partial Public Class Contr_Soci
                 TextBox13.Text = Format((cifra), "##,##0.00")
             End If
             If provenienza = "MODIFICA" And Val(Label47.Text) > 0 Then
+                cifra = 0
                 If Val(Label47.Text) >= Val(QuoAccEve) + Val(MaggiorCam) Then cifra = "0"
                 If Val(Label47.Text) = Val(QuoAccEve) Then cifra = Val(Label47.Text) + Val(MaggiorCam)
                 TextBox13.Text = Format((cifra), "##,##0.00")
@@ -92,9 +93,9 @@ Partial Public Class Contr_Soci
                 provenienza = "MODIFICA"
                 cifra = "0"
                 TextBox13.Text = Format((cifra), "##,##0.00")
-                ' The text is "0.00" here, so this always exits. The amount in words, the
-                ' difference and the save button are then left untouched.
-                If Val(TextBox13.Text) = 0 Then Exit Sub
+                ' The text is "0.00" here, so this always skips the remaining calculations and goes
+                ' on to update the amount in words, the difference and the save button.
+                If Val(TextBox13.Text) = 0 Then GoTo AggiornaImporto
             End If
 
             If CheckBox7.Checked = True Then
@@ -105,9 +106,9 @@ Partial Public Class Contr_Soci
                     If (Val(QuoAccEve) > 0) And (Val(QuoAccEve) < ImpContEve) And (Tesseram = "OK") Then cifra = "0"
                     If Val(QuoAccEve) > 0 And Tesseram = "KO" Then cifra = Val(QuotaTitol) - Val(Label47.Text)
                     TextBox13.Text = Format((cifra), "##,##0.00")
-                    ' A zero result exits before the amount in words and the save button are
-                    ' updated.
-                    If Val(TextBox13.Text) = 0 Then Exit Sub
+                    ' A zero result skips the remaining calculations and goes straight to updating
+                    ' the amount in words and the save button.
+                    If Val(TextBox13.Text) = 0 Then GoTo AggiornaImporto
                 End If
 
                 'l'utente sceglie il camera singola (dopo aver scelto senza sconto socio)
@@ -131,6 +132,7 @@ Partial Public Class Contr_Soci
 
                 'l'utente sceglie il camera singola (dopo aver scelto senza sconto socio)
                 If provenienza = "NUOVO" And Val(Label47.Text) > 0 Then
+                    cifra = 0
                     If (Val(QuoAccEve) > 0) And (Tesseram = "OK") Then cifra = Val(QuotaTitol) - Val(Label47.Text)
                     If Val(QuoAccEve) > 0 And Tesseram = "KO" Then cifra = Val(QuotaTitol) - Val(Label47.Text)
                     TextBox13.Text = Format((cifra), "##,##0.00")
@@ -148,13 +150,15 @@ Partial Public Class Contr_Soci
                     TextBox13.Text = Format((cifra), "##,##0.00")
                 End If
             End If
+AggiornaImporto:
             tx13dop = TextBox13.Text
             Label13.Text = NumeroInLettere(TextBox13.Text)
         End If
         ' Absolute difference, so 350 to 400 and 400 to 350 both give 50. When the two are equal,
-        ' tx13dif keeps its earlier value.
-        If Val(tx13pri) < Val(tx13dop) Then tx13dif = Val(tx13dop) - Val(tx13pri)
-        If Val(tx13pri) > Val(tx13dop) Then tx13dif = Val(tx13pri) - Val(tx13dop)
+        ' tx13dif is zero.
+        If ImportoDaTesto(tx13pri) < ImportoDaTesto(tx13dop) Then tx13dif = ImportoDaTesto(tx13dop) - ImportoDaTesto(tx13pri)
+        If ImportoDaTesto(tx13pri) > ImportoDaTesto(tx13dop) Then tx13dif = ImportoDaTesto(tx13pri) - ImportoDaTesto(tx13dop)
+        If ImportoDaTesto(tx13pri) = ImportoDaTesto(tx13dop) Then tx13dif = 0
         SommTotale = TextBox13.Text
 
         ' Reached only when no earlier exit was taken.
@@ -162,5 +166,11 @@ Partial Public Class Contr_Soci
         SALVACLI.Enabled = True
 
     End Sub
+
+    Private Function ImportoDaTesto(ByVal testo As String) As Double
+        Dim valore As Double
+        Double.TryParse(testo, System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.CurrentCulture, valore)
+        Return valore
+    End Function
 
 End Class
