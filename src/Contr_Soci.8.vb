@@ -152,6 +152,7 @@ Partial Public Class Contr_Soci
     Public Sub TrovaCompagno()
         ' Cleared so Label44 is empty when no member has that name.
         numcli = ""
+        StatoAnag = ""
 
         ConnessioneS.Close()
         Dim cmd1 As New OleDb.OleDbCommand("SELECT * From soci Where soci.NomeSocio=?")
@@ -173,8 +174,8 @@ Partial Public Class Contr_Soci
             StatoAnag = rst1("SituazioneAnag")
 
         Loop
-        ' StatoAnag is not reset here, so with no matching row the value from before decides the
-        ' check below.
+        ' StatoAnag is reset above, so with no matching row the value from before does not decide
+        ' the check below.
         ConnessioneS.Close()
 
         '   ||| Controllo se il Compagno è Deceduto
