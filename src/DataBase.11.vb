@@ -183,12 +183,13 @@ Partial Module DataBase
             ' Only rows whose Pagato text is exactly "0" count as unpaid. MIN picks the slot of
             ' the matching year, from 1 for the oldest to 5 for the current one.
             If Paga = "0" Then
+                MIN = 0
                 If Val(AnnoGestSpesa) = _5 Then MIN = 1
                 If Val(AnnoGestSpesa) = _4 Then MIN = 2
                 If Val(AnnoGestSpesa) = _3 Then MIN = 3
                 If Val(AnnoGestSpesa) = _2 Then MIN = 4
                 If Val(AnnoGestSpesa) = _1 Then MIN = 5
-                TotF(MIN) = TotF(MIN) + importo
+                If MIN > 0 Then TotF(MIN) = TotF(MIN) + importo
             End If
 
         End While
