@@ -76,6 +76,7 @@ Partial Module DataBase
                         Next
                     End If
                 End While
+                rst2.Close()
 
                 ' A member counts for a year only if their card year (annotessera) is below that
                 ' year's label and no card matched that label.
