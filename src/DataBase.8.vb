@@ -308,6 +308,8 @@ Partial Module DataBase
                 End If
             End If
         End While
+        rst.Close()
+        ConnessioneS.Close()
 
     End Sub
 
@@ -368,10 +370,10 @@ Partial Module DataBase
                                                     "TessereAffiliazione.ImportoMagg=?, " & _
                                                     "TessereAffiliazione.ImportoDetraz=?, " & _
                                                     "TessereAffiliazione.ImportoPremio=? " & _
-                                                    "WHERE TessereAffiliazione.Anno_Tessera=? and TessereAffiliazione.Numero_Blocco=?")
+                                                    "WHERE TessereAffiliazione.Anno_Tessera=? and Trim(TessereAffiliazione.Numero_Blocco)=?")
         CMD4.Parameters.AddWithValue("?", ValoreTesto(DataRitiro))
-        ' The SET writes NumeroBlocco trimmed, but the WHERE compares it untrimmed, so the stored
-        ' value must match it as is. AnnoTesseramento is used in both parts, so this call cannot
+        ' The SET writes NumeroBlocco trimmed, and the WHERE compares it trimmed with the trimmed
+        ' stored value. AnnoTesseramento is used in both parts, so this call cannot
         ' move a batch to another year.
         CMD4.Parameters.AddWithValue("?", ValoreTesto(Trim$(NumeroBlocco)))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(NumeroInizio))
@@ -385,7 +387,7 @@ Partial Module DataBase
         CMD4.Parameters.AddWithValue("?", ValoreTesto(ImpDetr))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(ImpPremio))
         CMD4.Parameters.AddWithValue("?", ValoreTesto(AnnoTesseramento))
-        CMD4.Parameters.AddWithValue("?", ValoreTesto(NumeroBlocco))
+        CMD4.Parameters.AddWithValue("?", ValoreTesto(Trim$(NumeroBlocco)))
 
         Connessione.Open()
         CMD4.Connection = Connessione
@@ -404,13 +406,15 @@ Partial Module DataBase
         Blocc = "KO"
         numeroassegno = NumeAss
 
-        ' Any error in the lookup, not only a missing table, jumps to the offer to create the
-        ' tables.
-        On Error GoTo 1
+        ' Only a failure to query the table jumps to the offer to create the tables. Any other
+        ' error closes the connection and is passed on.
+        On Error GoTo 2
         Dim CMDNB As OleDbCommand = New OleDbCommand("SELECT * From ElencoBlocc")
         Connessione.Open()
         CMDNB.Connection = Connessione
+        On Error GoTo 1
         rst = CMDNB.ExecuteReader()
+        On Error GoTo 2
         While rst.Read()
             NumCC = rst("ContoCor")
             NIBloc = rst("NumIni")
@@ -441,10 +445,15 @@ Partial Module DataBase
             End If
         End While
         Connessione.Close()
-        ' Exit Sub keeps the success path out of the error handler below.
+        ' Exit Sub keeps the success path out of the error handlers below.
         Exit Sub
 
+2:
+        Connessione.Close()
+        Throw Err.GetException()
+
 1:
+        Connessione.Close()
         risposta = MsgBox("TABELLA MOVIMENTIASSEGNI NON ESISTE" & Chr(13) & _
                "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
         ' 6 is the Yes result of MsgBox.
@@ -459,33 +468,39 @@ Partial Module DataBase
     ''' </summary>
     Public Sub controllamovass()
         ' Apre la tabella Movimenti assegni
-        On Error GoTo 1
-        ' ASN starts at 1, so the first row is compared with NASS(0), which this routine never
-        ' writes.
+        On Error GoTo 2
         ASN = 1
+        Dim MassimoAss As Double
         Connessione.Close()
         Dim CMDSER As OleDbCommand = New OleDbCommand("SELECT * From MovimentiAssegni Where MovimentiAssegni.NumeroBloc=?")
         CMDSER.Parameters.AddWithValue("?", ValoreTesto(NumBloc))
         Connessione.Open()
         CMDSER.Connection = Connessione
+        On Error GoTo 1
         rst = CMDSER.ExecuteReader()
+        On Error GoTo 2
         While rst.Read()
             NumBloc = rst("NumeroBloc")
             NumeAss = rst("numeroass")
-            NASS(ASN) = NumeAss
 
-            ' Each number is compared only with the row read just before it, not with the highest
-            ' so far. Rows 101, 105, 103 leave UltimoAssegno at 105, while 101, 109, 103, 104
-            ' leave it at 104. With no rows it keeps its earlier value.
-            If Val(NASS(ASN)) > Val(NASS(ASN - 1)) Then
+            ' Each number is compared with the highest so far. Rows 101, 105, 103 leave
+            ' UltimoAssegno at 105, and 101, 109, 103, 104 leave it at 109. With no rows it keeps
+            ' its earlier value.
+            If Val(NumeAss) > MassimoAss Then
                 UltimoAssegno = NumeAss
+                MassimoAss = Val(NumeAss)
             End If
             ASN = ASN + 1
         End While
         Connessione.Close()
         Exit Sub
 
+2:
+        Connessione.Close()
+        Throw Err.GetException()
+
 1:
+        Connessione.Close()
         risposta = MsgBox("TABELLA MOVIMENTIASSEGNI NON ESISTE" & Chr(13) & _
                "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
         If risposta = 6 Then
