@@ -35,7 +35,7 @@ Partial Module DataBase
 
         ' One connection stays open for all inserts and is closed after the last line.
         Connessione.Open()
-        Dim SR As New System.IO.StreamReader(cartellafile)
+        Using SR As New System.IO.StreamReader(cartellafile)
         While (Not SR.EndOfStream)
 
             RigaLista = SR.ReadLine()
@@ -103,6 +103,7 @@ aa:
             ' RigA counts every line read, including blank and header lines.
             RigA = RigA + 1
         End While
+        End Using
 
         Connessione.Close()
         MANUALE.Hide()
