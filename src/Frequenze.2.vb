@@ -88,14 +88,14 @@ Partial Public Class Frequenze
         ' Every row with this name is copied in turn, so if names repeat, the last row read wins.
         ' Azione becomes "NUOVO" only when at least one row is found.
         While rst1.Read
-            TextBox1.Text = rst1.Item("NomeSocio")
-            TextBox2.Text = rst1.Item("ViaSocio")
-            TextBox3.Text = rst1.Item("CapSocio")
-            TextBox4.Text = rst1.Item("CittaSocio")
-            TextBox12.Text = rst1.Item("TelefonoSocio")
-            TextBox6.Text = rst1.Item("CodFisSocio")
-            TextBox7.Text = rst1.Item("Codicesocio")
-            TextBox5.Text = rst1.Item("DataNascita")
+            TextBox1.Text = rst1.Item("NomeSocio") & ""
+            TextBox2.Text = rst1.Item("ViaSocio") & ""
+            TextBox3.Text = rst1.Item("CapSocio") & ""
+            TextBox4.Text = rst1.Item("CittaSocio") & ""
+            TextBox12.Text = rst1.Item("TelefonoSocio") & ""
+            TextBox6.Text = rst1.Item("CodFisSocio") & ""
+            TextBox7.Text = rst1.Item("Codicesocio") & ""
+            TextBox5.Text = rst1.Item("DataNascita") & ""
             Azione = "NUOVO"
             Label11.Text = Azione
             CheckBox1.Checked = False
@@ -248,7 +248,7 @@ Partial Public Class Frequenze
                 TextBox26.Text = ""
                 TextBox15.Text = "" : TextBox16.Text = ""
                 TextBox17.Text = "" : TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton2.Checked = False
                 Exit Sub
             End If
 
@@ -283,7 +283,7 @@ Partial Public Class Frequenze
                 TextBox26.Text = ""
                 TextBox15.Text = "" : TextBox16.Text = ""
                 TextBox17.Text = "" : TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton2.Checked = False
                 Exit Sub
             End If
             contr_cont()
@@ -327,7 +327,7 @@ Partial Public Class Frequenze
                 TextBox26.Text = ""
                 TextBox15.Text = "" : TextBox16.Text = ""
                 TextBox17.Text = "" : TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton3.Checked = False
                 Exit Sub
             End If
 
@@ -362,7 +362,7 @@ Partial Public Class Frequenze
                 TextBox26.Text = ""
                 TextBox15.Text = "" : TextBox16.Text = ""
                 TextBox17.Text = "" : TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton3.Checked = False
                 Exit Sub
             End If
             contr_cont()
