@@ -55,7 +55,7 @@ Partial Public Class Frequenze
     Friend WithEvents TextBox27 As System.Windows.Forms.TextBox
 
     ''' <summary>
-    ''' Sets up the form on opening. Any error while reading ContrAttiv, such as a missing table,
+    ''' Sets up the form on opening. Any error while opening ContrAttiv, such as a missing table,
     ''' jumps to l2 and then resumes the layout at l0.
     ''' </summary>
     Private Sub Frequenze_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -70,11 +70,13 @@ Partial Public Class Frequenze
         rst1 = Comando.ExecuteReader
         ' Only the last row's CodicAtt is kept in CodAtt. With no rows, CodAtt keeps its previous
         ' value.
+        On Error GoTo l3
         Do While rst1.Read
             CodAtt = rst1.Item("CodicAtt")
         Loop
         ConnessioneS.Close()
 l0:
+        On Error Resume Next
 
         Me.Enabled = True
         Me.Width = 1000
@@ -99,6 +101,8 @@ l1:
         Label36.Visible = False
 
         Exit Sub
+l3:
+        Resume l0
 READ_ERR:
 ' The user is asked to create the back-payment table, and the form then opens either way.
 l2:
@@ -110,7 +114,7 @@ l2:
             Crea_DbAcces.aggiungiTabContrArretrato()
         End If
 
-        GoTo l0
+        Resume l0
 
     End Sub
     Sub START()
