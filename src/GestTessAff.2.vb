@@ -86,9 +86,10 @@ Partial Public Class GestTessAff
                         Blc(NumeroBl) = NumeroInizio   ' 24/11/2013
                         nbl(NumeroBl) = NTB(NumeroBl)
                         TextBox5.Text = 0
-                        TextBox6.Text = Val(TextBox6.Text) + Val(NTB(NumeroBl))
+                        tottess = Val(tottess) + Val(NTB(NumeroBl))
+                        TextBox6.Text = tottess
                         Label77.Text = Val(Label77.Text) + Val(NTB(NumeroBl))
-                        If ID(NumeroBl) <> "-" Then cifra = ID(NumeroBl)
+                        If ID(NumeroBl) <> "-" Then cifra = ID(NumeroBl) Else cifra = 0
                         TextBox23.Text = Format(cifra, "##,##0.00")
                     Else
                         Blc(NumeroBl) = NumeroInizio  ' 24/11/2013
