@@ -207,8 +207,7 @@ Partial Public Class GestTessAff
 
     Private Sub HScrollBar1_Scroll(sender As Object, e As ScrollEventArgs) Handles HScrollBar1.Scroll
 
-        If Val(TextBox7.Text) = 0 Then : Azione = ""
-        End If
+        Azione = ""
 
         HScrollBar1.Maximum = Val(TextBox11.Text)
         valscr = HScrollBar1.Value
@@ -338,8 +337,8 @@ Partial Public Class GestTessAff
 
         Else
             scrivelab()
-            provenienza = provenienze
         End If
+        provenienza = provenienze
 
     End Sub
 
@@ -353,8 +352,8 @@ Partial Public Class GestTessAff
             nb = nb - 1
         Else
             scrivelab()
-            provenienza = provenienze
         End If
+        provenienza = provenienze
     End Sub
 
     Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
