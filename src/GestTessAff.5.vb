@@ -128,7 +128,7 @@ Partial Public Class GestTessAff
             TextBox25.Focus()
             Exit Sub
         End If
-        cifra = Val(TextBox25.Text)
+        cifra = LeggiImporto(TextBox25.Text)
         ' Format uses the current culture's separators, so 1234.5 shows as "1,234.50" under en-US.
         TextBox25.Text = Format(cifra, "##,##0.00")
     End Sub
@@ -185,6 +185,7 @@ Partial Public Class GestTessAff
                 Lung = Len(NumeroBlocco) - 1
                 Blocc = Mid(NumeroBlocco, 2, Lung)
                 NumeroBl = nx + 1
+                nx = nx + 1
             End If
             AnnoTesseramento = CStr(rst("Anno_Tessera"))
             ' Rows that land on the same slot overwrite each other, so the last row read wins.
@@ -200,20 +201,25 @@ Partial Public Class GestTessAff
         cifra = 0
         ' Negative or non-numeric input becomes 0.00. Val reads only the leading digits, so
         ' "12abc" becomes 12.00.
-        If Val(TextBox14.Text) > 0 Then cifra = Val(TextBox14.Text)
+        If LeggiImporto(TextBox14.Text) > 0 Then cifra = LeggiImporto(TextBox14.Text)
         TextBox14.Text = Format(cifra, "##,##0.00")
     End Sub
 
     Private Sub TextBox17_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox17.Validated
         cifra = 0
-        If Val(TextBox17.Text) > 0 Then cifra = Val(TextBox17.Text)
+        If LeggiImporto(TextBox17.Text) > 0 Then cifra = LeggiImporto(TextBox17.Text)
         TextBox17.Text = Format(cifra, "##,##0.00")
     End Sub
 
     Private Sub TextBox19_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox19.Validated
         cifra = 0
-        If Val(TextBox19.Text) > 0 Then cifra = Val(TextBox19.Text)
+        If LeggiImporto(TextBox19.Text) > 0 Then cifra = LeggiImporto(TextBox19.Text)
         TextBox19.Text = Format(cifra, "##,##0.00")
     End Sub
+
+    Private Function LeggiImporto(ByVal testo As String) As Double
+        If InStr(testo, ",") > 0 And IsNumeric(testo) Then Return CDbl(testo)
+        Return Val(testo)
+    End Function
 
 End Class
