@@ -71,9 +71,7 @@ Partial Public Class GestTessAff
         d = Now
         Dim Numero As Integer
         Dim INIZI As String
-        ' Any error from here to the Exit Sub, including a failed read of the cards table, jumps
-        ' to label 1, which offers to create that table.
-        On Error GoTo 1
+        ' A failed read of the cards table jumps to label 1, which offers to create that table.
         anno = d.Year
         Label36.Text = provenienza
         ' The card value and cost both start from QuoTesAFF, and the total cost starts from
@@ -90,7 +88,9 @@ Partial Public Class GestTessAff
         Restituz.Visible = False
         pulisciLabel()
 
+        On Error GoTo 1
         leggiTessereAffiliazione()
+        On Error GoTo 0
         If Val(ImpPremio) > 0 Then
             TextBox26.Text = ImpPremio
             Premio_Ce = ImpPremio
@@ -115,6 +115,7 @@ Partial Public Class GestTessAff
         Label55.Text = "Totali Tessere Prelevate"
         Exit Sub
 1:
+        Connessione.Close()
         risposta = MsgBox("TABELLA TESSERE AFFILIAZIONE NON ESISTE" + Chr(13) + "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
         ' 6 is MsgBoxResult.Yes; any other answer leaves the table uncreated and the form half set
         ' up.
@@ -350,6 +351,7 @@ Partial Public Class GestTessAff
         ' order does.
         mySqlCommand.Parameters.AddWithValue("?", CStr(AnnoR))
         Connessione.Open()
+        Try
         mySqlCommand.Connection = Connessione
         rst = mySqlCommand.ExecuteReader
         Do While rst.Read()
@@ -375,7 +377,10 @@ Partial Public Class GestTessAff
                 Exit Do
             End If
         Loop
-        Connessione.Close()
+        Finally
+            If rst IsNot Nothing Then rst.Close()
+            Connessione.Close()
+        End Try
     End Sub
 
 End Class
