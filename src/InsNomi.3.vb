@@ -149,10 +149,12 @@ TryAgain: On Error GoTo Riprova
             Dim xOldDate As Date = DateTime.Parse(datnasccli)
             Dim xNewDate As DateTime = Now
 
-            ' DateDiff with DateInterval.Year counts calendar-year boundaries, not birthdays:
-            ' someone born on 31 December and checked on 1 January seventy-four years later gets
-            ' 74 while still 73.
+            ' DateDiff with DateInterval.Year counts calendar-year boundaries, not birthdays, so
+            ' one year is taken off when this year's birthday has not yet come.
             etacli = DateDiff(xType, xOldDate, DateTime.Parse(xNewDate.Date))
+            If xOldDate.AddYears(CInt(DateDiff(xType, xOldDate, xNewDate.Date))) > xNewDate.Date Then
+                etacli = etacli - 1
+            End If
         End If
 
 
@@ -224,6 +226,7 @@ Riprova:
             TextBox27.Text = ""
 
         Else
+            Label47.Text = ""
             TextBox22.Text = NumTessAff
             TextBox23.Text = annotessera
             TextBox26.Text = ComunDive
@@ -369,7 +372,7 @@ Riprova:
 
             TextBox17.Text = cifra
 
-            If DatMagCost <> "" Then
+            If IsDate(DatMagCost) Then
 
                 ' TextBox14 is overwritten with today, so the following date test uses today's
                 ' date, not the renewal date shown before.
