@@ -103,6 +103,8 @@ CTOD:
             nnv(nvt) = nt
 
         Loop
+        rst1.Close()
+        Connessione.Close()
 
         If VoceCosti = Trim(Descriz) Then
 
