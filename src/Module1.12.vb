@@ -133,7 +133,7 @@ Partial Module Module1
             Anno3 = Right(ModuloVariabili.DaMov, 4)
 
             ' Controllo Date 17/9/2014
-            If Mese1 = due And (Anno3 = ModuloVariabili.ANNOCORR Or (Anno3 = ModuloVariabili.ANNOCORR And ModuloVariabili.AnnoGest = A)) Then
+            If Val(Mese1) = Val(due) And (Anno3 = ModuloVariabili.ANNOCORR Or (Anno3 = ModuloVariabili.ANNOCORR And ModuloVariabili.AnnoGest = A)) Then
 
                 '17/9/2014        
                 For nc = 1 To ModuloVariabili.nn
