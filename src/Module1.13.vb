@@ -328,6 +328,8 @@ Partial Module Module1
         ' RigA started at 1 and was increased once per line added, so it ends one above the line
         ' count: with 3 entries, 10 lines are added and 11 is shown.
         Resocont.Label3.Text = RigA
+        rst1.Close()
+        If LannoA = "SI" Then ConnessioneP.Close()
         Connessione.Close()
     End Sub
 
