@@ -47,6 +47,7 @@ Partial Module Module1
         Dim cmm As New OleDb.OleDbCommand("SELECT * From noteprest Where noteprest.Notaprest=?")
         cmm.Parameters.AddWithValue("?", Trim(vocex))
         Connessione.Open()
+        Try
         cmm.Connection = Connessione
         rst2 = cmm.ExecuteReader
         Do While rst2.Read
@@ -99,13 +100,13 @@ Partial Module Module1
                 ' number.
                 If Val(y) = 0 Then y = "0"
                 ' Only the last character of TipMov decides: "E" counts as income, "U" as expense,
-                ' anything else adds to neither total. An empty TipMov gives lun 0, and Mid then
-                ' raises an error.
-                If Mid(TipMov, lun, 1) = "E" Then
+                ' anything else adds to neither total. An empty TipMov gives lun 0 and adds to
+                ' neither total.
+                If lun > 0 AndAlso Mid(TipMov, lun, 1) = "E" Then
                     dp = y
                     TotaleEntrate = TotaleEntrate + y
                 End If
-                If Mid(TipMov, lun, 1) = "U" Then
+                If lun > 0 AndAlso Mid(TipMov, lun, 1) = "U" Then
                     du = y
                     TotaleUscite = TotaleUscite + y
                 End If
@@ -174,11 +175,13 @@ Partial Module Module1
         Resocont.Label3.Text = RigA
         Resocont.Command9.Visible = True
 
+        Finally
         Connessione.Close()
         ' ConnessioneP was only opened in the "KO" branch.
         If annog = "KO" Then
             ConnessioneP.Close()
         End If
+        End Try
 
     End Sub
 
