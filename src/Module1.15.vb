@@ -6,7 +6,7 @@ Partial Module Module1
     ''' balance in TextBox1 and the line count in Label3.
     ''' </summary>
     Public Sub ResocontoDocum()
-        Dim cfr As Single
+        Dim cfr As Decimal
         Resocont.ListBox1.Items.Clear()
         ' RigA is raised after every ListBox add, so Label3 shows the printed lines plus one.
         RigA = 1
@@ -72,6 +72,9 @@ INIZ:
         nv = nv + 1 : If nv <= Val(nvt) Then nm = 1 : nn = 1 : GoTo INIZ 'va al v successivo perchè qst è fin e del do
 
         For j = 1 To nvt
+            nv = j
+            TotaleEn(nv) = 0
+            TotaleUs(nv) = 0
 
             If Not Trim(Voce) = Trim(vocex) Then GoTo prose  'se la voce letta non è uguale alla vocex va nel prossimo giro
 
