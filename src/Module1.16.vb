@@ -76,7 +76,7 @@ Partial Module Module1
         While rst.Read
             CodGrupMov = rst("CodiceGruppo")
             DescGrupMov = rst("DescrizioneGruppo")
-            ' This loop only counts the groups; nnt limits the listing loop.
+            ' This loop only counts the groups.
             nnt = nnt + 1
         End While
 
@@ -107,8 +107,7 @@ Partial Module Module1
             CodGrup = rst1("CodiceGruppo")
             DescrizDoc = rst1("Documento")
             ' The numeric group code is used directly as the array index. The listing loop later
-            ' reads only indices 1 to nnt, so a group is shown only if its code falls in that
-            ' range.
+            ' reads indices 1 to the upper bound of CodGr.
             nvt = Val(CodGrup)
             CodGr(nvt) = CodGrup
             lun = Len(TipMov)
@@ -136,6 +135,7 @@ Partial Module Module1
                     cmdC.Parameters.AddWithValue("?", DaMov)
                     cmdC.Parameters.AddWithValue("?", Movim)
                     cmdC.Connection = Connessione
+                    Ec = 0
                     rst2 = cmdC.ExecuteReader
                     While rst2.Read
                         DaMovCont = rst2("DataMovContoC")
@@ -145,6 +145,7 @@ Partial Module Module1
                         AnnoGestCont = rst2("AnnoGestioneCont")
                         Ec = ImMovCont
                     End While
+                    rst2.Close()
                     ' A bank withdrawal goes in the deposit column. The overall total adds the
                     ' Prima Nota amount, but the group total adds the amount from the last
                     ' matching ContoCorrente row.
@@ -259,7 +260,7 @@ ECO:
             RigA = RigA + 1
         End If
         j = j + 1
-        If j <= nnt Then GoTo LW
+        If j <= UBound(CodGr) Then GoTo LW
 
         j = 1
         While j <= 3
