@@ -92,6 +92,7 @@ Partial Module Module1
         ANNOCORR = Resocont.TextBox2.Text
         PEN = 0
         PUS = 0
+        cifra = 0
         ' The connection is closed first because Open on an already open OleDbConnection throws.
         Connessione.Close()
         ''''''''''''POSSO AFFERMARE CHE NNT è IL NUMERO DELLE SOTTOVOCI E NVT E' IL CONTATORE DEL PRINCIPALE
@@ -202,8 +203,10 @@ Partial Module Module1
                         RESIDUOAPPAS1 = Format((cifra), "##,##0.00")
 
                     Loop
+                    rst2.Close()
 
                 Loop ''nmt
+                rst1.Close()
 
             Loop
 
