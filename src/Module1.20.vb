@@ -30,7 +30,7 @@ Partial Module Module1
         If Azione = "RICERCACOD" Then Appoggio = PrimNot.TextBox9.Text
         If Azione = "RICERCAGRU" Then Appoggio = PrimNot.TextBox15.Text
         If Azione = "RICERCAIMP" Then Appoggio = PrimNot.TextBox13.Text
-        Dim Comd As New OleDb.OleDbCommand("SELECT * From PrimaNota Where PrimaNota.DocumentoMov<>'Vers.Cont.'")
+        Dim Comd As New OleDb.OleDbCommand(If(PrimNot.CheckBox4.Checked = True, "SELECT * From PrimaNota", "SELECT * From PrimaNota Where PrimaNota.DocumentoMov<>'Vers.Cont.'"))
         Connessione.Open()
         Comd.Connection = Connessione
         rst = Comd.ExecuteReader
@@ -83,7 +83,7 @@ Partial Module Module1
                 If Val(CodGrup) <> Val(PrimNot.TextBox15.Text) Then GoTo Sa
             Else
                 lun = Len(TipMov)
-                If docMov = provenienza And Mid(TipMov, lun, 1) = ggC Then
+                If docMov = provenienza And (ggC = "T" Or Mid(TipMov, lun, 1) = ggC) Then
                     If Val(PrimNot.TextBox15.Text) = 0 Then GoTo Fine
                     lun = Len(TipMov)
                     GoTo Fine
@@ -216,6 +216,7 @@ Ciccio:
             comd2.Parameters.AddWithValue("?", Trim(CODICE))
             comd2.Connection = Connessione
             rst = comd2.ExecuteReader
+            dapCont = ""
             While rst.Read = True
                 NumePre = rst.Item("CodicePrest")
                 NotaPre = rst.Item("Notaprest")
