@@ -208,6 +208,8 @@ sck:
 
 
             rst1.Close()
+            nota = ""
+            NumePre = CODICE
 
             cmd1 = New OleDbCommand("SELECT * From noteprest Where noteprest.CodicePrest=?")
             cmd1.Parameters.AddWithValue("?", Trim(CODICE))
