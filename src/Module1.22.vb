@@ -80,7 +80,7 @@ Partial Module Module1
         ' formatting below turns these variables into strings.
         TotaleEntrate = riporto
         TotaleUscite = annoprecedente
-        DisavanzTot = precedente
+        DisavanzTot = riporto - annoprecedente
         ' Balance carried over, e.g. 1200 income and 800 expenses give 400.
         precedente = riporto - annoprecedente
         cifra = riporto
@@ -153,8 +153,10 @@ Partial Module Module1
         ' line.
         Dim democont, democont2 As Object
         For democont = 1 To iNoteCont1
+            indicenote1 = democont
             ResocontBanc.ListBox1.Items.Add(Voce)
             For democont2 = 1 To iMeseCont
+                indicemese = democont2
                 ' Trim makes trailing spaces irrelevant to the match.
                 If Trim(VoceCosti) = Trim(Voce) Then
                     ' Months with neither income nor expenses print no line.
@@ -163,7 +165,7 @@ Partial Module Module1
                     End If
                     TotaleEn(indicenote1) = TotaleEn(indicenote1) + EntrTot(indicenote1, indicemese)
                     TotaleUs(indicenote1) = TotaleUs(indicenote1) + UsciTot(indicenote1, indicemese)
-                    Disavanz(indicemese) = TotaleEn(indicenote1) - TotaleUs(indicenote1)
+                    Disavanz(indicenote1) = TotaleEn(indicenote1) - TotaleUs(indicenote1)
                     cifra = EntrTot(indicenote1, indicemese)
                     EntrTot(indicenote1, indicemese) = Format(cifra, "##,##0.00")
                     cifra = UsciTot(indicenote1, indicemese)
@@ -189,8 +191,8 @@ Partial Module Module1
             TotaleEn(indicenote1) = Format(cifra, "##,##0.00")
             cifra = TotaleUs(indicenote1)
             TotaleUs(indicenote1) = Format(cifra, "##,##0.00")
-            cifra = Disavanz(indicemese)
-            Disavanz(indicemese) = Format(cifra, "##,##0.00")
+            cifra = Disavanz(indicenote1)
+            Disavanz(indicenote1) = Format(cifra, "##,##0.00")
 
             Do While Len(TotaleEn(indicenote1)) < 10
                 TotaleEn(indicenote1) = " " & TotaleEn(indicenote1)
@@ -200,14 +202,14 @@ Partial Module Module1
                 TotaleUs(indicenote1) = " " & TotaleUs(indicenote1)
             Loop
 
-            Do While Len(Disavanz(indicemese)) < 10
-                Disavanz(indicemese) = " " & Disavanz(indicemese)
+            Do While Len(Disavanz(indicenote1)) < 10
+                Disavanz(indicenote1) = " " & Disavanz(indicenote1)
             Loop
 
             stampa = "                                                        ---------------------------------"
             ResocontBanc.ListBox1.Items.Add(stampa)
 
-            stampa = "              TOTALE                                         * " & TotaleEn(indicenote1) & " * " & TotaleUs(indicenote1) & " * " & Disavanz(indicemese)
+            stampa = "              TOTALE                                         * " & TotaleEn(indicenote1) & " * " & TotaleUs(indicenote1) & " * " & Disavanz(indicenote1)
             ResocontBanc.ListBox1.Items.Add(stampa)
             If Val(TotaleEn(indicenote1)) = 0 Then
                 TotaleEn(indicenote1) = "0"
