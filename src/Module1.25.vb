@@ -237,6 +237,7 @@ Nomese:
         nc = 1
         ve = 1
         vu = 1
+        nvt = 0
         TotaleEntrate = 0
         TotaleUscite = 0
 
@@ -290,6 +291,7 @@ Nomese:
         Connessione.Close()
         TotaleEntrateP = 0
         TotaleUsciteP = 0
+        DifferenzaTotP2 = 0
         Dim strsql As String
 
         strsql = "SELECT * From VoceMov"
@@ -372,7 +374,7 @@ Nomese:
                         DifferenzaP(nvt) = DifferenzaP(nvt) + ImPentr(nmt)
                         ' Entries go in when the last character of TipMov is "E" and outgoings
                         ' when it is "U". Rows ending in anything else add to neither total.
-                        EntrTot(nvt, nvt) = EntrTot(nvt, nvt) + ImMov
+                        EntrTot(nvt, nnt) = EntrTot(nvt, nnt) + ImMov
                         TotaleEntrateP = TotaleEntrateP + ImMov
 
                     End If
@@ -380,7 +382,7 @@ Nomese:
                         CodiceCa(nmt) = TipMov
                         ImpUscit(nmt) = ImMov
                         DifferenzaP(nvt) = DifferenzaP(nvt) - ImpUscit(nmt)
-                        UsciTot(nvt, nvt) = UsciTot(nvt, nvt) + ImMov
+                        UsciTot(nvt, nnt) = UsciTot(nvt, nnt) + ImMov
                         TotaleUsciteP = TotaleUsciteP + ImMov
 
                     End If
