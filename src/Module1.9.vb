@@ -161,8 +161,9 @@ Partial Module Module1
                     ImpUscit(nmt) = 0
                     lun = Len(TipMov)
                     ' Short amounts get a comma decimal before CSng, e.g. "12.50" becomes "12,50";
-                    ' strings of 7 or more characters are left as they are.
-                    If Len(ImMov) < 7 Then
+                    ' strings of 7 or more characters get it only when they hold a single point
+                    ' and no comma, e.g. "1000.50" becomes "1000,50".
+                    If Len(ImMov) < 7 Or (InStr(ImMov, ",") = 0 And InStr(ImMov, ".") = InStrRev(ImMov, ".")) Then
                         ImMov = Replace(ImMov, ".", ",")
                     End If
                     ImMov = CSng(ImMov)
