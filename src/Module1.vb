@@ -49,9 +49,11 @@ Partial Module Module1
         cartellafile = CartellaOrig & FILE
         FileNum = FreeFile()
         On Error Resume Next
+        FileOpen(FileNum, cartellafile, OpenMode.Input)
         On Error GoTo 0
 
         Do Until EOF(FileNum)
+            MioDato = LineInput(FileNum)
             ' Each line is expected as "path,N", where N from 1 to 7 picks the label.
             elem = Split(MioDato, ",")
             NumElem = UBound(elem)
@@ -87,6 +89,7 @@ Partial Module Module1
                 Paginiz.Label92.Text = CartellaDati
             End If
         Loop
+        FileClose(FileNum)
 
 
     End Sub
@@ -124,8 +127,11 @@ Partial Module Module1
             elem = Split(MioDato, "\")
             NumElem = UBound(elem)
             Cartella = Trim(elem(0)) & "\" & Trim(elem(1))
+            Dim esisteArchivio As Boolean = Directory.Exists(percorso & "\archivio\")
             controllacartelle()
-            CreaCartelle()
+            If esisteArchivio Then
+                CreaCartelle()
+            End If
             Exit Sub
         End If
         FilDati = "SI"
@@ -287,7 +293,7 @@ Partial Module Module1
         scrivi_cartelladati()
         ' #######     Visualizzazione percorso Cartella   ##########
         If rg <> 0 Then
-            MsgBox("Percorso Cartella: " & vbCr & Cartella & vbCr & CartellaDati & vbCr & Cartelpdf & vbCr & CartelFoto & vbCr & CartelProt & vbCr & CartelVerb & vbCr & CartelBil & vbCr & CartellaElab, , "Operazione Completata!")
+            MsgBox("Percorso Cartella: " & vbCr & Cartella & vbCr & CartellaDati & vbCr & Cartelpdf & vbCr & CartelFoto & vbCr & CartelProt & vbCr & CartelVerb & vbCr & CartelBil & vbCr & CartelCom & vbCr & CartellaElab, , "Operazione Completata!")
         End If
         If provenienza = "CAMBIOINDI" Then
             CambiaIndirizzo.Hide()
