@@ -132,7 +132,7 @@ Partial Module ModuloStampe
         End If
 
         NC(21) = Citta_Ce & " Li " & Contr_Soci.TextBox22.Text
-        NC(48) = Citta_Ce & " Li " & Contr_Soci.TextBox22.Text
+        NC(49) = Citta_Ce & " Li " & Contr_Soci.TextBox22.Text
         '
         VC2(21) = "     FIRMA SOCIO"
         VC2(49) = "     FIRMA SOCIO"
@@ -140,7 +140,7 @@ Partial Module ModuloStampe
         VC2(23) = "______________________"
         VC2(51) = "______________________"
         '
-        FilePdf = CartellaElab & " Rimborso per Revoca " & Contr_Soci.TextBox1.Text & " - " & Contr_Soci.TextBox30.Text
+        FilePdf = CartellaElab & " Rimborso per Revoca " & Contr_Soci.TextBox1.Text & " - " & IIf(Azione = "ANNULLA", Contr_Soci.TextBox45.Text, Contr_Soci.TextBox30.Text)
         '
         DestFile = cartelstamp & "\" & "Ricevuta" & ".xls"
         ' From here on, a failing Excel call does not stop the routine: that line is skipped and
@@ -153,9 +153,9 @@ Partial Module ModuloStampe
 
         app.Visible = True
         app.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
-        app.ActiveSheet.Pictures.Top = app.Range("b" & 35).Top - 50
+        app.ActiveSheet.Pictures(app.ActiveSheet.Pictures.Count).Top = app.Range("b" & 35).Top - 50
         app.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
-        app.ActiveSheet.Pictures.Top = app.Range("b" & 1).Top - 50
+        app.ActiveSheet.Pictures(app.ActiveSheet.Pictures.Count).Top = app.Range("b" & 1).Top - 50
         app.ActiveSheet.Pictures.Left = app.Range("b" & 3).Left - 20
         app.ActiveSheet.Pictures.Height = app.Range("b" & 4).Height - 20
         app.ActiveSheet.Pictures.Width = app.Range("b" & 5).Width + 50
