@@ -90,12 +90,12 @@ Partial Module ModuloStampe
 
         A.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
 
-        A.ActiveSheet.Pictures.Top = (A.Range("b" & 35).Top) - 50
+        A.ActiveSheet.Pictures(A.ActiveSheet.Pictures.Count).Top = (A.Range("b" & 35).Top) - 50
 
 
         A.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
 
-        A.ActiveSheet.Pictures.Top = (A.Range("b" & 1).Top) - 50
+        A.ActiveSheet.Pictures(A.ActiveSheet.Pictures.Count).Top = (A.Range("b" & 1).Top) - 50
 
         ' Pictures without an index applies to every picture on the sheet, so both logos get the
         ' same left, height and width.
