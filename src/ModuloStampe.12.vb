@@ -59,10 +59,10 @@ Partial Module ModuloStampe
         ExcelWB = ExcelApp.Workbooks.Open(DestFile)
         ExcelApp.Visible = True
         x = ExcelWB.Worksheets("Foglio1")
-        ExcelApp.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
-        ExcelApp.ActiveSheet.Pictures.Top = ExcelApp.Range("b" & 35).Top - 50
-        ExcelApp.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
-        ExcelApp.ActiveSheet.Pictures.Top = ExcelApp.Range("b" & 1).Top - 50
+        Dim logoBasso As Object = ExcelApp.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
+        logoBasso.Top = ExcelApp.Range("b" & 35).Top - 50
+        Dim logoAlto As Object = ExcelApp.ActiveSheet.Pictures.Insert(cartelloghi & "\logo.jpg")
+        logoAlto.Top = ExcelApp.Range("b" & 1).Top - 50
         ExcelApp.ActiveSheet.Pictures.Left = ExcelApp.Range("b" & 3).Left - 20
         ExcelApp.ActiveSheet.Pictures.Height = ExcelApp.Range("b" & 4).Height - 20
         ExcelApp.ActiveSheet.Pictures.Width = ExcelApp.Range("b" & 5).Width + 50
