@@ -176,6 +176,7 @@ Partial Module ModuloStampe
             End If
             ' With the VOCE layout, a TOTALE line goes to the footer row 47 instead of the body.
             If Resocont.Label7.Text = "VOCE" And Trim(d(0)) = "TOTALE" Then
+                Voce = Trim(d(0))
                 GoTo 3
             ElseIf Trim(d(0)) = "TOTALE" Then
                 ' Late binding converts both texts to numbers. For example, 1500 - 400 gives 1100,
@@ -263,6 +264,7 @@ Partial Module ModuloStampe
 
                 oExcelApp2.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
 
+                oExcelApp2.Cells(47, 1).ClearContents()
                 xx2 = 7
 
                 oExcelApp2.Range("A7:d46").Select()
@@ -288,6 +290,21 @@ Partial Module ModuloStampe
 
         ' xx2 is at least 8 here, so xx is at most 38.
         xx = 46 - xx2
+        ' When the body has passed row 40, the page is printed and the balance lines go on a new page.
+        If xx < 6 Then
+            oExcelApp2.Cells(47, 1).Select()
+            oExcelApp2.ActiveCell.FormulaR1C1 = "SEGUE PAGINA -----> N° " & (ww + 1)
+            oExcelApp2.DisplayAlerts = False
+            oExcelApp2.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
+            oExcelApp2.Cells(47, 1).ClearContents()
+            oExcelApp2.Range("A7:d46").Select()
+            oExcelApp2.Selection.ClearContents()
+            oExcelApp2.Selection.RowHeight = 24
+            oExcelApp2.Rows("7:7").RowHeight = 10.5
+            ww = ww + 1
+            oExcelApp2.Cells(4, 4).Select()
+            oExcelApp2.ActiveCell.FormulaR1C1 = "PAGINA " & ww
+        End If
         If xx < 39 Then
 
             ' The balance lines use fixed rows 40 to 44 of the last page.
