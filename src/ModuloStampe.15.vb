@@ -193,8 +193,9 @@ nono:
                 comacchio = 7
 
 
-                ' Row 47 is outside the cleared range, and cleared rows get back their normal 24
+                ' Only the note in A47 is cleared from row 47, and cleared rows get back their normal 24
                 ' height.
+                XlApp.Range("A47").ClearContents()
                 XlApp.Range("A7:d46").Select()
                 XlApp.Selection.ClearContents()
                 XlApp.Selection.RowHeight = 24
