@@ -248,6 +248,7 @@ Partial Module ModuloStampe
                 objXLS.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
                 RigheSocio = 7
 
+                objXLS.Range("A47:D47").ClearContents()
                 objXLS.Range("A7:d46").Select()
                 objXLS.Selection.ClearContents()
                 ' Cleared rows go back to height 24, then row 7 is made thin again and the page
@@ -257,13 +258,16 @@ Partial Module ModuloStampe
                 objXLS.Selection.RowHeight = 10.5
                 RigheSocio = RigheSocio + 1
                 NRig = NRig + 1
+                objXLS.Cells(4, 4).FormulaR1C1 = "PAGINA " & NRig
 
             End If
 
         Next
         objXLS.DisplayAlerts = False
-        ' The last page is printed even when no rows were written after the previous break.
-        objXLS.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
+        ' The last page is printed unless no rows were written after the previous break.
+        If NRig = 1 Or RigheSocio > 8 Then
+            objXLS.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
+        End If
         objXLS.Workbooks(DestFile).Close()
         objXLS.Quit()
     End Sub
