@@ -335,6 +335,7 @@ imposto:
                 With MyExcel.ActiveSheet.PageSetup
                     .LeftHeader = ""
                     .CenterHeader = "&G"
+                    .CenterHeaderPicture.FileName = LogStamp
                     .RightHeader = ""
                     .LeftFooter = ""
                     .CenterFooter = ""
@@ -441,8 +442,14 @@ imposto:
         ' This keeps closing and quitting from stopping on a prompt.
         MyExcel.DisplayAlerts = False
 
-        MyExcel.Workbooks(DestFile).Close()
+        ExcelWorkBook.Close()
         MyExcel.Quit()
+        ExcelSheet = Nothing
+        MyWorkBook = Nothing
+        ExcelWorkBook = Nothing
+        MyExcel = Nothing
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
 
     End Sub
 
