@@ -134,6 +134,7 @@ Partial Module ModuloStampe
             ' previous month's values.
             IncPlus = ""
             DesMov = ""
+            TipoEff = ""
             Par(1) = ""
             Par(2) = ""
             Par(3) = ""
@@ -339,13 +340,14 @@ Partial Module ModuloStampe
                 ' Later pages restart at row 7, which becomes the spacer, so their data begins at
                 ' row 8.
                 r = 7
-                Wks.Range("A7:d46").Select()
+                Wks.Range("A7:I46").Select()
                 Excel.Selection.ClearContents()
                 Excel.Selection.RowHeight = 24
                 Wks.Rows(r & ":" & r).Select()
                 Excel.Selection.RowHeight = 10.5
                 r = r + 1
                 Foglio = Foglio + 1
+                Wks.Cells(4, 8).FormulaR1C1 = "PAGINA " & Foglio
             End If
 
 
