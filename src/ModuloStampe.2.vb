@@ -271,6 +271,16 @@ rese:
             ConnessioneS.Open()
             cn.Connection = ConnessioneS
             rst = cn.ExecuteReader
+            nomecli = ""
+            viacli = ""
+            capcli = ""
+            cittacli = ""
+            datnasccli = ""
+            CodFisCli = ""
+            numcli = ""
+            telecli = ""
+            datrinnovo = ""
+            etacli = ""
             ' If several rows share the code, the last one read fills the fields.
             While rst.Read
                 nomecli = rst("NomeSocio")
