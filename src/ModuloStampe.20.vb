@@ -202,8 +202,9 @@ Module ModuloStampe
                     app.DisplayAlerts = False
                     Call app.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
                     intj = 7
-                    ' Only A7:D46 is cleared, so the column titles and row 47 carry over to the
-                    ' next page until they are overwritten.
+                    .Cells(47, 1).ClearContents()
+                    ' Only A7:D46 and the note in A47 are cleared, so the column titles and the rest
+                    ' of row 47 carry over to the next page until they are overwritten.
                     .Range("A7:d46").Select
                     'rimuove il testo
                     .Selection.ClearContents
@@ -213,13 +214,14 @@ Module ModuloStampe
                     .Selection.RowHeight = 10.5
                     intj = intj + 1
                     y = y + 1
+                    .Cells(4, 4).FormulaR1C1 = "PAGINA " & y
                 End If
             Next
         End With
         ' The last, partly filled page is printed here, even when no lines were written.
         app.DisplayAlerts = False
         Call app.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
-        Call app.Workbooks(DestFile).Close()
+        Call wbook.Close()
         app.Quit()
     End Sub
 
