@@ -28,9 +28,17 @@ Public Sub pdf_resoconto()
         Dim wAvere As String
         Dim Orientation, PedizeCarta, PrimaPag, Ordine, stampaerror As Object
         Dim xlPasteAll, xlNone, xlPrintNoComments, xlTypePDF, xlQualityStandard As Object
+        xlPasteAll = -4104
+        xlNone = -4142
+        xlPrintNoComments = -4142
 
         xlApp = CreateObject("Excel.Application")
         xlwbk = xlApp.Workbooks.Open(DestFile)
+        Orientation = xlApp.ActiveSheet.PageSetup.Orientation
+        PedizeCarta = xlApp.ActiveSheet.PageSetup.PaperSize
+        PrimaPag = xlApp.ActiveSheet.PageSetup.FirstPageNumber
+        Ordine = xlApp.ActiveSheet.PageSetup.Order
+        stampaerror = xlApp.ActiveSheet.PageSetup.PrintErrors
         xlApp.Visible = True
 
         indice1 = 1
@@ -324,6 +332,30 @@ Public Sub pdf_resoconto()
         ' With the row counter at 8, xx is 38. The balance lines go to fixed rows 40 to 44 of the
         ' active sheet, which is the last page.
         xx = 46 - RigaDaStampare
+        ' Past row 40 the balance lines go to rows 40 to 44 of a new page, a copy of this one.
+        If xx < 6 Then
+            xlApp.Cells(47, 1).FormulaR1C1 = "SEGUE PAGINA -----> N° " & (indice1 + 1)
+            xlApp.Range("A1:D47").Select
+            xlApp.Selection.Copy
+            xlApp.Sheets.Add(After:=xlApp.Sheets(xlApp.Sheets.Count))
+            indice1 = indice1 + 1
+            xlApp.Range("A1").Select
+            xlApp.ActiveSheet.Paste
+            xlApp.Columns("A:A").ColumnWidth = 10.71
+            xlApp.Columns("B:B").ColumnWidth = 72
+            xlApp.Columns("C:D").ColumnWidth = 16
+            With xlApp.ActiveSheet.PageSetup
+                .CenterHeader = "&G"
+                .CenterHeaderPicture.FileName = LogStamp
+                .Orientation = Orientation
+                .Zoom = False
+                .FitToPagesWide = 1
+                .FitToPagesTall = 1
+                .PrintArea = "$A$1:$D$47"
+            End With
+            xlApp.Range("A7:D47").ClearContents
+            xlApp.Cells(4, 4).FormulaR1C1 = "PAGINA " & indice1
+        End If
         If xx < 39 Then
             RigaDaStampare = 40
             xlApp.Cells(40, 2).Select
@@ -359,7 +391,15 @@ Public Sub pdf_resoconto()
         xlApp.Application.Goto(Reference:="pdf")
         ' With alerts off, closing the workbook does not stop on a save prompt.
         xlApp.DisplayAlerts = False
-        xlApp.Workbooks(DestFile).Close
+        xlwbk.Close(SaveChanges:=False)
         xlApp.Quit
+        If sbtm IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(sbtm)
+        If xlwbk IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlwbk)
+        If xlApp IsNot Nothing Then System.Runtime.InteropServices.Marshal.ReleaseComObject(xlApp)
+        sbtm = Nothing
+        xlwbk = Nothing
+        xlApp = Nothing
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Module
