@@ -29,10 +29,15 @@ Partial Module ModuloStampe
         FilePdf = Cartelpdf & "resocontoGruppi"
 
         ' From here on, any failing Excel call is skipped and execution carries on with the next
-        ' line.
+        ' line, except where Err is checked below.
         On Error Resume Next
         XL = CreateObject("Excel.Application")
         WB2 = XL.Workbooks.Open(DestFile)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            XL.Quit()
+            Exit Sub
+        End If
 
         XL.Visible = True
 
@@ -40,8 +45,16 @@ Partial Module ModuloStampe
         WB1 = 1
         ' The sheet is selected because all the following PageSetup and Selection calls act on the
         ' active sheet.
+        Err.Clear()
         XL.Sheets("Foglio" & WB1).Select()
         SH2 = WB2.Worksheets("Foglio" & WB1)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            XL.DisplayAlerts = False
+            WB2.Close()
+            XL.Quit()
+            Exit Sub
+        End If
         XL.Columns("A:A").ColumnWidth = 6.43
         XL.Columns("B:B").ColumnWidth = 38.57
         XL.Columns("C:C").ColumnWidth = 13.29
@@ -555,11 +568,15 @@ prossima:
             ' Both outputs are written under Cartelpdf, named FilePdf followed by DaAnno and the
             ' extension.
             XL.ChDir(Cartelpdf)
+            Err.Clear()
             XL.ActiveWorkbook.SaveAs(FileName:=FilePdf & DaAnno & ".xls", FileFormat:=xlWorkbookNormal, Password:="", WriteResPassword:="", ReadOnlyRecommended:=False, CreateBackup:=False)
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
         End If
         If provenienza = "PDF" Then
+            Err.Clear()
             XL.ActiveWorkbook.ExportAsFixedFormat(Type:=xlTypePDF, FileName:=FilePdf & DaAnno & ".pdf", Quality:=xlQualityStandard, IncludeDocProperties:=True, IgnorePrintAreas:=False, OpenAfterPublish:=True)
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
             XL.Application.Goto(Reference:="pdf")
 
