@@ -46,6 +46,12 @@ Partial Module ModuloStampe
 
         'inizializzazione variabili 
         P = 1
+        orientamento = xlscel.ActiveSheet.PageSetup.Orientation
+        xlNone = -4142
+        xlPaperA4 = 9
+        xlAutomatic = -4105
+        xlDownThenOver = 1
+        xlPrintErrorsDisplayed = 0
 
         With xlscel
             '-------------------------        settaggio stampa      --------------------------------------------
@@ -239,7 +245,7 @@ Partial Module ModuloStampe
                     xlscel.Sheets("Foglio" & N1).Select()
 
                     ' The finished sheet is copied whole so the logo header, title, page label and
-                    ' column headings carry over. Only A7:D46 is cleared afterwards.
+                    ' column headings carry over. Only A7:D47 is cleared afterwards.
                     xlscel.Range("A1:D47").Select()
                     xlscel.Selection.Copy()
                     xlscel.Sheets.Add(After:=xlscel.Sheets(xlscel.Sheets.Count))
@@ -249,6 +255,7 @@ Partial Module ModuloStampe
                     xls = Wb.Worksheets("Foglio" & P)
                     xlscel.Range("A1").Select()
                     xlscel.ActiveSheet.Paste()
+                    xlscel.Range("D4").FormulaR1C1 = "PAGINA " & P
                     xlscel.Columns("A:A").ColumnWidth = 10.71
                     xlscel.Columns("B:B").ColumnWidth = 72
                     xlscel.Columns("C:C").ColumnWidth = 16
@@ -320,12 +327,11 @@ Partial Module ModuloStampe
                     xlscel.Range("A7:d46").Select()
                     xlscel.Selection.ClearContents()
                     xlscel.Selection.RowHeight = 24
+                    xlscel.Range("A47:D47").ClearContents()
                     xlscel.Rows(y & ":" & y).Select()
                     xlscel.Selection.RowHeight = 10.5
 
                     y = y + 1
-
-                    P = P + 1
 
 
                 End If
@@ -336,6 +342,7 @@ Partial Module ModuloStampe
 
         ' se richiamata da excel
         If ModuloVariabili.provenienza = "EXCEL" Then
+            quale = Wb.FileFormat
             xlscel.ActiveWorkbook.SaveAs(FileName:=ModuloVariabili.FilePdf & anno & ".xls", _
                                          FileFormat:=quale, CreateBackup:=False)
         End If
