@@ -103,23 +103,24 @@ paolo:
             applicazione.Selection.RowHeight = 10.5
             riga = riga + 1
         Next
-        ' Grand totals always go on fixed row 52, whatever row the item blocks reached.
-        applicazione.Cells(52, 1).Select()
+        ' Grand totals go on row 52, or on the next free row when the item blocks reach past it.
+        riga = Math.Max(52, riga)
+        applicazione.Cells(riga, 1).Select()
         applicazione.Selection.Font.Size = 14
         applicazione.Selection.Font.Name = "Times New Roman"
         applicazione.Selection.Font.Bold = True
         applicazione.ActiveCell.FormulaR1C1 = "TOTALE GENERALE"
-        applicazione.Cells(52, 3).Select()
+        applicazione.Cells(riga, 3).Select()
         applicazione.Selection.Font.Size = 14
         applicazione.Selection.Font.Name = "Times New Roman"
         applicazione.Selection.Font.Bold = True
         applicazione.ActiveCell.FormulaR1C1 = TotaleEntrate
-        applicazione.Cells(52, 4).Select()
+        applicazione.Cells(riga, 4).Select()
         applicazione.Selection.Font.Size = 14
         applicazione.Selection.Font.Name = "Times New Roman"
         applicazione.Selection.Font.Bold = True
         applicazione.ActiveCell.FormulaR1C1 = TotaleUscite
-        applicazione.Cells(52, 5).Select()
+        applicazione.Cells(riga, 5).Select()
         applicazione.Selection.Font.Size = 14
         applicazione.Selection.Font.Name = "Times New Roman"
         applicazione.Selection.Font.Bold = True
