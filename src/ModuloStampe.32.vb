@@ -184,7 +184,7 @@ Partial Module ModuloStampe
         ChDir(Cartella)
         appexcel.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
 
-        appexcel.Workbooks(DestFile).Close()
+        wb.Close()
         appexcel.Quit()
 
         provenienza = ""
