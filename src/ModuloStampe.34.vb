@@ -406,7 +406,8 @@ Partial Module ModuloStampe
             NewApp.ActiveWorkbook.SaveAs(FileName:=CartellaElab & par & "-" & evento)
             DestFile = CartellaElab & par & "-" & evento
 
-            NewApp.Workbooks(DestFile).Close
+            NewApp.ActiveWorkbook.Close()
+            NewApp.Quit()
 
         End If
 
