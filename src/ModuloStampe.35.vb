@@ -102,7 +102,7 @@ Partial Module ModuloStampe
 
         App.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
 
-        App.Workbooks(DestFile).Close()
+        XLBook.Close()
         App.Quit()
         '++++++++++++++++++++++++++++++++
         'chiudo excel lasciando l'oggetto
