@@ -47,6 +47,9 @@ Partial Module ModuloStampe
         ImportoMese = 0
         totpartmese = 0
         totimpmese = 0
+        Halign = -4108
+        Valign = -4108
+        Orientation = 2 ' landscape; xlLandscape is never set
 
         ' Val returns 0 on non-numeric text, so no member rows are written in that case.
         NumRighe = CInt(Val(ListaFreg.Label2.Text))
@@ -278,9 +281,9 @@ Partial Module ModuloStampe
         colMese = 3
 
         lun = 0
-        ' Totals go on row 29 of the active sheet only when RigaOrig is 28 or less. For example,
-        ' 22 items fill rows 7 to 28 and leave RigaOrig at 29, so no totals are written.
-        If RigaOrig <= 28 Then
+        ' Totals go on row 29 of the active sheet only when RigaOrig is 29 or less. For example,
+        ' 22 items fill rows 7 to 28 and leave RigaOrig at 29, so totals go on row 29.
+        If RigaOrig <= 29 Then
             For nu = 1 To 8
 
                 ' Grand total of all eight months, e.g. 10 + 20 + 0 + … = 30, written in column B.
