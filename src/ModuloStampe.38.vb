@@ -112,8 +112,16 @@ NuovaPagina:
                 ConnessioneS.Open()
                 cmd.Connection = ConnessioneS
                 rst = cmd.ExecuteReader
-                ' If several rows share the name, the last one wins. If none match, the fields
-                ' keep the previous member's values because they are not cleared.
+                ' If several rows share the name, the last one wins. If none match, only the list
+                ' name is printed and the other fields are left empty.
+                nomecli = Trim(nomeSocio)
+                viacli = Nothing
+                capcli = Nothing
+                cittacli = Nothing
+                datnasccli = ""
+                CodFisCli = Nothing
+                numcli = Nothing
+                telecli = Nothing
                 Do While rst.Read
                     nomecli = rst("NomeSocio")
                     viacli = rst("ViaSocio")
@@ -125,10 +133,12 @@ NuovaPagina:
                     telecli = rst("TelefonoSocio")
                 Loop
                 ConnessioneS.Close()
-                ' DateDiff by year counts year boundaries crossed, not birthdays reached. With an
-                ' empty birth date, eta keeps the previous member's value.
+                ' DateDiff by year counts year boundaries crossed, so a year is taken off when the
+                ' birthday is still to come. With an empty birth date, eta keeps the previous
+                ' member's value.
                 If datnasccli <> "" Then
                     eta = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(CStr(d.Date)))
+                    If DateTime.Parse(datnasccli).AddYears(CInt(eta)) > DateTime.Parse(CStr(d.Date)) Then eta = eta - 1
                 End If
                 .Cells(rigaExcel, 1).Select()
                 ' The leading apostrophe makes Excel store the text as-is, so leading zeros and
@@ -219,10 +229,10 @@ NuovaPagina:
                 .ActiveCell.FormulaR1C1 = totaleContributoSoci
             End If
 Riepilogo:
-            ' The summary needs rows 20 to 26 free. When the last member row is 18 or lower it
+            ' The summary needs rows 20 to 26 free. When the last member row is 19 or lower it
             ' goes on this sheet; otherwise a new sheet is made first and this block is re-entered
             ' with rigaExcel at 7.
-            If rigaExcel < 19 Then
+            If rigaExcel < 21 Then
                 .Range("f20:H20").Select()
                 .Selection.VerticalAlignment = allineaCentro
                 .Selection.MergeCells = True
@@ -346,7 +356,11 @@ CopiaFoglio:
             .Sheets("Foglio" & pagg).Select()
             .Range("A1:j29").Select()
             .Selection.Copy()
-            .Sheets.Add(After:=.Sheets(.Sheets.Count))
+            foglioExcel = Nothing
+            foglioExcel = libroExcel.Worksheets("Foglio" & pagina)
+            If foglioExcel Is Nothing Then
+                .Sheets.Add(After:=.Sheets(.Sheets.Count))
+            End If
             .Sheets("Foglio" & pagina).Select()
             foglioExcel = libroExcel.Worksheets("Foglio" & pagina)
             .Range("A1").Select()
