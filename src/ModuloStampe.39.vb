@@ -51,7 +51,7 @@ again:
         With Applic.ActiveSheet.PageSetup
             .CenterHeader = "&G"
             .CenterHorizontally = True
-            .Orientation = Orienta
+            .Orientation = 2 ' landscape; xlLandscape is never set
             .Zoom = False
             .FitToPagesWide = 1
             .FitToPagesTall = 1
@@ -136,8 +136,16 @@ ricomincia:
         ConnessioneS.Open()
         comando.Connection = ConnessioneS
         rst = comando.ExecuteReader()
-        ' If several rows share the name, the last one read wins; if none match, the fields keep
-        ' the previous member's values.
+        ' If several rows share the name, the last one read wins; if none match, only the name
+        ' from the list is filled in.
+        nomecli = Trim(J)
+        viacli = Nothing
+        capcli = Nothing
+        cittacli = Nothing
+        datnasccli = Nothing
+        CodFisCli = Nothing
+        numcli = Nothing
+        telecli = Nothing
         While (rst.Read)
             nomecli = rst.Item("NomeSocio")
             viacli = rst.Item("ViaSocio")
@@ -149,10 +157,12 @@ ricomincia:
             telecli = rst.Item("TelefonoSocio")
         End While
         ConnessioneS.Close()
-        ' With an empty birth date, Eta keeps the previous member's age. DateDiff by year counts
-        ' calendar-year changes, so someone born on 31/12 is 1 on the following 01/01.
+        ' With an empty birth date, Eta is left empty. The age is lowered by one while this
+        ' year's birthday has not yet been reached.
+        Eta = Nothing
         If datnasccli <> "" Then
             Eta = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(d.Date))
+            If Date.Parse(datnasccli).AddYears(CInt(Eta)) > Date.Parse(d.Date) Then Eta = Eta - 1
         End If
 
         Applic.Cells(scx, 1).Select()
@@ -213,6 +223,10 @@ ricomincia:
             Applic.ActiveCell.FormulaR1C1 = var33
 
             i = i + 1
+            If i > NumElementi Then
+                Stringa = "FINE"
+                GoTo Quii
+            End If
             GoTo pari
 
         Else
@@ -411,7 +425,7 @@ Print:
 5:
         Wsheet = Nothing
 
-        Applic.Workbooks(DestFile).Close() ' Close the workbook.
+        Wbook.Close() ' Close the workbook.
 
         Applic.Quit() ' Release the Excel object.
 
