@@ -35,6 +35,7 @@ stponi:
         c = 1
 
         tesserato = "KO"
+        R = ""
         mese = d.Month
 
 
@@ -42,7 +43,7 @@ stponi:
 
         AnnoT = Val(Paginiz.TextBox3.Text)
 
-        For nn = 1 To 45
+        For nn = 1 To 48
             Stringah(nn) = ""
             Stringac(nn) = ""
         Next
@@ -67,6 +68,7 @@ stponi:
         cmdS2 = New OleDbCommand("SELECT * From tessere Where tessere.CodiceTesSocio=? and tessere.AnnoTessera=?")
         cmdS2.Parameters.AddWithValue("@CodiceTesSocio", Trim(nnt))
         cmdS2.Parameters.AddWithValue("@AnnoTessera", Trim(Annoc))
+        ConnessioneS.Close()
         ConnessioneS.Open()
         cmdS2.Connection = ConnessioneS
         rst1 = cmdS2.ExecuteReader
@@ -77,6 +79,7 @@ stponi:
             annotessera = rst1("AnnoTessera")
             tesserato = "OK"
         Loop
+        rst1.Close()
 1:
         cmdS = New OleDbCommand("SELECT * From soci Where soci.CodiceSocio=?")
         cmdS.Parameters.AddWithValue("@CodiceSocio", Trim(nnt))
@@ -190,7 +193,7 @@ stponi:
         DestFile = cartelstamp & "\Lettera_Compleanni.xls"
 
 
-        ' From here on, errors are skipped, so the letter is still recorded below even if Excel
+        ' Up to Xl.Quit, errors are skipped, so the letter is still recorded below even if Excel
         ' fails to print.
         On Error Resume Next
         Xl = CreateObject("Excel.Application")
@@ -260,6 +263,7 @@ stponi:
         Xl.Workbooks(DestFile).Close()
 
         Xl.Quit()
+        On Error GoTo 0
 
         Pag = Val(Paginiz.TextBox2.Text) + 1
 
