@@ -5,19 +5,18 @@ Partial Module ModuloStampe
         ' The new sheet goes after the last sheet and becomes the active sheet, so the ActiveSheet
         ' calls below apply to it.
         xls.Sheets.Add(After:=xls.Sheets(xls.Sheets.Count))     'creo foglio copia
+        xls.ActiveSheet.Paste()
         ' Ends copy mode so the source range is no longer marked as copied.
         xls.Application.CutCopyMode = False
         'vario impostazioni di pagina
-        xls.ActiveSheet.PageSetup()
-        With xls
+        With xls.ActiveSheet.PageSetup
             .PrintTitleRows = ""
             .PrintTitleColumns = ""
         End With
         ' An empty print area prints the whole used range.
         xls.ActiveSheet.PageSetup.PrintArea = ""
         'vario impostazioni di margini
-        xls.ActiveSheet.PageSetup()
-        With xls
+        With xls.ActiveSheet.PageSetup
             .LeftHeader = ""
             .CenterHeader = ""
             .RightHeader = ""
@@ -33,25 +32,25 @@ Partial Module ModuloStampe
             .FooterMargin = xls.Application.InchesToPoints(0.3)
         End With
         'vario impostazioni foglio
-        With xls
+        With xls.ActiveSheet.PageSetup
             .PrintHeadings = False
             .PrintGridlines = False
             .CenterHorizontally = False
             .CenterVertically = False
-            .Orientation = xlPortrait
+            .Orientation = 1 ' portrait; xlPortrait is never set to it
             .Draft = False
             .BlackAndWhite = False
             .Zoom = 75
         End With
         'vario impostazioni testatePiede
-        With xls
+        With xls.ActiveSheet.PageSetup
             .OddAndEvenPagesHeaderFooter = False
             .DifferentFirstPageHeaderFooter = False
             ' Header and footer text also scales with the 75% zoom.
             .ScaleWithDocHeaderFooter = True
             .AlignMarginsHeaderFooter = True
         End With
-        With xls
+        With xls.ActiveSheet.PageSetup
             ' These texts are unused while separate even and first pages are off, but clearing
             ' them keeps them empty if those options are turned on later.
             .EvenPage.LeftHeader.Text = ""
@@ -61,7 +60,7 @@ Partial Module ModuloStampe
             .EvenPage.CenterFooter.Text = ""
             .EvenPage.RightFooter.Text = ""
         End With
-        With xls
+        With xls.ActiveSheet.PageSetup
             .FirstPage.LeftHeader.Text = ""
             .FirstPage.CenterHeader.Text = ""
             .FirstPage.RightHeader.Text = ""
