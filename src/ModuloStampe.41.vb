@@ -21,20 +21,18 @@ Partial Module ModuloStampe
         rigab(6) = CodSoc
         rigaa(5) = CodSoc
         rigaa(7) = NumTessAff
-        ' Split uses a single space, so double spaces add empty words and change the count. The
+        ' Repeated spaces are ignored when splitting, so they do not change the count. The
         ' first word goes to cgcli and the rest to nmcli: "Rossi Mario" gives UBound 1, "Rossi
-        ' Mario Luca" gives 2. With one word or four or more, cgcli and nmcli are not set here.
-        Dim arrdnom = Split(Trim(nomecli), " ")
+        ' Mario Luca" gives 2. With one word nmcli is blank; with no words both are blank.
+        Dim arrdnom = Trim(nomecli).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
         Dim numparole = UBound(arrdnom)
 
-        If numparole = 1 Then
+        If numparole >= 0 Then
             cgcli = arrdnom(0)
-            nmcli = arrdnom(1)
-        End If
-
-        If numparole = 2 Then
-            cgcli = arrdnom(0)
-            nmcli = arrdnom(1) & " " & arrdnom(2)
+            nmcli = String.Join(" ", arrdnom, 1, numparole)
+        Else
+            cgcli = ""
+            nmcli = ""
         End If
 
 
@@ -62,6 +60,12 @@ Partial Module ModuloStampe
         Dim objExcel, objExxcelBook, objExcelSheet
         objExcel = CreateObject("Excel.Application")
         objExxcelBook = objExcel.Workbooks.Open(DestFile)
+        If objExxcelBook Is Nothing Then
+            MsgBox("Impossibile aprire il modello della tessera: " & DestFile)
+            objExcel.Quit()
+            Tesserament.Label34.Visible = (False)
+            Exit Sub
+        End If
         objExcel.Visible = True                                     'rende visibile il foglio Excel in apertura
         objExcelSheet = objExxcelBook.Worksheets("Foglio1")       'Seleziona il foglio 1 (Questo nome può essere cambiato e deve essere lo stesso nel tuo foglio excel)
         ' rigaa(n) mostly goes to row n, column 2, and rigab(n) to row n, column 9. Exceptions:
