@@ -129,12 +129,12 @@ Partial Module ModuloStampe
         'creo il modulo di iscrizione associativa
         Azione = "TESSERAMENTO"
         city = UCase(cittanasc)
-        If Not city = "" Or Not city = "-" Then
+        If Not city = "" And Not city = "-" Then
             Call cercacitta()
+            ' The birth province read from soci is replaced by the value cercacitta leaves in
+            ' provcitta; with no birth town the one read from soci is kept.
+            varprovc = provcitta
         End If
-        ' The birth province read from soci is always replaced by the value cercacitta leaves in
-        ' provcitta.
-        varprovc = provcitta
         If provenienza = "nuovo" Then
             capcit = InsNomi.TextBox20.Text
         End If
@@ -184,11 +184,17 @@ Partial Module ModuloStampe
 
 2:      ConnessioneS.Close()
         DestFile = cartelstamp & "\schedatesseramentoANCE.xls"
-        ' From here on, any failing Excel call is skipped without notice and the remaining steps
-        ' still run.
+        ' From here on, a failing Excel call is skipped and the remaining steps still run; a
+        ' workbook that cannot be opened or a failed print is reported to the user.
         On Error Resume Next
         objExcel = CreateObject("Excel.Application")
         Libro = objExcel.Workbooks.Open(DestFile)
+        If Libro Is Nothing Then
+            MsgBox("Impossibile aprire il modello di stampa: " & DestFile)
+            objExcel.Quit()
+            Tesserament.Label34.Visible = False
+            Exit Sub
+        End If
         objExcel.Visible = True
         Foglio = Libro.Worksheets("Foglio1")
         LogStamp = cartelloghi & "\LogoStampa.jpg"
@@ -271,7 +277,11 @@ Partial Module ModuloStampe
         ' stampo il file
         objExcel.DisplayAlerts = False
         ChDir(Cartella)
+        Err.Clear()
         objExcel.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
+        If Err.Number <> 0 Then
+            MsgBox("Stampa non riuscita: " & Err.Description)
+        End If
         objExcel.Workbooks(DestFile).Close()
         objExcel.Quit()
         Tesserament.Label34.Visible = False
