@@ -190,7 +190,7 @@ Partial Module ModuloStampe
         DestFile = cartelstamp & "\Ricevuta.xls"
 
         ' From here on a failed Excel call is skipped and the next line runs, so a missing
-        ' template or logo raises no error.
+        ' logo raises no error.
         On Error Resume Next
 
         oExcel = CreateObject("Excel.Application")
@@ -199,18 +199,23 @@ Partial Module ModuloStampe
         oExcel.Visible = True
 
         xlsheet = xlbooks.Worksheets("Foglio1")
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description)
+            oExcel.Quit()
+            Exit Sub
+        End If
 
         With oExcel
 
-            ' The logo is inserted twice, once per copy; the position and size lines that follow
-            ' act on the sheet's Pictures collection.
+            ' The logo is inserted twice, once per copy; the Top line after each insert moves the
+            ' selected picture, and the size lines act on the sheet's Pictures collection.
             .ActiveSheet.Pictures.Insert(cartelloghi & "\" & "logo.jpg").Select
 
-            .ActiveSheet.Pictures.Top = .Range("b" & 35).Top - 50
+            .Selection.Top = .Range("b" & 35).Top - 50
 
             .ActiveSheet.Pictures.Insert(cartelloghi & "\" & "logo.jpg").Select
 
-            .ActiveSheet.Pictures.Top = .Range("b" & 1).Top - 50
+            .Selection.Top = .Range("b" & 1).Top - 50
 
             .ActiveSheet.Pictures.Left = .Range("b" & 3).Left - 20
             .ActiveSheet.Pictures.Height = .Range("b" & 3).Height - 20
@@ -277,7 +282,7 @@ Partial Module ModuloStampe
         ChDir(Cartella)
 
         oExcel.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
-        oExcel.Workbooks(DestFile).Close()
+        xlbooks.Close()
 
         oExcel.Quit()
 
