@@ -48,7 +48,10 @@ Partial Module ModuloStampe
             FilePdf = CartellaElab + " Ricevuta di rimborso  - " + Contr_Soci.TextBox1.Text + " - " + Contr_Soci.TextBox30.Text
             ' For example, 50 minus 20 gives 30, which the format turns into "30.00". Group and
             ' decimal separators follow the current culture.
-            ResidVers = Contr_Soci.TextBox20.Text - Contr_Soci.TextBox13.Text
+            Dim Versato, Rimborsato As Double
+            Double.TryParse(Contr_Soci.TextBox20.Text, Versato)
+            Double.TryParse(Contr_Soci.TextBox13.Text, Rimborsato)
+            ResidVers = Versato - Rimborsato
             ResidVers = Format(ResidVers, "##,##0.00")
             ElencoDescrizioni(9) = "     Io Sottoscritto/a  " + Trim(Contr_Soci.TextBox1.Text) + "  -  tessera n° : " + Contr_Soci.TextBox35.Text
             ElencoDescrizioni(12) = "    Ricevo in data odierna, dal " + NomeCentro + " - la somma di € " + Contr_Soci.TextBox13.Text
@@ -133,10 +136,10 @@ Partial Module ModuloStampe
         obapp.Visible = True
         obXSheet = obXbook.Worksheets("Foglio1")
         ' inserisce logo e timbro
-        obapp.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg")
-        obapp.ActiveSheet.Pictures.Top = (obapp.Range("b" & 35).Top - 50)
-        obapp.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg")
-        obapp.ActiveSheet.Pictures.Top = (obapp.Range("b" & 1).Top - 50)
+        Dim logo As Object = obapp.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg")
+        logo.Top = (obapp.Range("b" & 35).Top - 50)
+        logo = obapp.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg")
+        logo.Top = (obapp.Range("b" & 1).Top - 50)
         obapp.ActiveSheet.Pictures.Left = (obapp.Range("b" & 3).Left - 20)
         obapp.ActiveSheet.Pictures.Height = (obapp.Range("b" & 4).Height - 20)
         obapp.ActiveSheet.Pictures.Width = (obapp.Range("b" & 5).Width + 50)
