@@ -130,7 +130,7 @@ Public Class NuovoOper
     End Sub
 
     Private Sub TextBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox1.LostFocus
-        TextBox1.Text = UCase(TextBox1.Text)
+        TextBox1.Text = Trim(UCase(TextBox1.Text))
         NuovoOperatore = TextBox1.Text
         Call ControllaInser()
     End Sub
