@@ -185,6 +185,9 @@ Partial Public Class Paginiz
                         If capcli <> cap_Ce Then
                             GoTo tappo
                         End If
+                        gin = ""
+                        men = ""
+                        anna = ""
                         If Trim(nomeCL) <> "-" Then
                             ' DataNascita is read as dd/mm/yyyy text, e.g. "05/03/1950" gives
                             ' "05", "03" and "1950".
@@ -470,6 +473,9 @@ errore:
     Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         ' provenienza is set before Comun_Soci is shown; this form is only hidden, so its state
         ' stays.
+        If RadioButton7.Checked = False Then
+            Exit Sub
+        End If
         provenienza = "stamparicerca"
         Comun_Soci.PulisciText()
         Comun_Soci.ComboBox1.Text = "SINGOLO SOCIO"
