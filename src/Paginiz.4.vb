@@ -30,6 +30,7 @@ Partial Public Class Paginiz
             CompagnoSoc = rst.Item("NomeCompagno")
             If StatoAnag = "DECEDUTO" Or StatoAnag = "DECEDUTA" Then
                 lun = Len(CompagnoSoc)
+                Decesso = Nothing
                 If lun > 4 Then
                     val3 = lun - 3
                     ' For a deceased member the last four characters of NomeCompagno are taken as
@@ -45,8 +46,12 @@ Partial Public Class Paginiz
                 ' with a digit from 1 upward gets an age.
                 If Val(datnasccli) >= 1 Then
                     ' DateDiff with DateInterval.Year counts calendar-year boundaries, not
-                    ' birthdays. Someone born on 31 December 1950 shows 74 on 1 January 2024.
-                    etacli = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(Now.Date))
+                    ' birthdays, so one year is taken off while this year's birthday is still to come.
+                    Dim anni As Integer = CInt(DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(Now.Date)))
+                    If DateTime.Parse(datnasccli).AddYears(anni) > Now.Date Then anni = anni - 1
+                    etacli = anni
+                Else
+                    etacli = Nothing
                 End If
                 ' Pads names shorter than 24 characters so the fields after them line up. A
                 ' 10-character name gets 14 spaces, and longer names are kept whole.
@@ -346,11 +351,11 @@ L0:
         TextBox6.Text = TextBox6.Text - 1
         If TextBox7.Text = "BL" Then
             an = TextBox6.Text
-            FExtention = "*" & an & ".pdf"
+            FExtention = "*" & "-" & an & ".pdf"
         Else
             If TextBox7.Text = "FT" Then
                 an = Mid(TextBox6.Text, 3, 2)
-                FExtention = "*" & an & ".pdf"
+                FExtention = "*" & "-" & an & ".pdf"
             Else
                 an = Mid(TextBox6.Text, 3, 2)
                 FExtention = TextBox7.Text & "*" & an & ".pdf"
@@ -364,11 +369,11 @@ L0:
         TextBox6.Text = TextBox6.Text + 1
         If TextBox7.Text = "BL" Then
             an = TextBox6.Text
-            FExtention = "*" & an & ".pdf"
+            FExtention = "*" & "-" & an & ".pdf"
         Else
             If TextBox7.Text = "FT" Then
                 an = Mid(TextBox6.Text, 3, 2)
-                FExtention = "*" & an & ".pdf"
+                FExtention = "*" & "-" & an & ".pdf"
             Else
                 an = Mid(TextBox6.Text, 3, 2)
                 FExtention = TextBox7.Text & "*" & an & ".pdf"
