@@ -174,14 +174,21 @@ L0:
 
             lung = Len(MioDato)
 
-            ' "VEDI" rows are "name - credit - date" split on dashes. Fewer than three parts
-            ' throws, and a dash inside the name shifts the fields.
+            ' "VEDI" rows are "name - credit - date"; the last two dashes separate credit and
+            ' date, so a dash inside the name stays part of the name.
             If Label57.Text = "VEDI" Then
                 elem = Split(MioDato, "-")
                 NumElem = UBound(elem)
-                nome = Trim(elem(0))
-                Credito = Trim(elem(1))
-                DataRitiro = Trim(elem(2))
+                Dim p2 As Integer = InStrRev(MioDato, "-")
+                Dim p1 As Integer = 0
+                If p2 > 1 Then p1 = InStrRev(MioDato, "-", p2 - 1)
+                If p1 > 0 Then
+                    nome = Trim(Mid(MioDato, 1, p1 - 1))
+                    Credito = Trim(Mid(MioDato, p1 + 1, p2 - p1 - 1))
+                    DataRitiro = Trim(Mid(MioDato, p2 + 1))
+                Else
+                    nome = Trim(elem(0))
+                End If
 
             Else
 
