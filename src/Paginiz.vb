@@ -105,12 +105,12 @@ Partial Public Class Paginiz
     ''' Characters outside the system code page will not reach the shell intact. A return value
     ''' greater than 32 means success; 32 or less is an error code.
     ''' </summary>
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Long, _
+    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As IntPtr, _
                                                                                        ByVal lpOperation As String, _
                                                                                        ByVal lpFile As String, _
                                                                                        ByVal lpParameters As String, _
                                                                                        ByVal lpDirectory As String, _
-                                                                                       ByVal nShowCmd As Long) As Long
+                                                                                       ByVal nShowCmd As Integer) As Integer
 
     ''' <summary>
     ''' Returns the active window only if it belongs to the calling thread's message queue.
@@ -132,13 +132,13 @@ Partial Public Class Paginiz
     ''' z-order changes. hWndInsertAfter accepts a window handle or one of the special placement
     ''' values such as topmost.
     ''' </summary>
-    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As Long, _
-                                                            ByVal hWndInsertAfter As Long, _
-                                                            ByVal X As Long, _
-                                                            ByVal Y As Long, _
-                                                            ByVal cx As Long, _
-                                                            ByVal cy As Long, _
-                                                            ByVal wFlag As Long) As Long
+    Private Declare Function SetWindowPos Lib "user32" (ByVal hwnd As IntPtr, _
+                                                            ByVal hWndInsertAfter As IntPtr, _
+                                                            ByVal X As Integer, _
+                                                            ByVal Y As Integer, _
+                                                            ByVal cx As Integer, _
+                                                            ByVal cy As Integer, _
+                                                            ByVal wFlag As Integer) As Integer
 #End Region
 
     ''' <summary>
