@@ -182,6 +182,7 @@ Partial Public Class Resocont
             nnt = 1
             nmt = 1
             Voce = rst("VoceCostoMov")
+            If nvt > UBound(vocer) Then ReDim Preserve vocer(nvt)
             vocer(nvt) = Voce
             TotaleEn(nvt) = 0
             TotaleUs(nvt) = 0
@@ -190,6 +191,7 @@ Partial Public Class Resocont
             EntrTot(nvt, nnt) = 0
             UsciTot(nvt, nnt) = 0
         End While
+        rst.Close()
 
         ' From here every movement adds into DifferenzaP(1), not into a per-item slot.
         nvt = 1
@@ -247,6 +249,8 @@ Partial Public Class Resocont
                 saldo = Format(cifra, "##,##0.00")
             End If
         End While
+        rst2.Close()
+        Connessione.Close()
     End Sub
 
     ''' <summary>
@@ -266,8 +270,10 @@ Partial Public Class Resocont
             NotaPre = rst1("Notaprest")
             VoceCosti = rst1("VoceCostoPrest")
             TipoPre = rst1("Movimento")
+            If nnt > UBound(codici) Then ReDim Preserve codici(nnt)
             codici(nnt) = NumePre
         End While
+        rst1.Close()
     End Sub
 #End Region
 
