@@ -211,7 +211,7 @@ Partial Public Class Scadenzario
         TextBox2.Text = ""
         ComboBox1.Text = ""
         TextBox6.Text = 0
-        TextBox19.Text = 0
+        TextBox19.Text = "0,00"
     End Sub
 
     Public Sub PagaSingola()
@@ -285,13 +285,12 @@ Partial Public Class Scadenzario
             NomFornitor = TextBox9.Text
             importo = TextBox2.Text
             ' Normalizes the amount text before it is posted. Longer than 6 characters drops
-            ' thousands dots ("1.234,56" becomes "1234,56"). Shorter than 6 turns a dot into a
-            ' comma ("12.50" becomes "12,50"). Exactly 6 characters, such as "123,45", is left
-            ' unchanged.
+            ' thousands dots ("1.234,56" becomes "1234,56"). Up to 6 characters turns a dot into
+            ' a comma ("12.50" becomes "12,50", "123.45" becomes "123,45").
             If Len(importo) > 6 Then
                 importo = Replace(importo, ".", "")
             End If
-            If Len(importo) < 6 Then
+            If Len(importo) <= 6 Then
                 importo = Replace(importo, ".", ",")
             End If
             CodiceGruppo = TextBox15.Text
@@ -368,7 +367,7 @@ Partial Public Class Scadenzario
         TextBox2.Text = ""
         ComboBox1.Text = ""
         TextBox6.Text = 0
-        TextBox19.Text = 0
+        TextBox19.Text = "0,00"
     End Sub
 
     Public Sub pagabonifico()
@@ -381,7 +380,7 @@ Partial Public Class Scadenzario
         If Len(TextBox19.Text) > 6 Then
             TextBox2.Text = Replace(TextBox19.Text, ".", "")
         End If
-        If Len(TextBox19.Text) < 6 Then
+        If Len(TextBox19.Text) <= 6 Then
             TextBox2.Text = Replace(TextBox19.Text, ".", ",")
         End If
         ImMov = TextBox2.Text
