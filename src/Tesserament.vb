@@ -42,6 +42,7 @@ Partial Public Class Tesserament
             Label26.Text = rst("DataRinnovo")
 
         Loop
+        rst.Close()
 
         Azione = "TESSERAM"
         cof = TextBox6.Text : xcf = "" : controllacf()
@@ -119,6 +120,7 @@ Partial Public Class Tesserament
                 Modifica.Visible = True
                 CheckBox13.Checked = True
                 STASCHE.Visible = True
+                rst2.Close()
                 Exit Sub
             End If
             Tesseram = "OK"
@@ -131,6 +133,7 @@ Partial Public Class Tesserament
             Modifica.Visible = True
 
         Loop
+        rst2.Close()
         ConnessioneS.Close()
 
         ' LBA records which outcome was shown: 1 for already renewed, 2 for not renewed.
@@ -148,6 +151,11 @@ Partial Public Class Tesserament
 
             ' Activities are stored as NO, SI, or SI / SI when the paired second box is also
             ' ticked. The pairs are 1/5, 2/6, 3/7, 8/9 and 12/11, matching what SALVACLI writes.
+            CheckBox1.Checked = False : CheckBox5.Checked = False
+            CheckBox2.Checked = False : CheckBox6.Checked = False
+            CheckBox3.Checked = False : CheckBox7.Checked = False
+            CheckBox8.Checked = False : CheckBox9.Checked = False
+            CheckBox12.Checked = False : CheckBox11.Checked = False
             If AttivPisc = "SI" Then CheckBox1.Checked = True
             If AttivPisc = "SI / SI" Then CheckBox1.Checked = True : CheckBox5.Checked = True
 
