@@ -60,7 +60,7 @@ Partial Public Class ElencoTessere
         nso = Label5.Text
 
         Dip = 1
-        Do
+        Do While Dip <= Val(nso) AndAlso Dip <= ListBox1.Items.Count
             MioDato = ListBox1.Items(Dip - 1)
             elem = Split(MioDato, "-")
             NumElem = UBound(elem)
@@ -105,7 +105,7 @@ Partial Public Class ElencoTessere
             ConnessioneS.Close()
             Dip = Dip + 1
             ' Items are visited from the first up to Val(nso), with Label5 read as the number of
-            ' listed members; the count is checked after each item.
+            ' listed members; the count and the list size are checked before each item.
             If Dip > Val(nso) Then Exit Do
         Loop
 
