@@ -214,9 +214,9 @@ AvanzaSocio:
 
                 Dim datENPL As DateTime = DateTime.Parse(datnasccli)
                 Dim dataporta As Date = Now
-                ' DateDiff by year counts calendar-year changes, not completed years. Someone born
-                ' in December and checked in January counts one year older than they are.
+                ' DateDiff by year counts calendar-year changes; one year is taken off while this year's birthday is still to come.
                 etacli = DateDiff(DateInterval.Year, datENPL, Date.Parse(dataporta.Date))
+                If datENPL.AddYears(CInt(etacli)) > dataporta.Date Then etacli = etacli - 1
 
             Else
                 ' A member without a birth date is left out of the age and sex figures.

@@ -53,6 +53,7 @@ Public Class ListaIscrStra
             ConnessioneS.Close()
             eta = ""
             If IsDate(datan) Then eta = DateDiff(DateInterval.Year, CDate(datan), Now)
+            If IsDate(datan) AndAlso CDate(datan).AddYears(CInt(eta)) > Now Then eta = eta - 1
             If RadioButton4.Checked Then w = nomeP & " - " & prenot & " - " & tess & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera
             If RadioButton5.Checked Then w = prenot & " - " & nomeP & " - " & tess & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera
             If RadioButton6.Checked Then w = tess & " - " & nomeP & " - " & prenot & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera

@@ -72,8 +72,9 @@ Partial Public Class Tesserament
             Dim y As Date
             y = Now
             ' Giorni is 0, which casts to DateInterval.Year, so this counts calendar-year
-            ' boundaries, not whole years lived: born 31/12/2000, on 01/01/2010 the result is 10.
+            ' boundaries; one year is taken off while this year's birthday is still to come.
             etacli = DateDiff(CType(Giorni, DateInterval), x, DateTime.Parse(y.Date))
+            If x.AddYears(CInt(etacli)) > y.Date Then etacli = etacli - 1
 
 
         End If
