@@ -218,6 +218,8 @@ Partial Module Module1
                 End If
             End If
         End While
+        rst1.Close()
+        If LannoA = "SI" Then ConnessioneP.Close()
 
 
         cifra = LTotaleEntrate

@@ -124,6 +124,7 @@ Partial Public Class SITUBAR
             End If
         Loop
         Connessione.Close()
+        If ArchDaLeg = "V" Then ConnessioneP.Close()
         ResAnno = TotaleEntrateA - TotaleUsciteA
         cifra = CSng(TotaleEntrateA)
         TextBox1.Text = Format(cifra, "##,##0.00")
