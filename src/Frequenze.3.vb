@@ -44,7 +44,7 @@ Partial Public Class Frequenze
                 TextBox16.Text = ""
                 TextBox17.Text = ""
                 TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton4.Checked = False
 
                 Exit Sub
             End If
@@ -119,7 +119,7 @@ Partial Public Class Frequenze
                 TextBox16.Text = ""
                 TextBox17.Text = ""
                 TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton4.Checked = False
 
                 Exit Sub
             End If
@@ -169,7 +169,7 @@ Partial Public Class Frequenze
                 TextBox16.Text = ""
                 TextBox17.Text = ""
                 TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton5.Checked = False
 
                 Exit Sub
 
@@ -217,7 +217,7 @@ Partial Public Class Frequenze
                 TextBox16.Text = ""
                 TextBox17.Text = ""
                 TextBox18.Text = ""
-                RadioButton1.Checked = False
+                RadioButton5.Checked = False
                 Exit Sub
 
             End If
