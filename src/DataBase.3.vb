@@ -85,10 +85,10 @@ Partial Module DataBase
                         Next
 
                         GoTo k1
-K:                      If (Trim(ModuloVariabili.nomeCL) <> "-") Then
+K:                      ModuloVariabili.gin = "" : ModuloVariabili.men = "" : ModuloVariabili.anna = ""
+                        If (Trim(ModuloVariabili.nomeCL) <> "-") Then
 
-                            ' For a member whose name is "-", gin, men and anna keep the values
-                            ' from an earlier row.
+                            ' For a member whose name is "-", gin, men and anna stay empty.
                             ModuloVariabili.gin = Mid(ModuloVariabili.datnasccli, 1, 2)
                             ModuloVariabili.men = Mid(ModuloVariabili.datnasccli, 4, 2)
                             ModuloVariabili.anna = Mid(ModuloVariabili.datnasccli, 7, 4)
