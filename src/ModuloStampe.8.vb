@@ -389,10 +389,10 @@ Partial Module ModuloStampe
         ws = wb.Worksheets("Foglio1")
         'LOGO NEL FONDO
         XLs.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg").Select()
-        XLs.ActiveSheet.Pictures.Top = XLs.Range("b" & 35).Top - 50
+        XLs.Selection.Top = XLs.Range("b" & 35).Top - 50
         'Calibrazione larghezza
         XLs.ActiveSheet.Pictures.Insert(cartelloghi + "\logo.jpg").Select()
-        XLs.ActiveSheet.Pictures.Top = XLs.Range("b" & 1).Top - 50
+        XLs.Selection.Top = XLs.Range("b" & 1).Top - 50
         '-------------------
         XLs.ActiveSheet.Pictures.Left = XLs.Range("b" & 3).Left - 20
         XLs.ActiveSheet.Pictures.Height = XLs.Range("b" & 3).Height - 20
