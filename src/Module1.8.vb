@@ -179,7 +179,7 @@ Partial Module Module1
                     ' Short amounts have their dot turned into a comma before CSng. For example,
                     ' "12.50" is read as 12,50 under a comma-decimal culture. Strings of 7 or more
                     ' characters keep their dots, as in "1.234,50".
-                    If Len(ImMov) < 7 Then ImMov = Replace(ImMov, ".", ",")
+                    If Len(ImMov) < 7 Or (InStr(ImMov, ",") = 0 And InStr(ImMov, ".") = InStrRev(ImMov, ".")) Then ImMov = Replace(ImMov, ".", ",")
                     ImMov = CSng(ImMov)
                     ' Only the last character of TipMov decides the column. For example, "D1U" is
                     ' an exit. Codes ending in anything other than E or U add to no total.
@@ -378,7 +378,7 @@ Partial Module Module1
                         GoTo 13
                     End If
                     ''
-                    If Len(ImMov) < 7 Then ImMov = Replace(ImMov, ".", ",")
+                    If Len(ImMov) < 7 Or (InStr(ImMov, ",") = 0 And InStr(ImMov, ".") = InStrRev(ImMov, ".")) Then ImMov = Replace(ImMov, ".", ",")
                     'azzeramento sospesi
                     If TipMov = "D1U" Then
                         a = a
