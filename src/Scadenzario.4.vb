@@ -521,7 +521,7 @@ fineTrovaDoc:
 
         TextBox6.Text = 0
 
-        TextBox19.Text = 0
+        TextBox19.Text = "0,00"
 
     End Sub
 
