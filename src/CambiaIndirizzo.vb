@@ -107,8 +107,9 @@ Public Class CambiaIndirizzo
 
         provenienza = "CAMBIOINDI"
         ' Folders are checked and created before the main screen stores them and loads its icons.
+        Dim esisteArchivio As Boolean = Directory.Exists(percorso & "\archivio\")
         controllacartelle()
-        CreaCartelle()
+        If esisteArchivio Then CreaCartelle()
         ELSAVO.Paginiz.Memorizza_Cartelle()
         ELSAVO.Paginiz.Legge_Icone()
         controlloDBdati()
