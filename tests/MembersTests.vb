@@ -32,6 +32,12 @@ Public Class MembersTests
         i.TextBox1.Text = "ROSSI"
         Evento(i.Button3, "Click")
         Assert.Equal({"ROSSI MARIO", "0001", "modifica"}, {i.TextBox1.Text, i.TextBox10.Text, i.Label36.Text})
+        ' A member whose birthday is still to come this year is not yet a year older.
+        TestEnv.InserisciSocio(3, "VERDI LUCA", Now.AddDays(1).AddYears(-64).ToString("dd/MM/yyyy"))
+        Evento(i.NuovoIns, "Click")
+        i.TextBox1.Text = "VERDI"
+        Evento(i.Button3, "Click")
+        Assert.Equal("63", i.TextBox21.Text)
     End Sub
 
     <Fact>
@@ -143,6 +149,9 @@ Public Class MembersTests
         Assert.Equal({Now.Year & "|1|101|150|50|10|30"}, TestEnv.Leggi("DatiCentro.mdb",
             "SELECT Anno_Tessera || '|' || Numero_Blocco || '|' || Numero_Inizio || '|' || Numero_Fine || '|' || Numero_Tessere || '|' || Costo_tessera || '|' || CostoTot_tessera FROM TessereAffiliazione"))
         Assert.Single(g.ListBox1.Items)
+        ' A typed card cost keeps its cents.
+        g.TextBox14.Text = "10,50" : Evento(g.TextBox14, "Validated")
+        Assert.Equal("10,50", g.TextBox14.Text)
     End Sub
 
     <Fact>
@@ -206,6 +215,17 @@ Public Class MembersTests
         Evento(Maschere.Paginiz.RinnovoTess, "Click")
         Evento(Maschere.Tesserament.Button6, "Click")
         Assert.False(Maschere.GestTessAff.Visible)
+    End Sub
+
+    ' Clearing the activities of a year with no cards stops at the empty list.
+    <Fact>
+    Public Sub AttivitaAzzerateSenzaTessere()
+        Avvia()
+        Evento(Maschere.Paginiz.RinnovoTess, "Click")
+        Evento(Maschere.Tesserament.Button4, "Click")
+        Assert.Empty(Maschere.ElencoTessere.ListBox1.Items)
+        TestEnv.Risposte.Enqueue(DialogResult.Yes)
+        Evento(Maschere.ElencoTessere.Button5, "Click")
     End Sub
 
     <Fact>

@@ -98,6 +98,20 @@ Public Class OfficeTests
         Assert.Empty(Righe(Connessione, "SELECT * From scadenzario"))
     End Sub
 
+    ' A transfer fee of six characters (100,00) is posted as the fee, not as the invoice's amount.
+    <Fact>
+    Public Sub J14_CommissioneDelBonificoDiSeiCaratteri()
+        TestEnv.Avvia()
+        Dim s = NuovaFattura("0032", "122,00")
+        Evento(s.Spunta, "Click")
+        Cerca(s, "0032." & Right(Now.Year, 2))
+        s.CheckBox1.Checked = True
+        s.Option5.Checked = True : Evento(s.Option5, "Click")
+        s.TextBox19.Text = "100,00"
+        Evento(s.SalvaPag, "Click")
+        Assert.Equal({"122,00", "100,00"}, Righe(Connessione, "SELECT * From PrimaNota").Select(Function(r) CStr(r("ImportoMov"))))
+    End Sub
+
     ' A cheque payment posts the cheque number, not the caption of the cheque group.
     <Fact>
     Public Sub J14_FatturaPagataConAssegnoNeRegistraIlNumero()

@@ -309,8 +309,17 @@ Public Class PrintingTests
         r.TextBox12.Text = "12,00" : r.TextBox13.Text = "13,00" : r.TextBox1.Text = "1,00" : r.TextBox10.Text = "10,00" : r.TextBox11.Text = "11,00"
         Evento(r.RadioButton6, "Click")
         Dim pag = Pagine().Single()
-        Assert.Equal({"SALDO PRECEDENTE       €. 12,00", "SALDO PERIODO          €. 13,00", "AVANZO/DISAVANZO       €. 1,00", "LIGUIDITA' CASSA       €. 10,00", "DISPONIBILITA' C.C.    €. 11,00"},
-                     pag.Skip(40).Take(5).Select(Function(l) l.Trim()))
+        Dim saldi = {"SALDO PRECEDENTE       €. 12,00", "SALDO PERIODO          €. 13,00", "AVANZO/DISAVANZO       €. 1,00", "LIGUIDITA' CASSA       €. 10,00", "DISPONIBILITA' C.C.    €. 11,00"}
+        Assert.Equal(saldi, pag.Skip(40).Take(5).Select(Function(l) l.Trim()))
+        ' A body that passes row 40 keeps its rows: the balances go to a page of their own.
+        Directory.Delete(Path.Combine(percorso, "Stampe", "Stampati"), True)
+        r.ListBox1.Items.AddRange({"", "", ""})
+        r.ListBox1.Items.AddRange(Enumerable.Range(1, 35).Select(Function(n) "RIGA " & n & " * 1,00 * 0,00").ToArray())
+        r.Label3.Text = "39"
+        Evento(r.RadioButton6, "Click")
+        Assert.Equal(2, Pagine().Count)
+        Assert.Contains(Pagine()(0), Function(l) l.Contains("RIGA 35"))
+        Assert.Equal(saldi, Pagine()(1).Skip(40).Take(5).Select(Function(l) l.Trim()))
     End Sub
 
 End Class
