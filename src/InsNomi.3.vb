@@ -152,9 +152,7 @@ TryAgain: On Error GoTo Riprova
             ' DateDiff with DateInterval.Year counts calendar-year boundaries, not birthdays, so
             ' one year is taken off when this year's birthday has not yet come.
             etacli = DateDiff(xType, xOldDate, DateTime.Parse(xNewDate.Date))
-            If xOldDate.AddYears(CInt(DateDiff(xType, xOldDate, xNewDate.Date))) > xNewDate.Date Then
-                etacli = etacli - 1
-            End If
+            If xOldDate.AddYears(CInt(etacli)) > xNewDate.Date Then etacli = etacli - 1
         End If
 
 

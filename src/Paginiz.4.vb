@@ -47,9 +47,8 @@ Partial Public Class Paginiz
                 If Val(datnasccli) >= 1 Then
                     ' DateDiff with DateInterval.Year counts calendar-year boundaries, not
                     ' birthdays, so one year is taken off while this year's birthday is still to come.
-                    Dim anni As Integer = CInt(DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(Now.Date)))
-                    If DateTime.Parse(datnasccli).AddYears(anni) > Now.Date Then anni = anni - 1
-                    etacli = anni
+                    etacli = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(Now.Date))
+                    If DateTime.Parse(datnasccli).AddYears(CInt(etacli)) > Now.Date Then etacli = etacli - 1
                 Else
                     etacli = Nothing
                 End If
