@@ -1,4 +1,4 @@
-''' <summary>Cash book (PrimNot), reports (Resocont and its side forms) and the bar (SITUBAR), jobs J1-J11.</summary>
+''' <summary>Cash book (PrimNot), reports (Resocont and its side forms) and the bar (SITUBAR).</summary>
 Public Class AccountingTests
     Public Sub New()
         TestEnv.Avvia()
@@ -29,7 +29,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J1_EntrataInContantiEUscitaConBonificoEDIlSuoCosto()
+    Public Sub EntrataInContantiEUscitaConBonificoEDIlSuoCosto()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5, costoBonifico:="0,50")
         Assert.Equal({"I001 100,00 E Contanti", "VB01 20,00 U Bonifico", "0043 0,50 U Bonifico"},
@@ -40,7 +40,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J1_SenzaGruppoNonRegistra()
+    Public Sub SenzaGruppoNonRegistra()
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Maschere.PrimNot.ComboBox1.SelectedIndex = Maschere.PrimNot.ComboBox1.FindString("Incasso BAR")
         Maschere.PrimNot.TextBox13.Text = "100"
@@ -50,14 +50,14 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J1_SenzaAutorizzazioneLaPrimaNotaNonSiApre()
+    Public Sub SenzaAutorizzazioneLaPrimaNotaNonSiApre()
         AttivoFlag2 = "NO"
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Assert.False(Maschere.PrimNot.Visible)
     End Sub
 
     <Fact>
-    Public Sub J2_TrovaEModificaUnMovimento()
+    Public Sub TrovaEModificaUnMovimento()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Dim p = Maschere.PrimNot
         Clic(p, "Button1_Click")
@@ -71,7 +71,7 @@ Public Class AccountingTests
 
     ' A cash expense with the shop's receipt opens again from the list with its supplier and receipt number.
     <Fact>
-    Public Sub J2_MovimentoConScontrinoSiRiapreConIlFornitore()
+    Public Sub MovimentoConScontrinoSiRiapreConIlFornitore()
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Dim p = Maschere.PrimNot
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
@@ -83,7 +83,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J3_ControlloCassa()
+    Public Sub ControlloCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.PrimNot, "Button5_Click")
         Assert.Equal("100,00", Maschere.PrimNot.TextBox7.Text)
@@ -91,7 +91,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J4_LicenzaNonAttivaTogliePrimaNotaEResocontiDallaStampa()
+    Public Sub LicenzaNonAttivaTogliePrimaNotaEResocontiDallaStampa()
         StatoLice = "NOATTIVA"
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Clic(Maschere.Paginiz, "Consuntivi_Click")
@@ -100,7 +100,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J5_NuovaDescrizioneConCodiceNuovo()
+    Public Sub NuovaDescrizioneConCodiceNuovo()
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         Dim p = Maschere.PrimNot
         p.TextBox10.Text = "Pulizie straordinarie"
@@ -117,7 +117,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J6_FornitoreNuovoInseritoDalloScontrino()
+    Public Sub FornitoreNuovoInseritoDalloScontrino()
         Clic(Maschere.Paginiz, "PrimaNota_Click")
         TestEnv.Risposte.Enqueue(DialogResult.Yes)
         Maschere.PrimNot.TextBox34.Text = "FERRAMENTA ZETA"
@@ -125,7 +125,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J7_GruppoNuovoEContoCorrente()
+    Public Sub GruppoNuovoEContoCorrente()
         Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton5)
         Dim p = Maschere.PrimNot
         Clic(p, "Button8_Click")
@@ -141,7 +141,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J8_ResocontoAnnualeTotalizzaEntrateEUscite()
+    Public Sub ResocontoAnnualeTotalizzaEntrateEUscite()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
@@ -156,7 +156,7 @@ Public Class AccountingTests
     ' The reports keep the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00
     ' (0,50, alone in its group and its heading): Mensile and its expenses, Gruppi, Gruppi-Movimenti, Trimestri, the year to close with its bank row, the Cassa view and its Pdf.
     <Fact>
-    Public Sub J8_ResocontiConICentesimi()
+    Public Sub ResocontiConICentesimi()
         Dim p = Maschere.PrimNot, dic = "15/12/" & Now.Year
         Registra("Francobolli", "Gestione Centro", "12,50", p.RadioButton3, dic)
         Registra("Francobolli", "Gestione Centro", "25", p.RadioButton3, dic)
@@ -189,7 +189,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J8_MensileEGruppiConIlDettaglioDavanti()
+    Public Sub MensileEGruppiConIlDettaglioDavanti()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
         Dim r = Maschere.Resocont
@@ -209,7 +209,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J9_ResocontoGiornalieroCancellaUnMovimento()
+    Public Sub ResocontoGiornalieroCancellaUnMovimento()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Registra("Francobolli", "Gestione Centro", "20", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.Paginiz, "ResocontoGior_Click")
@@ -224,7 +224,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J10_TrasferimentoInArchivioERendicontoPerCassa()
+    Public Sub TrasferimentoInArchivioERendicontoPerCassa()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
         Registra("Incasso BAR", "Gestione Centro", "0,50", Maschere.PrimNot.RadioButton3)
         Clic(Maschere.Paginiz, "Consuntivi_Click")
@@ -253,7 +253,7 @@ Public Class AccountingTests
     End Sub
 
     <Fact>
-    Public Sub J11_CompensoBarPrimaQuindicina()
+    Public Sub CompensoBarPrimaQuindicina()
         GruppoBar()
         Registra("Incasso BAR", "Bar", "200", Maschere.PrimNot.RadioButton3, "05/" & Format(Now.Month, "00") & "/" & Now.Year)
         Clic(Maschere.Paginiz, "MovimentiBar_Click")
@@ -271,7 +271,7 @@ Public Class AccountingTests
 
     ' The bar's expenses of the year, of the month and of each half-month keep an amount under 1,00.
     <Fact>
-    Public Sub J11_SituazioneBarConICentesimi()
+    Public Sub SituazioneBarConICentesimi()
         GruppoBar()
         For Each g In {"05", "20"}
             Registra("Prodotti per il bar", "Bar", "0,50", Maschere.PrimNot.RadioButton3, g & "/12/" & Now.Year)
@@ -284,7 +284,7 @@ Public Class AccountingTests
 
     ' The bar fee receipt takes its period from Label11 and its end date from Label20.
     <Fact>
-    Public Sub J11_RicevutaCompensoBarConPeriodoEData()
+    Public Sub RicevutaCompensoBarConPeriodoEData()
         Clic(Maschere.Paginiz, "MovimentiBar_Click")
         Dim s = Maschere.SITUBAR
         s.TextBox7.Text = "200,00"

@@ -1,10 +1,10 @@
 ''' <summary>
-''' Jobs J12-J21 (invoices due, suppliers, protocol, penalty, operators, logos, help), each started from Paginiz or
+''' The office jobs (invoices due, suppliers, protocol, penalty, operators, logos, help), each started from Paginiz or
 ''' the form that opens it and run through the program's own handlers on a new data folder.
 ''' </summary>
 Public Class OfficeTests
 
-    ' J12 as the user does it: Scadenzario from Paginiz, NUOVO, number, supplier, amount, group, description, save.
+    ' An invoice entered as the user does it: Scadenzario from Paginiz, NUOVO, number, supplier, amount, group, description, save.
     Private Shared Function NuovaFattura(numero As String, importo As String) As Scadenzario
         AttivoFlag2 = "SI"
         Evento(Maschere.Paginiz.Scadensario, "Click")
@@ -27,7 +27,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J12_FatturaInseritaERitrovataConLeDateAlloroPosto()
+    Public Sub FatturaInseritaERitrovataConLeDateAlloroPosto()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0012", "122,00")
         Dim numero = "0012." & Right(Now.Year, 2)
@@ -49,7 +49,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J12_SenzaNumeroNonSalva()
+    Public Sub SenzaNumeroNonSalva()
         TestEnv.Avvia()
         NuovaFattura("", "50,00")
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("NUMERO DOCUMENTO"))
@@ -57,7 +57,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J13_FatturaCercataEModificata()
+    Public Sub FatturaCercataEModificata()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0020", "100,00")
         Cerca(s, "0020." & Right(Now.Year, 2))
@@ -69,7 +69,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J14_FatturaPagataConBonificoPoiCancellata()
+    Public Sub FatturaPagataConBonificoPoiCancellata()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0030", "122,00")
         Dim numero = "0030." & Right(Now.Year, 2)
@@ -100,7 +100,7 @@ Public Class OfficeTests
 
     ' A transfer fee of six characters (100,00) is posted as the fee, not as the invoice's amount.
     <Fact>
-    Public Sub J14_CommissioneDelBonificoDiSeiCaratteri()
+    Public Sub CommissioneDelBonificoDiSeiCaratteri()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0032", "122,00")
         Evento(s.Spunta, "Click")
@@ -114,7 +114,7 @@ Public Class OfficeTests
 
     ' A cheque payment posts the cheque number, not the caption of the cheque group.
     <Fact>
-    Public Sub J14_FatturaPagataConAssegnoNeRegistraIlNumero()
+    Public Sub FatturaPagataConAssegnoNeRegistraIlNumero()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0031", "80,00")
         Evento(s.Spunta, "Click")
@@ -128,7 +128,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J15_ElencoFattureDellAnnoEPerFornitoreEStampa()
+    Public Sub ElencoFattureDellAnnoEPerFornitoreEStampa()
         Dim cartella = TestEnv.Avvia()
         Dim s = NuovaFattura("0040", "100,00")
         NuovaFattura("0041", "50,00")
@@ -152,7 +152,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J15_DescrizioneAggiuntaEModificataDalloScadenzario()
+    Public Sub DescrizioneAggiuntaEModificataDalloScadenzario()
         TestEnv.Avvia()
         AttivoFlag2 = "SI"
         Evento(Maschere.Paginiz.Scadensario, "Click")
@@ -176,7 +176,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J16_FornitoreAggiuntoModificatoECancellato()
+    Public Sub FornitoreAggiuntoModificatoECancellato()
         TestEnv.Avvia()
         AttivoFlag2 = "SI"
         Evento(Maschere.Paginiz.Scadensario, "Click")
@@ -205,7 +205,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J17_ProtocolliNumeratiPerAnnoEModificati()
+    Public Sub ProtocolliNumeratiPerAnnoEModificati()
         TestEnv.Avvia()
         AttivoFlag8 = "SI" : StatoLice = "NOATTIVA"
         Evento(Maschere.Paginiz.GestProtocollo, "Click")
@@ -235,7 +235,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J18_PenaleDelDieciPerCentoSullaRevoca()
+    Public Sub PenaleDelDieciPerCentoSullaRevoca()
         TestEnv.Avvia()
         Dim p = Maschere.Penale
         Maschere.Contr_Soci.TextBox13.Text = "100,00"
@@ -251,7 +251,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J19_NuovoOperatoreConPasswordInizialeERifiutoDelDoppione()
+    Public Sub NuovoOperatoreConPasswordInizialeERifiutoDelDoppione()
         TestEnv.Avvia()
         AttivoFlag10 = "SI"
         Evento(Maschere.Paginiz.Button65, "Click")
@@ -271,7 +271,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J20_IconaBaseCopiataERicaricataSenzaToccarLaSeSiRisponeNo()
+    Public Sub IconaBaseCopiataERicaricataSenzaToccarLaSeSiRisponeNo()
         Dim cartella = TestEnv.Avvia()
         AttivoFlag12 = "SI"
         Using b As New Drawing.Bitmap(4, 4)
@@ -295,7 +295,7 @@ Public Class OfficeTests
 
     ' The event picture chosen is copied into the logo folder and loaded again by the start (Legge_Icone).
     <Fact>
-    Public Sub J20_ImmagineEventoSceltaRicaricataAllAvvio()
+    Public Sub ImmagineEventoSceltaRicaricataAllAvvio()
         Dim cartella = TestEnv.Avvia()
         AttivoFlag12 = "SI"
         Using b As New Drawing.Bitmap(40, 30)
@@ -310,7 +310,7 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
-    Public Sub J21_GuidaLettereInviateEGuidaContabilita()
+    Public Sub GuidaLettereInviateEGuidaContabilita()
         Dim cartella = TestEnv.Avvia()
         AttivoFlag1 = "SI" : AttivoFlag13 = "SI"
         indirizzo = cartella
@@ -340,7 +340,7 @@ Public Class OfficeTests
 
     ' The supplier's town typed in TextBox4 is completed by the town lookup.
     <Fact>
-    Public Sub J16_CittaDelFornitoreCompletata()
+    Public Sub CittaDelFornitoreCompletata()
         TestEnv.Avvia()
         AttivoFlag2 = "SI"
         Evento(Maschere.Paginiz.Scadensario)
