@@ -410,8 +410,8 @@ L0:
         If System.IO.File.Exists(pip) Then
             risposta = MsgBox("il File esiste !!  ---  Vuoi Cancellarlo  SI/NO ", MsgBoxStyle.YesNo)
 
-            ' 6 is the Yes result of MsgBox. On No the method returns and nothing is copied.
-            If risposta = 6 Then
+            ' On No the method returns and nothing is copied.
+            If risposta = MsgBoxResult.Yes Then
                 My.Computer.FileSystem.MoveFile(pip, CartDest & "\" & nomefile, True)
                 If Logo1.Checked = True Then
                     Logo1.Image = My.Resources.LogoCentro

@@ -87,8 +87,7 @@ SALT1:
 
         If k = 0 Then
             risposta = MsgBox("ATTENZIONE !!!  " & nomesoc & " Non è ASSOCIATO " & Chr(13) & "          Vuoi controllare tra i NON SOCI ?", MsgBoxStyle.YesNoCancel, " CONTROLLO SOCI ")
-            ' The MsgBox results are 6 = Yes, 7 = No and 2 = Cancel.
-            If risposta = 6 Then
+            If risposta = MsgBoxResult.Yes Then
                 provenienza = "NUOVO"
                 CodClieEve = "NONS"
                 passaggio = 0
@@ -97,11 +96,11 @@ SALT1:
                 If k > 1 Then Exit Sub
                 If k > 0 Then GoTo SALT2
             End If
-            If risposta = 7 Then
+            If risposta = MsgBoxResult.No Then
                 MsgBox("Controlla il nominativo se è giusto e riempi l'alti campi")
                 Exit Sub
             End If
-            If risposta = 2 Then
+            If risposta = MsgBoxResult.Cancel Then
                 comandobut1()
                 Exit Sub
             End If
@@ -435,7 +434,7 @@ SALTN:
 
                     If Val(ImpContEve) >= Val(QuoAccEve) Then
                         risposta = MsgBox("E' stato corrisposto l'acconto previsto" + Chr(13) + " Vuoi fare il saldo ? ", MsgBoxStyle.YesNo, "Controllo incasso")
-                        If risposta = 6 Then
+                        If risposta = MsgBoxResult.Yes Then
                             ControllaTex13()
 
                         Else
@@ -446,7 +445,7 @@ SALTN:
 
                     If Val(ImpContEve) > 0 And Val(ImpContEve) < Val(QuoAccEve) Then
                         risposta = MsgBox("E' stato corrisposto l'acconto inferiore al previsto" + Chr(13) + " Vuoi inserire la differenza dell'acconto  ", MsgBoxStyle.YesNo, "Controllo incasso")
-                        If risposta = 6 Then
+                        If risposta = MsgBoxResult.Yes Then
                             ' Shortfall example: expected 150, paid 100, proposes 50.
                             TextBox13.Text = Val(QuoAccEve) - Val(ImpContEve)
                             Label13.Text = NumeroInLettere(TextBox13.Text)
@@ -508,7 +507,7 @@ SALTN:
                 ' No clears the form for a fresh entry with the next booking number. Yes keeps the
                 ' deposit handling.
                 risposta = MsgBox("TESSERA Non rinnovata per l'anno " + anno + Chr(13) + "Vuoi comunque inserire la prenotazione ?", MsgBoxStyle.YesNo, " CONTROLLO TESSERAMENTO ")
-                If risposta = 7 Then
+                If risposta = MsgBoxResult.No Then
 
                     SALVACLI.Visible = False
                     pulisci_text()
@@ -532,7 +531,7 @@ SALTN:
                     TextBox31.Visible = False
                 End If
 
-                If risposta = 6 Then
+                If risposta = MsgBoxResult.Yes Then
 
                     If Val(QuoAccEve) > 0 Then
                         Label36.Text = "ACCONTO"
@@ -546,7 +545,7 @@ SALTN:
 
                         If Val(ImpContEve) >= Val(QuoAccEve) Then
                             risposta = MsgBox("E' stato corrisposto l'acconto previsto" + Chr(13) + " Vuoi fare il saldo ? ", MsgBoxStyle.YesNo, "Controllo incasso")
-                            If risposta = 6 Then
+                            If risposta = MsgBoxResult.Yes Then
                                 ControllaTex13()
 
                             Else

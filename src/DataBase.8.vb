@@ -456,8 +456,7 @@ Partial Module DataBase
         Connessione.Close()
         risposta = MsgBox("TABELLA MOVIMENTIASSEGNI NON ESISTE" & Chr(13) & _
                "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
-        ' 6 is the Yes result of MsgBox.
-        If risposta = 6 Then
+        If risposta = MsgBoxResult.Yes Then
             AggiungiTabElencoAssegni()
             AggiungiTabMovimAssegni()
 
@@ -503,7 +502,7 @@ Partial Module DataBase
         Connessione.Close()
         risposta = MsgBox("TABELLA MOVIMENTIASSEGNI NON ESISTE" & Chr(13) & _
                "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
-        If risposta = 6 Then
+        If risposta = MsgBoxResult.Yes Then
             ' Only the movements table is offered here, while ControlloArchivioAssegni creates
             ' both tables.
             AggiungiTabMovimAssegni()

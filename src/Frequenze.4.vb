@@ -223,8 +223,7 @@ Salta2:
         Exit Sub
 SALTA:
         risposta = MsgBox("TABELLA CONTRIBUTI ARRETR. NON ESISTE" & Chr(13) & "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ATTIVITA' ")
-        ' 6 is the value MsgBox returns for Yes.
-        If risposta = 6 Then
+        If risposta = MsgBoxResult.Yes Then
             aggiungiTabContrArretrato()
         End If
         GoTo Salta2
@@ -247,9 +246,8 @@ SALTA:
         'CONTROLLO x vedere se L'ATTIVITA' E' STATA ANNULLATA ****
         If Val(impmese) <= 0 Then
             MESSAGGIO = MsgBox("L'ATTIVITA' E' STATA ANNULLATA E RIMBORSATA " & Chr(13) & " Vuoi inserire un nuovo Contributo ? " & Chr(13) & "  - SI - per continuare   - NO - per uscire ", MsgBoxStyle.YesNo, "CONTROLLO ATTIVITA '")
-            ' 7 is the value MsgBox returns for No. No resets the season and clears the list, and
-            ' Yes goes on to edit the entry.
-            If MESSAGGIO = 7 Then
+            ' No resets the season and clears the list, and Yes goes on to edit the entry.
+            If MESSAGGIO = MsgBoxResult.No Then
                 CheckBox12.Visible = False
                 TextBox8.Text = ""
                 ' September to December belong to the season that starts in anno, and January to

@@ -117,9 +117,8 @@ Partial Public Class GestTessAff
 1:
         Connessione.Close()
         risposta = MsgBox("TABELLA TESSERE AFFILIAZIONE NON ESISTE" + Chr(13) + "              VUOI CREARLA ADESSO ? ", MsgBoxStyle.YesNo, " TABELLA ASSEGNI ")
-        ' 6 is MsgBoxResult.Yes; any other answer leaves the table uncreated and the form half set
-        ' up.
-        If risposta = 6 Then
+        ' Any other answer than Yes leaves the table uncreated and the form half set up.
+        If risposta = MsgBoxResult.Yes Then
             AggiungiTAbTessereAffig()
 
         End If

@@ -89,8 +89,7 @@ Partial Module Module1
             ' decides.
             ConnessioneS.Close()
             risposta = MsgBox("      L'ANNO " & AnnoAtt & " NON E' QUELLO ATTUALE " & vbCr & "VUOI AGGIORNARE L'ANNO AL " & Frequenze.TextBox8.Text & " ? (SI o NO)", vbYesNo)
-            ' 7 is the MsgBox result for No.
-            If risposta = 7 Then
+            If risposta = MsgBoxResult.No Then
                 Exit Sub
             End If
             ' The new season is the one shown on Frequenze, as the question says. ANNOCORR keeps that
@@ -145,7 +144,7 @@ Partial Module Module1
                 End If
                 ' On No, the form is locked with Button1 disabled, and the sub exits before the
                 ' MODIFICAATT branch below.
-                If risposta = 7 Then
+                If risposta = vbNo Then
                     Istruttor.TextBox1.Text = CdAtt
 
                     Istruttor.TextBox2.Enabled = False

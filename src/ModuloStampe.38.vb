@@ -431,10 +431,9 @@ Chiusura:
             FilePdf = CartellaElab & evento & ".pdf"
             xlApp.DisplayAlerts = False
             xlApp.ActiveWorkbook.ExportAsFixedFormat(Type:=xlTypePDF, FileName:=FilePdf, Quality:=xlQualityStandard, IncludeDocProperties:=True, IgnorePrintAreas:=False, OpenAfterPublish:=False)
-            ' MsgBox returns 6 for Yes, 7 for No and 2 for Cancel. Cancel prints nothing and only
-            ' closes Excel.
+            ' Cancel prints nothing and only closes Excel.
             risposta = MsgBox(" Se Continui verrà stampato in pagine diverse... " & vbCr & " altrimenti lo puoi stampare dal modulo PDF " & vbCr & vbCr & " SI per stampare EXCEL --  NO per stampare PDI " & vbCr & " ANNULLA per chiusere senza stampe ", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Information)
-            If risposta = 6 Then
+            If risposta = MsgBoxResult.Yes Then
                 xlApp.DisplayAlerts = False
                 ChDir(Cartella)
                 ' Each sheet is printed on its own, one print job per page.
@@ -443,7 +442,7 @@ Chiusura:
                     xlApp.ActiveWindow.SelectedSheets.PrintOut(Copies:=1, Collate:=True)
                 Next
             End If
-            If risposta = "7" Then
+            If risposta = MsgBoxResult.No Then
                 ' The PDF is written again with OpenAfterPublish so the viewer opens it.
                 xlApp.ActiveWorkbook.ExportAsFixedFormat(Type:=xlTypePDF, FileName:=FilePdf, Quality:=xlQualityStandard, IncludeDocProperties:=True, IgnorePrintAreas:=False, OpenAfterPublish:=True)
                 xlApp.Application.Goto(Reference:="pdf")

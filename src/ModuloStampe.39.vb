@@ -386,15 +386,13 @@ Print:
                             IgnorePrintAreas:=False, _
                             OpenAfterPublish:=False)
 
-        ' Style 35 is a question icon with Yes/No/Cancel buttons; the function returns 6 for Yes,
-        ' 7 for No and 2 for Cancel.
         risposta = MsgBox(" Se Continui verrà stampato in pagine diverse... " & _
                     Chr(13) & "altrimenti lo puoi stampare dal modulo PDF " & _
                                          Chr(13) & Chr(13) & _
                     "SI per stampare EXCEL --  NO per stampare PDI " & Chr(13) & _
-                                  "ANNULLA per chiusere senza stampe ", 35, Nothing)
+                                  "ANNULLA per chiusere senza stampe ", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question, Nothing)
 
-        If risposta = 6 Then
+        If risposta = MsgBoxResult.Yes Then
             Applic.DisplayAlerts = False
             ChDir(Cartella)
 
@@ -406,7 +404,7 @@ Print:
             Next xx
         End If
 
-        If risposta = "7" Then
+        If risposta = MsgBoxResult.No Then
 
             ' The PDF is exported again, this time opening it after publishing so the user can
             ' print it from there.

@@ -359,13 +359,12 @@ errore:
             Exit Sub
         End If
         risposta = MsgBox("SCEGLI L'OPTIONE" & Chr(13) & " (Si) per Stampare le lettere " & Chr(13) & " (NO) per stampare l'elenco " & Chr(13) & " ANNULLA per uscire ", vbYesNoCancel, "SCELTA STAMPE")
-        ' MsgBox returns 2 for Cancel, 6 for Yes and 7 for No; Yes falls through to the title
-        ' check below.
-        If risposta = 2 Then
+        ' Yes falls through to the title check below.
+        If risposta = MsgBoxResult.Cancel Then
             Exit Sub
-        ElseIf risposta = 6 Then
+        ElseIf risposta = MsgBoxResult.Yes Then
 
-        ElseIf risposta = 7 Then
+        ElseIf risposta = MsgBoxResult.No Then
             'stampo l'elenco
             stampaelencocompl()
             Exit Sub

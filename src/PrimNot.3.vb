@@ -41,9 +41,9 @@ Partial Public Class PrimNot
             If TextBox32.Text = "" Then TextBox32.Text = 0
             spbn = If(IsNumeric(TextBox32.Text), CSng(TextBox32.Text), 0)
             If RadioButton5.Checked And Bonifico.Visible = True And spbn <= 0 Then
-                ' Style 4 is Yes/No. 7 is No, which leaves before anything is written.
-                risposta = MsgBox("IL COSTO DEL BONIFICO E' A ZERO" & vbCr & " -SI- Conferma    -NO- Correggi", 4, "COSTO BONIFICO")
-                If risposta = 7 Then Exit Sub
+                ' No leaves before anything is written.
+                risposta = MsgBox("IL COSTO DEL BONIFICO E' A ZERO" & vbCr & " -SI- Conferma    -NO- Correggi", MsgBoxStyle.YesNo, "COSTO BONIFICO")
+                If risposta = MsgBoxResult.No Then Exit Sub
             End If
             ' For group 074, TextBox40 becomes NRicevStra, so the save stops until it is filled.
             If CodGrupMov = "074" And TextBox40.Text = "" Then
@@ -169,8 +169,8 @@ Partial Public Class PrimNot
             ' the prompt.
             If Trim(TextBox20.Text) = "0000" Then
             ElseIf RadioButton2.Checked Then
-                risposta = MsgBox("VUOI STAMPARE LA RICEVUTA ? ", 4, "STAMPA RICEVUTA PER SOCIO")
-                If risposta = 6 Then
+                risposta = MsgBox("VUOI STAMPARE LA RICEVUTA ? ", MsgBoxStyle.YesNo, "STAMPA RICEVUTA PER SOCIO")
+                If risposta = MsgBoxResult.Yes Then
                     If TextBox9.Text = "RS03" Then
                         provenienza = "BARSTRA"
                         AnnoRimb = TextBox14.Text
@@ -354,9 +354,8 @@ Partial Public Class PrimNot
         If X = 1 Then TextBox34.Text = Fornitor
         If X = 0 Then
             TextBox34.Text = UCase(fornit)
-            risposta = MsgBox(" FORNITORE NON TROVATO " & vbCr & " VUOI INSERIRLO SI / NO ", 4, " FORNITORE")
-            ' 6 is Yes, compared here as text.
-            If risposta = "6" Then
+            risposta = MsgBox(" FORNITORE NON TROVATO " & vbCr & " VUOI INSERIRLO SI / NO ", MsgBoxStyle.YesNo, " FORNITORE")
+            If risposta = MsgBoxResult.Yes Then
                 NomFornitore = fornit
                 IndiFornitore = "-"
                 CittaFornitore = "-"

@@ -93,8 +93,7 @@ L0:
 
 L0:
         risposta = MsgBox(" La Tabella non esiste.. Vuoi Crearla ?", vbYesNo, "CONTROLLO TABELLA")
-        ' 6 is the value of vbYes.
-        If risposta = 6 Then
+        If risposta = MsgBoxResult.Yes Then
             risposta = 0
             MsgBox(" Verrà Creata la tabella Protocolli " & Chr(13) & " all'indirizzo " & Cartella & "", MsgBoxStyle.Exclamation, "CONTROLLO TABELLA")
             CreaTabProtocollo()

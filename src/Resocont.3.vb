@@ -517,8 +517,8 @@ Partial Public Class Resocont
             End While
             Connessione.Close()
             If cmov = "" Then Exit Sub
-            risposta = MsgBox("CANCELLO IL MOVIMENTO ? " & vbCr & Trim(elem(1)), 4, "CANCELLAZIONE MOVIMENTO")
-            If risposta <> 6 Then Exit Sub
+            risposta = MsgBox("CANCELLO IL MOVIMENTO ? " & vbCr & Trim(elem(1)), MsgBoxStyle.YesNo, "CANCELLAZIONE MOVIMENTO")
+            If risposta <> MsgBoxResult.Yes Then Exit Sub
             cercamovimentogiorno()
             CancellaRecord()
             MovGiorno()

@@ -216,7 +216,7 @@ fineTrovaDoc:
             Exit Sub
         End If
         risposta = MsgBox("CANCELLO IL DOCUMENTO " & Documentom & " ?", vbYesNo)
-        If risposta = 7 Then Exit Sub
+        If risposta = MsgBoxResult.No Then Exit Sub
         ' The row is keyed as in ModificaScadensario, by the number and date read by the search.
         Connessione.Close()
         Dim cmd As New OleDbCommand("DELETE FROM scadenzario WHERE scadenzario.NumeroDocumento=? And scadenzario.Datafattura=?")

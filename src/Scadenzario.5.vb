@@ -260,10 +260,9 @@ Partial Public Class Scadenzario
             End If
 
             If modalpag = "3" And TextBox19.Text = "0,00" Then
-                ' MsgBox returns 6 for Yes. Yes aborts so a fee can be entered; No goes on and
-                ' posts no fee.
+                ' Yes aborts so a fee can be entered; No goes on and posts no fee.
                 risposta = MsgBox("INSERIRE COSTO BONIFICO ? SI o NO", vbYesNo)
-                If risposta = 6 Then
+                If risposta = MsgBoxResult.Yes Then
                     Exit Sub
                 End If
             End If

@@ -86,9 +86,8 @@ Partial Public Class Scadenzario
             If decisione = "SI" Then
                 risposta = MsgBox("Il numero documento inserito " & vbCr & "E' già presente -- Lo vuoi modificare ? ", MsgBoxStyle.YesNo)
 
-                ' A result of 7 is MsgBoxResult.No. Answering No clears the form instead of
-                ' switching to edit mode.
-                If risposta = 7 Then
+                ' Answering No clears the form instead of switching to edit mode.
+                If risposta = MsgBoxResult.No Then
 
                     provenienza = "NUMERODOC"
                     azzertext()

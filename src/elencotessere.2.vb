@@ -52,8 +52,8 @@ Partial Public Class ElencoTessere
 
 
         risposta = MsgBox("ATTENZIONE !!!!  Questa azione azzera tutte le attivita Motorie" & Chr(13) & " vuoi continuare   SI  /  NO ", MsgBoxStyle.YesNo, " CANCELLAZIONE ATTIVITA")
-        ' 7 is MsgBoxResult.No; any other answer goes on to clear the activity flags.
-        If risposta = 7 Then Exit Sub
+        ' Any other answer than No goes on to clear the activity flags.
+        If risposta = MsgBoxResult.No Then Exit Sub
         ' The clearing targets the cards of the year shown in TextBox1.
         annotessera = TextBox1.Text
         provenienza = "ATTIVITANO"
