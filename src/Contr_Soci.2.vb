@@ -156,9 +156,7 @@ AggiornaImporto:
         End If
         ' Absolute difference, so 350 to 400 and 400 to 350 both give 50. When the two are equal,
         ' tx13dif is zero.
-        If ImportoDaTesto(tx13pri) < ImportoDaTesto(tx13dop) Then tx13dif = ImportoDaTesto(tx13dop) - ImportoDaTesto(tx13pri)
-        If ImportoDaTesto(tx13pri) > ImportoDaTesto(tx13dop) Then tx13dif = ImportoDaTesto(tx13pri) - ImportoDaTesto(tx13dop)
-        If ImportoDaTesto(tx13pri) = ImportoDaTesto(tx13dop) Then tx13dif = 0
+        tx13dif = Math.Abs(ImportoDaTesto(tx13dop) - ImportoDaTesto(tx13pri))
         SommTotale = TextBox13.Text
 
         ' Reached only when no earlier exit was taken.
