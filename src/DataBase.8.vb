@@ -468,7 +468,6 @@ Partial Module DataBase
     Public Sub controllamovass()
         ' Apre la tabella Movimenti assegni
         On Error GoTo 2
-        ASN = 1
         Dim MassimoAss As Double
         Connessione.Close()
         Dim CMDSER As OleDbCommand = New OleDbCommand("SELECT * From MovimentiAssegni Where MovimentiAssegni.NumeroBloc=?")
@@ -489,7 +488,6 @@ Partial Module DataBase
                 UltimoAssegno = NumeAss
                 MassimoAss = Val(NumeAss)
             End If
-            ASN = ASN + 1
         End While
         Connessione.Close()
         Exit Sub
