@@ -26,6 +26,14 @@ Public Class OfficeTests
         Evento(s.Cerca, "Click")
     End Sub
 
+    ' The invoice found again from Spunta, Pagato ticked and the way of payment chosen.
+    Private Shared Sub Pagamento(s As Scadenzario, numero As String, modo As RadioButton)
+        Evento(s.Spunta, "Click")
+        Cerca(s, numero)
+        s.CheckBox1.Checked = True
+        modo.Checked = True : Evento(modo, "Click")
+    End Sub
+
     <Fact>
     Public Sub FatturaInseritaERitrovataConLeDateAlloroPosto()
         TestEnv.Avvia()
@@ -78,10 +86,7 @@ Public Class OfficeTests
         Evento(s.SalvaPag, "Click")
         Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("NESSUN PAGAMENTO INSERITO"))
         Assert.Empty(Righe(Connessione, "SELECT * From PrimaNota"))
-        Evento(s.Spunta, "Click")
-        Cerca(s, numero)
-        s.CheckBox1.Checked = True
-        s.Option5.Checked = True : Evento(s.Option5, "Click")
+        Pagamento(s, numero, s.Option5)
         s.TextBox19.Text = "1,50"
         Evento(s.SalvaPag, "Click")
         Assert.Equal("1", Righe(Connessione, "SELECT * From scadenzario").Single()("Pagato"))
@@ -103,10 +108,7 @@ Public Class OfficeTests
     Public Sub CommissioneDelBonificoDiSeiCaratteri()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0032", "122,00")
-        Evento(s.Spunta, "Click")
-        Cerca(s, "0032." & Right(Now.Year, 2))
-        s.CheckBox1.Checked = True
-        s.Option5.Checked = True : Evento(s.Option5, "Click")
+        Pagamento(s, "0032." & Right(Now.Year, 2), s.Option5)
         s.TextBox19.Text = "100,00"
         Evento(s.SalvaPag, "Click")
         Assert.Equal({"122,00", "100,00"}, Righe(Connessione, "SELECT * From PrimaNota").Select(Function(r) CStr(r("ImportoMov"))))
@@ -117,10 +119,7 @@ Public Class OfficeTests
     Public Sub FatturaPagataConAssegnoNeRegistraIlNumero()
         TestEnv.Avvia()
         Dim s = NuovaFattura("0031", "80,00")
-        Evento(s.Spunta, "Click")
-        Cerca(s, "0031." & Right(Now.Year, 2))
-        s.CheckBox1.Checked = True
-        s.Option4.Checked = True : Evento(s.Option4, "Click")
+        Pagamento(s, "0031." & Right(Now.Year, 2), s.Option4)
         s.TextBox12.Text = "101" : Evento(s.TextBox12, "Validated")
         Evento(s.SalvaPag, "Click")
         Assert.Equal("101", Righe(Connessione, "SELECT * From PrimaNota").Single()("NumeroAssegno"))
