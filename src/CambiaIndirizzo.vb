@@ -56,10 +56,15 @@ Public Class CambiaIndirizzo
         ' The folder's full path plus "\", e.g. "C:\Dati\" (under Mono "/elsavo\").
         CartNuova = dir.FullName + "\"
         TextBox2.Text = dir.FullName + "\"
-        For Each Cartsotto In dir.GetDirectories()
+        ' A folder the user may not read throws, as a drive that is not ready does above.
+        Try
+            For Each Cartsotto In dir.GetDirectories()
 
-            ListBox1.Items.Add(Cartsotto)
-        Next
+                ListBox1.Items.Add(Cartsotto)
+            Next
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 
@@ -83,11 +88,11 @@ Public Class CambiaIndirizzo
     End Sub
 
     Private Sub Spunta_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Spunta.Click
-        percorso = TextBox2.Text
-        If percorso = "" Then
+        If TextBox2.Text = "" Then
             MsgBox(" NON E' STATO SCELTO NESSUN NUOVO PERCORSO ", MsgBoxStyle.Exclamation, "CAMBIO PERCORSO")
             Exit Sub
         End If
+        percorso = TextBox2.Text
 
         FILE = "\indirizzo_dati.txt"
         ' The address file is the one the start read (CartellaOrig, set by ControlloIndirizzoDati).

@@ -92,7 +92,7 @@ Partial Module DataBase
             If StatoAnag = "DECEDUTO" Or StatoAnag = "DECEDUTA" Then
                 If CompagnoSoc <> "-" And CompagnoSoc <> "" Then
                     Lung = Len(CompagnoSoc)
-                    If Lung > 4 Then
+                    If Lung >= 4 Then
 
                         lung1 = Lung - 3
                     End If

@@ -136,10 +136,13 @@ Public Class MembersTests
         InserisciSocio(1, "ROSSI MARIO", "01/01/" & Now.Year - 76, tessera:=False)
         InserisciSocio(2, "VERDI LUCA", "01/01/" & Now.Year - 86, tessera:=False)
         NuovoSocio("BIANCHI ANNA")
+        ' A member who died in 2001, the year alone in NomeCompagno, is counted among the early deaths.
+        InserisciSocio(9, "NERI PIO", tessera:=False)
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET SituazioneAnag = 'DECEDUTO', NomeCompagno = '2001' WHERE CodiceSocio = '0009'")
         AttivoFlag14 = "SI"
         Evento(Maschere.Paginiz.Statistiche)
         Dim s = Maschere.Statistic
-        Assert.Equal({"3", "81", "2", "2"}, {s.TextBox19.Text, s.TextBox38.Text, s.TextBox2.Text, s.TextBox36.Text})
+        Assert.Equal({"4", "81", "2", "2", "1"}, {s.TextBox19.Text, s.TextBox38.Text, s.TextBox2.Text, s.TextBox36.Text, s.TextBox50.Text})
     End Sub
 
     <Fact>
@@ -275,6 +278,11 @@ Public Class MembersTests
         Avvia()
         Dim nuova = Path.Combine(Path.GetTempPath(), "elsavo-nuova-" & Guid.NewGuid().ToString("N"))
         Evento(Maschere.Paginiz.ScegliCartella, "Click")
+        ' Confirmed with no folder chosen: the message, and the data folder in use stays.
+        Dim prima = percorso
+        Maschere.CambiaIndirizzo.TextBox2.Text = ""
+        Evento(Maschere.CambiaIndirizzo.Spunta, "Click")
+        Assert.Equal(prima, percorso)
         Maschere.CambiaIndirizzo.TextBox2.Text = nuova
         Evento(Maschere.CambiaIndirizzo.Spunta, "Click")
         Assert.True(IO.File.Exists(Path.Combine(nuova, "archivio", "Dati", "DatiSoci.mdb")))
