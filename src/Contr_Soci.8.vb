@@ -203,11 +203,8 @@ Partial Public Class Contr_Soci
     Public Sub ControllaTex13()
         If Azione = "ANNULLA" Then Exit Sub
 
-        ' With TextBox13 cleared, Val(TextBox13.Text) is 0 below, so every ">= 0" test holds and
-        ' each "<" test just checks that the amount due is above zero.
         ' Amounts keep their cents (CSng); an event's blank surcharge, discount or extra amount counts 0
         ' ("0" &), and so does the amount paid after a save has cleared it to "-".
-        TextBox13.Text = ""
 
         If CameraSing = "SI" Then
             ' Fee plus single-room surcharge, e.g. 520 + 80 = 600.
@@ -219,6 +216,10 @@ Partial Public Class Contr_Soci
         If pre = "SI" And Tesseram = "KO" Then Tesseram = "OK"
 
         If Tesseram = "OK" Then
+            ' With TextBox13 cleared, Val(TextBox13.Text) is 0 below, so every ">= 0" test holds and
+            ' each "<" test just checks that the amount due is above zero. Without a card ("KO")
+            ' the amount shown stays, and the branch further down works out the balance from it.
+            TextBox13.Text = ""
             If Val(TextBox13.Text) >= 0 And Not CheckBox7.Checked And Val(TextBox13.Text) < Val(QuotaTitol) - Val(ExtImporto) Then
                 ' Fee less extra amount less already paid, e.g. 500 - 50 - 100 = 350.
                 TextBox13.Text = CSng(QuotaTitol) - CSng("0" & ExtImporto) - If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
@@ -258,15 +259,14 @@ Partial Public Class Contr_Soci
 
         If Tesseram = "KO" Then
             If Val(TextBox13.Text) > 0 And Val(TextBox13.Text) < Val(QuotaTitol) - Val(ExtImporto) Then
-                TextBox13.Text = Val(QuotaTitol) - Val(ExtImporto) - Val(ImpContEve)
+                TextBox13.Text = CSng(QuotaTitol) - CSng("0" & ExtImporto) - If(IsNumeric(ImpContEve), CSng(ImpContEve), 0)
                 Label36.Text = "SALDO"
                 Label37.Text = ""
                 Label37.Visible = False
                 SALVACLI.Enabled = True
                 CheckBox1.Checked = False
 
-            End If
-            If Val(TextBox13.Text) > 0 And Val(TextBox13.Text) = Val(QuotaTitol) - Val(ExtImporto) Then
+            ElseIf Val(TextBox13.Text) > 0 And Val(TextBox13.Text) = Val(QuotaTitol) - Val(ExtImporto) Then
                 Label36.Text = ""
                 Label37.Text = " E' stato già SALDATO"
                 Label37.Visible = True

@@ -36,10 +36,9 @@ Partial Module DataBase
             ConnessioneE.Close()
         End If
         If CodClieEve <> "NONS" Then
-            ' This WHERE matches on the member code alone, so it updates every booking row with
-            ' that code.
-            Dim Cmd1 = New OleDbCommand("UPDATE movimentiEV SET movimentiEV.Prenotazione= ? ,movimentiEV.DataVersamentoEV= ?,movimentiEV.CodiceSocioEV= ?,movimentiEV.CodiveMovimentoEV= ?, movimentiEV.ImportoVersatoEV= ?,movimentiEV.MezzoTrasportoEV= ?,movimentiEV.NumRegistroPrimanota= ?,movimentiEV.NomeNonSocio= ?,movimentiEV.TelefonoNonSocio= ?,movimentiEV.StatoPrenotazione= ? ,movimentiEV.CameraSingola= ? WHERE movimentiEV.CodiceSocioEV= ?")
-            AggiungiParametriTesto(Cmd1, numprenot, DatVersEve, CodClieEve, CodMoviEve, ImpContEve, MezzTraspEve, NumRegPriNot, NomeNonSoc, TeleNonSoc, StatoPrenot, CameraSing, CodClieEve)
+            ' A member's bookings share the code, so the booking number picks out this one.
+            Dim Cmd1 = New OleDbCommand("UPDATE movimentiEV SET movimentiEV.Prenotazione= ? ,movimentiEV.DataVersamentoEV= ?,movimentiEV.CodiceSocioEV= ?,movimentiEV.CodiveMovimentoEV= ?, movimentiEV.ImportoVersatoEV= ?,movimentiEV.MezzoTrasportoEV= ?,movimentiEV.NumRegistroPrimanota= ?,movimentiEV.NomeNonSocio= ?,movimentiEV.TelefonoNonSocio= ?,movimentiEV.StatoPrenotazione= ? ,movimentiEV.CameraSingola= ? WHERE movimentiEV.CodiceSocioEV= ? and movimentiEV.Prenotazione= ?")
+            AggiungiParametriTesto(Cmd1, numprenot, DatVersEve, CodClieEve, CodMoviEve, ImpContEve, MezzTraspEve, NumRegPriNot, NomeNonSoc, TeleNonSoc, StatoPrenot, CameraSing, CodClieEve, numprenot)
             ConnessioneE.Open()
             Cmd1.Connection = ConnessioneE
             Cmd1.ExecuteNonQuery()
@@ -152,10 +151,10 @@ Partial Module DataBase
     End Sub
     Public Sub ModificaContrArretrato()
         ConnessioneS.Close()
-        ' The WHERE matches on CodicSoc alone, so every contribution row of that member gets the
-        ' same activity, year and amounts.
-        Dim Cmd = New OleDbCommand("UPDATE contrattiv SET contrattiv.CodicAtt=?, contrattiv.CodicSoc=?, contrattiv.AnnoAtt=?, contrattiv.ImportContr=?, contrattiv.CostoMagg=? WHERE contrattiv.CodicSoc=?")
-        AggiungiParametriTesto(Cmd, CodAtt, CodSocAtt, AnnAtt, ImpContrAtt, CostMagg, CodSocAtt)
+        ' Frequenze found the row by member and season, so those two pick it out; the member's
+        ' other seasons keep theirs.
+        Dim Cmd = New OleDbCommand("UPDATE contrattiv SET contrattiv.CodicAtt=?, contrattiv.CodicSoc=?, contrattiv.AnnoAtt=?, contrattiv.ImportContr=?, contrattiv.CostoMagg=? WHERE contrattiv.CodicSoc=? and contrattiv.AnnoAtt=?")
+        AggiungiParametriTesto(Cmd, CodAtt, CodSocAtt, AnnAtt, ImpContrAtt, CostMagg, CodSocAtt, AnnAtt)
         ConnessioneS.Open()
         Cmd.Connection = ConnessioneS
         Cmd.ExecuteNonQuery()

@@ -86,6 +86,7 @@ Partial Public Class Frequenze
                 Label17.Text = NumeroInLettere(TextBox11.Text)
                 TextBox23.Text = Format(cifra, "##,##0.00")
 
+                numeramese()
                 If AttivGinn = "SI / SI" Then
                     cifra = ContCent(MsCor)
                 Else

@@ -137,7 +137,16 @@ Public Class ActivitiesTests
         Evento(c.TextBox4, "Validated")
         Evento(c.Button1, "Click")
         Assert.True(f.Enabled)
-        Assert.Equal({"2|0001|" & Stagione & "|100,50"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
+        ' Changed again: this season's row alone, the earlier season keeps its own.
+        TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO ContrAttiv (CodicAtt, CodicSoc, AnnoAtt, ImportContr, CostoMagg) VALUES ('2', '0001', '2020-2021', '40,00', '0,00')")
+        Evento(f.Button6, "Click")
+        Evento(f.RadioButton2, "Click")
+        c = Maschere.Inse_Contr
+        Assert.Equal("MODIFICA", c.Label8.Text)
+        c.TextBox4.Text = "10,00"
+        Evento(c.TextBox4, "Validated")
+        Evento(c.Button1, "Click")
+        Assert.Equal({"2|0001|" & Stagione & "|110,50", "2|0001|2020-2021|40,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
     End Sub
 
     <Fact>
@@ -318,12 +327,29 @@ Public Class ActivitiesTests
         Assert.Equal({"60,50", "sessanta/50"}, {c.TextBox13.Text, c.Label13.Text})
     End Sub
 
+    ' With a deposit due, the double click on the amount gives her the balance.
+    <Fact>
+    Public Sub SaldoSenzaTesseraDalDoppioClick()
+        Avvia()
+        InserisciSocio(2, "BIANCHI ANNA", tessera:=False)
+        Dim c = Gita("20,00", "60,50")
+        c.TextBox1.Text = "BIANCHI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        Assert.Equal("20,00", c.TextBox13.Text)
+        Evento(c.TextBox13, "DoubleClick")
+        Assert.Equal({"60,50", "SALDO"}, {c.TextBox13.Text, c.Label36.Text})
+    End Sub
+
     ' A second deposit of 10,25 after one of 20,50 brings the booking to 30,75 (the cents kept).
     <Fact>
     Public Sub SecondoAccontoConICentesimi()
         Avvia()
         Dim c = Gita("20,50")
         Prenota(c, "ROSSI")
+        ' ROSSI holds another booking of the event.
+        TestEnv.Scrivi("GITA.mdb", "INSERT INTO MovimentiEV SELECT NULL, '0007', DataVersamentoEV, CodiceSocioEV, CodiveMovimentoEV, '7,00', MezzoTrasportoEV, NumRegistroPrimanota, NomeNonSocio, " &
+                       "TelefonoNonSocio, StatoPrenotazione, NumNonSocio, AccontoVersatoEV, CameraSingola FROM MovimentiEV")
         Evento(c.Button1)
         TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
         c.TextBox1.Text = "ROSSI"
@@ -332,7 +358,7 @@ Public Class ActivitiesTests
         c.TextBox13.Text = "10,25"
         Evento(c.RadioButton3)
         Evento(c.SALVACLI)
-        Assert.Equal({"30,75"}, Leggi("GITA.mdb", "SELECT ImportoVersatoEV FROM MovimentiEV"))
+        Assert.Equal({"0001|30,75", "0007|7,00"}, Leggi("GITA.mdb", "SELECT Prenotazione || '|' || ImportoVersatoEV FROM MovimentiEV ORDER BY Ricevute"))
     End Sub
 
     ' ROSSI's deposit of 20,50 reprinted after BIANCHI's (receipt 0002), the balance not asked for:
