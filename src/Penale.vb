@@ -99,7 +99,7 @@ Public Class Penale
         If Val(TextBox2.Text) >= 0 Then
             ' Int drops the cents before formatting, so the penalty is always a whole amount: 10%
             ' of 1234.50 gives 123.45, shown as 123.00.
-            cifra = Int((Val(TextBox6.Text) * Val(TextBox2.Text)) / 100)
+            cifra = Int((CSng(TextBox6.Text) * Val(TextBox2.Text)) / 100)
             TextBox3.Text = Format(cifra, "##,##0.00")
 
             Contr_Soci.TextBox43.Text = TextBox3.Text

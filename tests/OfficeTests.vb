@@ -247,6 +247,9 @@ Public Class OfficeTests
         Assert.Equal("80,00", Maschere.Contr_Soci.TextBox44.Text)
         Assert.Equal("SI", AddPen)
         Assert.Equal("REVOCA", provenienza)
+        ' A base with a thousands separator: 10 % of 1.234,00.
+        p.TextBox6.Text = "1.234,00" : Evento(p.TextBox2, "Validated")
+        Assert.Equal("123,00", p.TextBox3.Text)
     End Sub
 
     <Fact>
