@@ -129,9 +129,11 @@ Partial Module DataBase
             Loop
             datanasci = men + gin
             ' Birthdays up to 13 January (MMDD below 0114) get the month shifted by 12, so 5
-            ' January gives "1305". These birthdays are given the year of the window end.
+            ' January gives "1305". These birthdays are given the year of the window end, and when
+            ' the window runs into the next year they are compared in that shifted form.
             If Val(datanasci) < 114 Then
                 pi = men + 12 & gin
+                If anog < ando Then datanasci = pi
             End If
             ' pi is empty unless it was set above, so only those early-January birthdays take
             ' ando. All others take anno.

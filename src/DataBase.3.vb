@@ -17,6 +17,7 @@ Partial Module DataBase
         ModuloVariabili.RigA = 0
 
         ModuloVariabili.DatStamp = ""
+        ModuloVariabili.a = 0
       
         Riordin.ListBox1.Items.Clear()
         ModuloVariabili.Dip = 1
@@ -538,7 +539,7 @@ k1:
         ModuloVariabili.TipoPre = "A2U"
         RegistraNote()
 
-        ModuloVariabili.NumePre = "CS24"
+        ModuloVariabili.NumePre = "CS40"
         ModuloVariabili.NotaPre = "Contributo soci per ginnastica"
         ModuloVariabili.VoceCosti = "Attività sportive"
         ModuloVariabili.TipoPre = "A2E"

@@ -112,6 +112,11 @@ Public Class DataTests
         ConnessioneS.Close()
         ScriviCompleanni()
         Maschere.Paginiz.TextBox4.Text = AnnoCompl
+        ' A search by the print date first, then by name.
+        Maschere.Paginiz.TextBox17.Text = DataStamp
+        Maschere.Paginiz.CheckBox5.Checked = True
+        Maschere.Paginiz.VediLettCompleanni()
+        Assert.Equal(1, Maschere.Riordin.ListBox1.Items.Count)
         Maschere.Paginiz.TextBox17.Text = "bianchi"
         Maschere.Paginiz.CheckBox5.Checked = True
         Maschere.Paginiz.VediLettCompleanni()
