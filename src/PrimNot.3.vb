@@ -99,7 +99,8 @@ Partial Public Class PrimNot
             '------------------------------------------------------------------------------------
             If RadioButton7.Checked Then
                 ' A cash deposit writes a second cash-book row typed "E". On insert its number is
-                ' TextBox1 + 1; on modify TextBox2 keeps its loaded number.
+                ' TextBox1 + 1; on modify TextBox2 keeps its loaded number, and the row is not
+                ' written again (ModificaPrimaNota above has updated the movement's rows).
                 If Azione = "PRIMANOTA" Then TextBox2.Text = Val(TextBox1.Text) + 1
                 cl = Val(TextBox2.Text)
                 CodSocMov = TextBox20.Text
@@ -112,7 +113,7 @@ Partial Public Class PrimNot
                 docMov = "Vers.Cont."
                 AnnoGest = TextBox14.Text
                 CodGrup = TextBox15.Text
-                ScriviPrimaNota()
+                If Azione = "PRIMANOTA" Then ScriviPrimaNota()
 
             End If
             '------------------------------------------------------------------------------------*

@@ -69,6 +69,22 @@ Public Class AccountingTests
         Assert.Equal({"I001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
     End Sub
 
+    ' A cash deposit into the bank writes two cash-book rows; changed and saved again, it keeps two.
+    <Fact>
+    Public Sub VersamentoInBancaModificatoSenzaRigheInPiu()
+        Registra("Deposito in banca", "Gestione Centro", "100", Maschere.PrimNot.RadioButton7)
+        Assert.Equal(2, Db("SELECT * From PrimaNota").Count)
+        Dim p = Maschere.PrimNot
+        p.CheckBox4.Checked = True
+        Clic(p, "Button1_Click")
+        p.ListBox2.SelectedIndex = 0
+        p.ListBox4.SelectedIndex = 0
+        p.TextBox13.Text = "150" : Clic(p, "TextBox13_Validated")
+        p.RadioButton7.Checked = True : Clic(p, "RadioButton7_Click", p.RadioButton7)
+        Clic(p, "Salvacli_Click")
+        Assert.Equal({"D001 150,00", "D001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
+    End Sub
+
     ' A cash expense with the shop's receipt opens again from the list with its supplier and receipt number.
     <Fact>
     Public Sub MovimentoConScontrinoSiRiapreConIlFornitore()
