@@ -104,8 +104,7 @@ Module ModuloStampe
             If nnv(whilecont) = 0 Then GoTo 3
             ' prog is the number of rows left before footer row 47; with pagattiva at 30 it is 17.
             ' From the second sheet on, an account whose nnv lines plus 3 exceed it sets corrente,
-            ' which is never cleared afterwards, so every later page break inside detail lines
-            ' jumps back to label 12.
+            ' so its first page break inside detail lines jumps back to label 12.
             If pagina > 1 And nnv(whilecont) + 3 > prog Then corrente = "Ritorna"
 12:
             EXapp.Cells(pagattiva, 1).Select
@@ -302,8 +301,9 @@ Module ModuloStampe
                     EXapp.ActiveCell.FormulaR1C1 = "PAGINA " & pagina
                     ' The jump to 12 lands before For ele, so the account heading, the
                     ' previous-year line and the detail lines from ele = 1 are written again on
-                    ' the new sheet.
-                    If corrente = "Ritorna" Then GoTo 12
+                    ' the new sheet. corrente is cleared first, so this happens once: a longer
+                    ' account goes on over the next sheets, and later accounts are not restarted.
+                    If corrente = "Ritorna" Then corrente = "" : GoTo 12
                 End If
 2:
             Next ele

@@ -140,11 +140,11 @@ cra1:
                     nnt = Trim(elem(1))
                     TESS_TO = ""
                     If ElencoTessere.RadioButton7.Checked = False And Trim(nnt) = "" Then
-                        Dip = Dip + 1
-                        ' A skipped entry still uses up a list item (Dip grows) but not a sheet
-                        ' row: Next adds 1 back to X, so the next entry goes on the same row.
+                        ' A skipped entry still uses up a list item (Dip grows at cra3, which also
+                        ' ends the list) but not a sheet row: Next adds 1 back to X, so the next
+                        ' entry goes on the same row.
                         X = X - 1
-                        Continue For
+                        GoTo cra3
                     End If
                     ' An entry whose first field ends in "(N) " gets " - (N)" appended after the
                     ' name.

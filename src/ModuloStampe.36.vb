@@ -481,8 +481,9 @@ avanti:
             If IscrittiAttiv.RadioButton3.Checked = True Then
             Else
                 ' The settlement summary goes in F20:J26 of the last page and is written only
-                ' when Colind is below 23; otherwise the last page prints without it.
-                If Colind < 23 Then
+                ' when the members end above row 20 (Colind below 21); otherwise the last page
+                ' prints without it.
+                If Colind < 21 Then
                     .Range("f20:H20").Select()
                     .Selection.VerticalAlignment = nCallpha
                     .Selection.MergeCells = True

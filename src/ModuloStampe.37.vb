@@ -56,12 +56,18 @@ Partial Module ModuloStampe
 
         DestFile = cartelstamp & "\ElencoSoci.xls"
 
-        ' From here on, any failing call is skipped and execution goes on with the next line. A
-        ' missing sheet, file or list field therefore does not stop the report.
+        ' From here on, any failing call is skipped and execution goes on with the next line, so
+        ' a short list field or a missing spare sheet does not stop the report. A missing template
+        ' and a failed export are told to the user.
         On Error Resume Next
 
         xlApp = CreateObject("Excel.Application")
         Wb1 = xlApp.Workbooks.Open(DestFile)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            xlApp.Quit()
+            Exit Sub
+        End If
         xlApp.Visible = True
 
         ws1 = Wb1.Worksheets("Foglio1")
@@ -338,10 +344,12 @@ Partial Module ModuloStampe
 
         xlApp.DisplayAlerts = False
 
+        Err.Clear()
         xlApp.ActiveWorkbook.ExportAsFixedFormat([Type]:=xlTypePDF, _
                    FileName:=FilePdf, Quality:= _
                    xlQualityStandard, IncludeDocProperties:=True, IgnorePrintAreas _
                    :=False, OpenAfterPublish:=True)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
         xlApp.Application.Goto(Reference:="pdf")
 

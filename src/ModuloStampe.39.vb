@@ -32,12 +32,17 @@ Partial Module ModuloStampe
 
         DestFile = cartelstamp & "\ElencoSoci.xls"
 
-        ' From here any failing call is skipped and execution continues with the next line, so
-        ' Excel and database errors do not stop the printout.
+        ' From here any failing call is skipped and execution continues with the next line. A
+        ' missing template and a failed export are told to the user.
         On Error Resume Next
 
         Applic = CreateObject("Excel.Application")
         Wbook = Applic.Workbooks.Open(DestFile)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Applic.Quit()
+            Exit Sub
+        End If
         Applic.Visible = True
         foglio = 1
         Wsheet = Wbook.Worksheets("Foglio" & foglio)
@@ -378,6 +383,7 @@ Print:
 
         Applic.DisplayAlerts = False
 
+        Err.Clear()
         Applic.ActiveWorkbook.ExportAsFixedFormat( _
                             Type:=xlTypePDF, _
                             Filename:=FilePdf, _
@@ -385,6 +391,7 @@ Print:
                             IncludeDocProperties:=True, _
                             IgnorePrintAreas:=False, _
                             OpenAfterPublish:=False)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical)
 
         risposta = MsgBox(" Se Continui verrà stampato in pagine diverse... " & _
                     Chr(13) & "altrimenti lo puoi stampare dal modulo PDF " & _

@@ -277,6 +277,10 @@ Public Class PrintingTests
         Evento(l.Button1, "Click")
         Dim pdf = Directory.GetFiles(CartellaElab.Replace("\", "/"), "*.pdf").Single()
         Assert.Contains("ROSSI MARIO", IO.File.ReadAllText(pdf))
+        ' Without its template the print tells so.
+        IO.File.Delete(Path.Combine(percorso, "Stampe", "ElencoSoci.xls"))
+        Evento(l.Button1, "Click")
+        Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("ElencoSoci.xls"))
     End Sub
 
     <Fact>
