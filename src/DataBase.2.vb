@@ -69,14 +69,15 @@ Partial Module DataBase
         gio = oggi.Day
         meo = oggi.Month
         anog = oggi.Year
-        ' Padding to two digits keeps MMDD comparable as a number, so 7 March becomes "0307".
+        ' Padding to two digits and joining as text keeps MMDD comparable as a number, so 7 March
+        ' becomes "0307" and 27 December "1227" (not 12 + 27).
         Do While Len(Trim(meo)) < 2
             meo = "0" & meo
         Loop
         Do While Len(Trim(gio)) < 2
             gio = "0" & gio
         Loop
-        datacontr1 = meo + gio
+        datacontr1 = meo & gio
         dopo = datadopo
         gid = dopo.Day
         med = dopo.Month
@@ -87,7 +88,7 @@ Partial Module DataBase
         Do While Len(Trim(gid)) < 2
             gid = "0" & gid
         Loop
-        datacontr2 = med + gid
+        datacontr2 = med & gid
         If anog < ando Then
             ' When the window runs into the next year, 12 is added to the end month so the range
             ' stays ascending: a start of 25 December and an end of 8 January give 1225 to 1308.
@@ -127,7 +128,7 @@ Partial Module DataBase
             Do While Len(Trim(men)) < 2
                 men = "0" & men
             Loop
-            datanasci = men + gin
+            datanasci = men & gin
             ' Birthdays up to 13 January (MMDD below 0114) get the month shifted by 12, so 5
             ' January gives "1305". These birthdays are given the year of the window end, and when
             ' the window runs into the next year they are compared in that shifted form.
