@@ -9,11 +9,6 @@ Public Class CODFIS
         RadioButton1.Checked = True
         RadioButton2.Checked = False
     End Sub
-    Private Function etaAnni(ByVal nascita As Date, ByVal oggi As Date) As Integer
-        Dim anni As Integer = oggi.Year - nascita.Year
-        If nascita.AddYears(anni) > oggi Then anni = anni - 1
-        Return anni
-    End Function
     Public Sub inizia()
 
         ' Only the member contribution and registration actions fill in the names here; any other

@@ -53,10 +53,7 @@ Partial Public Class Contr_Soci
         End If
         Dim time1 As DateTime = DateTime.Parse(datnasccli)
         Dim time2 As DateTime = DateTime.Parse(Now.Date)
-        ' DateInterval.Year makes DateDiff count calendar-year boundaries;
-        ' one year is taken off while this year's birthday is still to come.
-        etacli = DateDiff(DateInterval.Year, time1, time2)
-        If time1.AddYears(CInt(etacli)) > time2 Then etacli = etacli - 1
+        etacli = etaAnni(time1, time2)
         TextBox29.Text = etacli
         If PrimSoc = 0 And CompagnoSoc <> "-" Then
             TrovaCompagno()
@@ -100,8 +97,7 @@ Partial Public Class Contr_Soci
             If DataNascita <> "" Then
                 Dim time1 As DateTime = DateTime.Parse(DataNascita)
                 Dim time2 As DateTime = DateTime.Parse(Now.Date)
-                TextBox29.Text = DateDiff(DateInterval.Year, time1, time2)
-                If time1.AddYears(Val(TextBox29.Text)) > time2 Then TextBox29.Text = Val(TextBox29.Text) - 1
+                TextBox29.Text = etaAnni(time1, time2)
             End If
             ComboBox5.Visible = False
             Label31.Visible = False

@@ -357,10 +357,7 @@ Partial Public Class Contr_Soci
             ' Date.Parse follows the current culture and throws on text it cannot read.
             Dim dat As Date = Date.Parse(datnasccli)
             d = Now
-            ' DateInterval.Year makes the age the difference in year numbers;
-            ' one year is taken off while this year's birthday is still to come.
-            etacli = DateDiff(DateInterval.Year, dat, Date.Parse(d.Date))
-            If dat.AddYears(CInt(etacli)) > Date.Parse(d.Date) Then etacli = etacli - 1
+            etacli = etaAnni(dat, Date.Parse(d.Date))
             TextBox29.Text = etacli
 
         Else

@@ -214,9 +214,7 @@ AvanzaSocio:
 
                 Dim datENPL As DateTime = DateTime.Parse(datnasccli)
                 Dim dataporta As Date = Now
-                ' DateDiff by year counts calendar-year changes; one year is taken off while this year's birthday is still to come.
-                etacli = DateDiff(DateInterval.Year, datENPL, Date.Parse(dataporta.Date))
-                If datENPL.AddYears(CInt(etacli)) > dataporta.Date Then etacli = etacli - 1
+                etacli = etaAnni(datENPL, dataporta.Date)
 
             Else
                 ' A member without a birth date is left out of the age and sex figures.

@@ -145,14 +145,10 @@ TryAgain: On Error GoTo Riprova
         datnasccli = TextBox13.Text
 
         If datnasccli <> "" Then
-            Dim xType As DateInterval = DateInterval.Year
             Dim xOldDate As Date = DateTime.Parse(datnasccli)
             Dim xNewDate As DateTime = Now
 
-            ' DateDiff with DateInterval.Year counts calendar-year boundaries, not birthdays, so
-            ' one year is taken off when this year's birthday has not yet come.
-            etacli = DateDiff(xType, xOldDate, DateTime.Parse(xNewDate.Date))
-            If xOldDate.AddYears(CInt(etacli)) > xNewDate.Date Then etacli = etacli - 1
+            etacli = etaAnni(xOldDate, xNewDate.Date)
         End If
 
 

@@ -52,8 +52,7 @@ Public Class ListaIscrStra
             End If
             ConnessioneS.Close()
             eta = ""
-            If IsDate(datan) Then eta = DateDiff(DateInterval.Year, CDate(datan), Now)
-            If IsDate(datan) AndAlso CDate(datan).AddYears(CInt(eta)) > Now Then eta = eta - 1
+            If IsDate(datan) Then eta = etaAnni(CDate(datan), Now)
             If RadioButton4.Checked Then w = nomeP & " - " & prenot & " - " & tess & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera
             If RadioButton5.Checked Then w = prenot & " - " & nomeP & " - " & tess & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera
             If RadioButton6.Checked Then w = tess & " - " & nomeP & " - " & prenot & " - " & datap & " - - " & tel & " - " & eta & " - - - " & camera

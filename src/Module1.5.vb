@@ -123,10 +123,7 @@ Partial Module Module1
                 Dim tip As Integer = 0
                 Dim dac As Date = Date.Parse(datnasccli)
                 a = Now
-                ' Interval 0 is DateInterval.Year, so this counts year boundaries;
-                ' one year is taken off while this year's birthday is still to come.
-                etacli = DateDiff(DateInterval.Year, dac, Date.Parse(a.Date))
-                If dac.AddYears(CInt(etacli)) > Date.Parse(a.Date) Then etacli = etacli - 1
+                etacli = etaAnni(dac, Date.Parse(a.Date))
             End If
 
             If Len(nome) > 1 Then

@@ -144,7 +144,7 @@ Partial Module Module1
                 End If
                 ' On No, the form is locked with Button1 disabled, and the sub exits before the
                 ' MODIFICAATT branch below.
-                If risposta = vbNo Then
+                If risposta = MsgBoxResult.No Then
                     Istruttor.TextBox1.Text = CdAtt
 
                     Istruttor.TextBox2.Enabled = False

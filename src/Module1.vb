@@ -390,4 +390,13 @@ Partial Module Module1
             Paginiz.Label76.Text = TipoAssoc
         End If
     End Sub
+
+    ''' <summary>
+    ''' The age in completed birthdays: born 31/12/1980 and measured on 01/01/2020 gives 39.
+    ''' </summary>
+    Public Function etaAnni(ByVal nascita As Date, ByVal oggi As Date) As Integer
+        Dim anni As Integer = oggi.Year - nascita.Year
+        If nascita.AddYears(anni) > oggi Then anni = anni - 1
+        Return anni
+    End Function
 End Module

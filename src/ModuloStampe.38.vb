@@ -133,12 +133,9 @@ NuovaPagina:
                     telecli = rst("TelefonoSocio")
                 Loop
                 ConnessioneS.Close()
-                ' DateDiff by year counts year boundaries crossed, so a year is taken off when the
-                ' birthday is still to come. With an empty birth date, eta keeps the previous
-                ' member's value.
+                ' With an empty birth date, eta keeps the previous member's value.
                 If datnasccli <> "" Then
-                    eta = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(CStr(d.Date)))
-                    If DateTime.Parse(datnasccli).AddYears(CInt(eta)) > DateTime.Parse(CStr(d.Date)) Then eta = eta - 1
+                    eta = etaAnni(DateTime.Parse(datnasccli), DateTime.Parse(CStr(d.Date)))
                 End If
                 .Cells(rigaExcel, 1).Select()
                 ' The leading apostrophe makes Excel store the text as-is, so leading zeros and

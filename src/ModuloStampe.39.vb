@@ -162,12 +162,10 @@ ricomincia:
             telecli = rst.Item("TelefonoSocio")
         End While
         ConnessioneS.Close()
-        ' With an empty birth date, Eta is left empty. The age is lowered by one while this
-        ' year's birthday has not yet been reached.
+        ' With an empty birth date, Eta is left empty.
         Eta = Nothing
         If datnasccli <> "" Then
-            Eta = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(d.Date))
-            If Date.Parse(datnasccli).AddYears(CInt(Eta)) > Date.Parse(d.Date) Then Eta = Eta - 1
+            Eta = etaAnni(Date.Parse(datnasccli), Date.Parse(d.Date))
         End If
 
         Applic.Cells(scx, 1).Select()

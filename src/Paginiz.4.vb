@@ -45,10 +45,7 @@ Partial Public Class Paginiz
                 ' Val reads only the leading number of the string, so any date string starting
                 ' with a digit from 1 upward gets an age.
                 If Val(datnasccli) >= 1 Then
-                    ' DateDiff with DateInterval.Year counts calendar-year boundaries, not
-                    ' birthdays, so one year is taken off while this year's birthday is still to come.
-                    etacli = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), DateTime.Parse(Now.Date))
-                    If DateTime.Parse(datnasccli).AddYears(CInt(etacli)) > Now.Date Then etacli = etacli - 1
+                    etacli = etaAnni(DateTime.Parse(datnasccli), Now.Date)
                 Else
                     etacli = Nothing
                 End If

@@ -147,8 +147,7 @@ Partial Public Class Paginiz
             StatoAnag = rst.Item("SituazioneAnag")
             If nomecli = "-" Or StatoAnag = "DECEDUTO" Or StatoAnag = "DECEDUTA" Then Continue While
             etacli = 0
-            If Val(datnasccli) >= 1 Then etacli = DateDiff(DateInterval.Year, DateTime.Parse(datnasccli), Now.Date)
-            If Val(datnasccli) >= 1 AndAlso DateTime.Parse(datnasccli).AddYears(CInt(etacli)) > Now.Date Then etacli = etacli - 1
+            If Val(datnasccli) >= 1 Then etacli = etaAnni(DateTime.Parse(datnasccli), Now.Date)
             trovato = False
             If RadioButton1.Checked Then trovato = ricerca <> "" And InStr(UCase(viacli), ricerca) > 0
             If RadioButton2.Checked Then trovato = UCase(Trim(cittacli)) = ricerca

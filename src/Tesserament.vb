@@ -67,14 +67,10 @@ Partial Public Class Tesserament
         ' etacli.
         If datnasccli <> "" Then
 
-            Dim Giorni As Integer = 0
             Dim x As Date = DateTime.Parse(datnasccli)
             Dim y As Date
             y = Now
-            ' Giorni is 0, which casts to DateInterval.Year, so this counts calendar-year
-            ' boundaries; one year is taken off while this year's birthday is still to come.
-            etacli = DateDiff(CType(Giorni, DateInterval), x, DateTime.Parse(y.Date))
-            If x.AddYears(CInt(etacli)) > y.Date Then etacli = etacli - 1
+            etacli = etaAnni(x, y.Date)
 
 
         End If

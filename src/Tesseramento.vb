@@ -177,9 +177,7 @@ Partial Public Class Tesserament
         End While
         rst1.Close()
         ConnessioneS.Close()
-        ' DateDiff by year counts year boundaries crossed; one year is taken off while this year's birthday is still to come.
-        If Not datnasccli = "" Then etacli = DateDiff(DateInterval.Year, CDate(datnasccli), CDate(CStr(dd)))
-        If Not datnasccli = "" AndAlso CDate(datnasccli).AddYears(CInt(etacli)) > CDate(CStr(dd)) Then etacli = etacli - 1
+        If Not datnasccli = "" Then etacli = etaAnni(CDate(datnasccli), CDate(CStr(dd)))
 
         TextBox13.Text = etacli
 
