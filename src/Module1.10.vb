@@ -141,10 +141,9 @@ A:          While rst1.Read = True
                 ImpUscit(nmt) = 0
                 nc = Val(CodGrup)
                 lun = Len(TipMov)
-                ' Rows count only when the numeric value of their CodiceGruppo equals nvt, which
-                ' is the group's position in GruppoMov read order. Code "003" read as the third
-                ' group is counted; read as the second group, its rows are skipped.
-                If Val(nc) <> Val(nvt) Then
+                ' Rows count only when the numeric value of their CodiceGruppo equals the group's
+                ' code, whatever the group's position in GruppoMov read order.
+                If Val(nc) <> Val(CODICE) Then
                     GoTo Nopermovimento1
                 End If
                 ' Looks for an existing slot for this movement code among slots 1 to nmt. nmt

@@ -19,7 +19,7 @@ Partial Module Module1
 
         RigA = 1
         nvt = 0
-        nnt = CStr(0)
+        nnt = CStr(1)
         nmt = 0
         nv = 1
         nn = 1
@@ -105,6 +105,8 @@ CTOD:
         Loop
         rst1.Close()
         Connessione.Close()
+        VoceCosti = Trim(Descriz)
+        NotaPre = Trim(CodConto)
 
         If VoceCosti = Trim(Descriz) Then
 
@@ -112,8 +114,8 @@ CTOD:
             TotaleEn(nv) = 0
             TotaleUs(nv) = 0
 
-            EntrTot(nvt, nnt) = 0
-            UsciTot(nvt, nnt) = 0
+            EntrTot(nvt, nnt) = TotaleEntrate
+            UsciTot(nvt, nnt) = TotaleUscite
 
             CODICE = Trim(appo)
 
@@ -137,7 +139,7 @@ sonotellocagasa:
         nn = nn + 1
 
 
-        ' With nnt "0" and nvt 0 set above, neither jump is taken, so the query runs once.
+        ' With nnt "1" and nvt 0 set above, neither jump is taken, so the query runs once.
         If nn <= Val(nnt) Then
             nm = 1
             GoTo TornaL

@@ -146,10 +146,10 @@ Partial Module Module1
                         Ec = ImMovCont
                     End While
                     rst2.Close()
-                    ' A bank withdrawal goes in the deposit column. The overall total adds the
-                    ' Prima Nota amount, but the group total adds the amount from the last
-                    ' matching ContoCorrente row.
-                    EntrateG(3) = EntrateG(3) + ImMov
+                    ' A bank withdrawal goes in the deposit column with the amount of the last
+                    ' matching ContoCorrente row, which is negative: it raises the cash and lowers
+                    ' the bank, in the overall total as in the group's.
+                    EntrateG(3) = EntrateG(3) + Ec
                     EntrTot(nvt, 3) = EntrTot(nvt, 3) + Ec
                 End If
 

@@ -64,9 +64,9 @@ Public Class AccountingTests
         Assert.Equal(1, p.ListBox2.Items.Count)
         p.ListBox2.SelectedIndex = 0
         Assert.Equal("MODIFICA", p.Label6.Text)
-        p.TextBox13.Text = "150" : Clic(p, "TextBox13_Validated")
+        p.TextBox13.Text = "1500" : Clic(p, "TextBox13_Validated") : Clic(p, "TextBox13_Validated")
         Clic(p, "Salvacli_Click")
-        Assert.Equal({"I001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
+        Assert.Equal({"I001 1.500,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
     End Sub
 
     ' A cash deposit into the bank writes two cash-book rows; changed and saved again, it keeps two.
@@ -202,6 +202,24 @@ Public Class AccountingTests
         ' Its Pdf lists each voce's notes, the 0,50 one too.
         r.RadioButton5.Checked = True : Clic(r, "RadioButton4_Click", r.RadioButton5)
         Assert.Matches("Attività interne\n[^\n]*\n\tSIAE[^\n]*\t +0,00\t +0,50\n", Uscita(Cartelpdf, "resoconto Voci"))
+    End Sub
+
+    ' Gruppi, Mov. gruppi and Note: a bank withdrawal raises the cash and lowers the bank; a group whose code (012) is not
+    ' its place in the list is shown with its movements; the note chosen lists its own amounts.
+    <Fact>
+    Public Sub GruppiENoteConUnPrelievoDallaBanca()
+        Registra("Incasso BAR", "Corso di nuoto", "30", Maschere.PrimNot.RadioButton3)
+        Registra("Prelievo dalla banca", "Gestione Centro", "100", Maschere.PrimNot.RadioButton6)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Dim r = Maschere.Resocont, righe = Function() r.ListBox1.Items.Cast(Of String).ToList()
+        Clic(r, "Command3_Click")
+        Assert.Contains(righe(), Function(l) l.StartsWith("| LIGUIDITA'") And l.Contains(" 130,00 |"))
+        Assert.Contains(righe(), Function(l) l.StartsWith("| CONTO CORRENTE") And l.Contains(" -100,00 |"))
+        Clic(r, "Command10_Click")
+        Assert.Contains("012 - Corso di nuoto", righe())
+        Clic(r, "Command6_Click")
+        r.ComboBox1.SelectedIndex = r.ComboBox1.FindString("I001")
+        Assert.Matches("^ +Incasso BAR[^*]* \* +30,00 \* +0,00$", righe().Last())
     End Sub
 
     <Fact>
