@@ -276,8 +276,9 @@ Partial Public Class PrimNot
         Dim lunghezza As Integer
         If TextBox13.Text = "" Then Exit Sub
         ' Dots become commas before conversion, so "12.5" is read as 12,5 under a comma decimal
-        ' separator.
-        TextBox13.Text = Replace(TextBox13.Text, ".", ",")
+        ' separator. An amount that already has its comma, such as a formatted 1.000,00, keeps
+        ' its dots as thousands separators.
+        If InStr(TextBox13.Text, ",") = 0 Then TextBox13.Text = Replace(TextBox13.Text, ".", ",")
         cifra = TextBox13.Text
         TextBox13.Text = Format(cifra, "##,##0.00")
         lunghezza = Len(TextBox13.Text)

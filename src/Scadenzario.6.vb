@@ -493,7 +493,7 @@ Partial Public Class Scadenzario
             Dim cc1, cc2 As Double
             cc1 = TextBox25.Text
             If Val(TextBox23.Text) > 0 Then
-                cc2 = Val(TextBox23.Text)
+                cc2 = TextBox23.Text
             Else
                 cc2 = 0
             End If
@@ -510,7 +510,7 @@ Partial Public Class Scadenzario
     End Sub
 
     Private Sub TextBox23_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox23.Validated
-        TextBox23.Text = Replace(TextBox23.Text, ".", ",")
+        If InStr(TextBox23.Text, ",") = 0 Then TextBox23.Text = Replace(TextBox23.Text, ".", ",")
         If Val(TextBox23.Text) > 0 Then
 
             Dim ii As String

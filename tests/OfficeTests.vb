@@ -71,6 +71,11 @@ Public Class OfficeTests
         Cerca(s, "0020." & Right(Now.Year, 2))
         Assert.Equal("100,00", s.TextBox2.Text)
         Evento(s.MODDOC, "Click")
+        ' Taxable 5.000,00 and VAT 1.100,00 make 6.100,00, each box left twice.
+        s.TextBox25.Text = "5000" : Evento(s.TextBox25, "Validated")
+        s.TextBox23.Text = "1100" : Evento(s.TextBox23, "Validated") : Evento(s.TextBox23, "Validated")
+        Evento(s.TextBox25, "Validated")
+        Assert.Equal("6.100,00", s.TextBox2.Text)
         s.TextBox2.Text = "150,00" : Evento(s.TextBox2, "Validated")
         Evento(s.disco, "Click")
         Assert.Equal("150,00", Righe(Connessione, "SELECT * From scadenzario").Single()("ImportoFattura"))
