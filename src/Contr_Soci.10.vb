@@ -247,7 +247,8 @@ Partial Public Class Contr_Soci
         ConnessioneS.Close()
         ConnessioneE.Close()
 
-        TotaIncas = 0 : import = 0 : numprenot = 0 : Prenotaz = 0 : totincas = 0
+        TotaIncas = 0 : import = 0 : numprenot = 0 : Prenotaz = 0 : totincas = 0 : PrenotPag = 0
+        ListBox4.Items.Clear()
 
         ' This reads every row of MovimentiEV, with no filter on the event.
         Dim command As OleDbCommand = New OleDbCommand("SELECT * From MovimentiEV")
@@ -420,14 +421,14 @@ Partial Public Class Contr_Soci
             ContributoAttivo = TextBox13.Text
             cifra = 0
 
-            cifra = Val(TextBox13.Text * 2 / 100)
+            cifra = Val(("0" & TextBox13.Text) * 2 / 100)
 
             Label57.Text = Format(cifra, "##,##0.00")
             SpePos = Label57.Text
 
             cifra = 0
 
-            cifra = CSng(TextBox13.Text) + Label57.Text
+            cifra = CSng("0" & TextBox13.Text) + Label57.Text
 
             Label58.Text = Format(cifra, "##,##0.00")
 

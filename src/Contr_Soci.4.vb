@@ -211,11 +211,11 @@ SALT2:
                 Exit Sub
             End If
 
-            ' Total due, for example 500 + 80 single-room surcharge = 580.
+            ' Total due, for example 500 + 80 single-room surcharge = 580, with its cents.
             If CameraSing = "SI" Then
-                spesatot = Val(TextBox20.Text) + Val(MaggiorCam)
+                spesatot = CSng(TextBox20.Text) + CSng("0" & MaggiorCam)
             Else
-                spesatot = Val(TextBox20.Text)
+                spesatot = CSng(TextBox20.Text)
             End If
             ' Outside cap_Ce, or for a non-member, CheckBox7 is cleared when the register number
             ' is "NO" or "-". While checked, TextBox26 is deducted from the total.

@@ -298,8 +298,6 @@ XXX:
         If Val(SommPagata) = 0 Then SommPagata = Label47.Text
         TextBox15.Text = SommPagata
 
-        ' When CheckBox7 is unchecked and Tesseram is "KO", none of these branches sets
-        ' SommTotale, so it keeps its previous value.
         If CheckBox7.Checked = True And Tesseram = "KO" Then
             If capcli <> cap_Ce Then SommTotale = spesatot
             If capcli = cap_Ce Then
@@ -312,7 +310,7 @@ XXX:
 
             End If
         End If
-        If CheckBox7.Checked = False And Tesseram = "OK" Then SommTotale = spesatot
+        If CheckBox7.Checked = False Then SommTotale = spesatot
         If CheckBox7.Checked = True And Tesseram = "OK" Then SommTotale = spesatot - Val(ScontSocio)
         cifra = SommTotale
         Penale.TextBox1.Text = Format(cifra, "##,##0.00")

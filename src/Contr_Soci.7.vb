@@ -37,8 +37,8 @@ Partial Public Class Contr_Soci
                 CheckBox4.Checked = False
                 Exit Sub
             End If
-            ' A zero amount needs explicit confirmation, and the single-room option is then
-            ' cleared.
+            ' A zero amount needs explicit confirmation. The single-room option is then cleared, and
+            ' the box holds the confirmed 0,00, which the steps below convert.
             If Not IsNumeric(TextBox13.Text) OrElse CSng(TextBox13.Text) = 0 Then
                 MESSAGGIO = ""
                 MESSAGGIO = MsgBox("NESSUN IMPORTO INSERITO " & Chr(13) & _
@@ -47,6 +47,7 @@ Partial Public Class Contr_Soci
                     Exit Sub
                 End If
                 CheckBox4.Checked = False
+                TextBox13.Text = "0,00"
             End If
         End If
 

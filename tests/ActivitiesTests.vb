@@ -124,6 +124,7 @@ Public Class ActivitiesTests
     <Fact>
     Public Sub ContributoArretratoInserito()
         Avvia()
+        InserisciSocio(2, "VERDI LUCA", tessera:=False)
         Evento(Maschere.Paginiz.GestAttivita, "Click")
         Dim f = Maschere.Frequenze
         Evento(f.Button6, "Click")
@@ -147,6 +148,10 @@ Public Class ActivitiesTests
         Evento(c.TextBox4, "Validated")
         Evento(c.Button1, "Click")
         Assert.Equal({"2|0001|" & Stagione & "|110,50", "2|0001|2020-2021|40,00"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodicAtt || '|' || CodicSoc || '|' || AnnoAtt || '|' || ImportContr FROM ContrAttiv"))
+        ' A member with no contribution gets a new form, without ROSSI's activity.
+        f.ComboBox1.SelectedItem = "VERDI LUCA"
+        Evento(f.Button6, "Click")
+        Assert.Equal({"NUOVO", ""}, {Maschere.Inse_Contr.Label8.Text, Maschere.Inse_Contr.TextBox5.Text})
     End Sub
 
     <Fact>
@@ -165,6 +170,7 @@ Public Class ActivitiesTests
     <Fact>
     Public Sub AttivitaDellaTesseraSalvate()
         Avvia()
+        InserisciSocio(2, "VERDI LUCA", tessera:=False)
         Evento(Maschere.Paginiz.GestAttivita, "Click")
         Dim f = Maschere.Frequenze
         f.ComboBox1.SelectedItem = "ROSSI MARIO"
@@ -173,6 +179,11 @@ Public Class ActivitiesTests
         f.CheckBox2.Checked = True
         Evento(f.SalvaAtt, "Click")
         Assert.Equal({"SI / SI|SI|NO"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT AttPiscina || '|' || AttPalestra || '|' || AttBallo FROM Tessere"))
+        ' A member with no card shows no activity and no card number of ROSSI's.
+        f.ComboBox1.SelectedItem = "VERDI LUCA"
+        Evento(f.Button2, "Click")
+        Assert.False(f.CheckBox4.Checked Or f.CheckBox5.Checked Or f.CheckBox2.Checked)
+        Assert.Equal("", f.TextBox14.Text)
     End Sub
 
     <Fact>
@@ -212,6 +223,22 @@ Public Class ActivitiesTests
         Assert.Equal({"0004|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT MovimentoConto || '|' || ImpoertMovContoC FROM ContoCorrente"))
     End Sub
 
+    ' No amount when the card is chosen nor when saved, confirmed at zero: the booking is saved at zero.
+    <Fact>
+    Public Sub PrenotazioneAZeroConLaCarta()
+        Avvia()
+        Dim c = Gita()
+        c.TextBox1.Text = "ROSSI"
+        c.TextBox1.Modified = True
+        Evento(c.TextBox1, "Validated")
+        c.TextBox13.Text = ""
+        Evento(c.RadioButton6)
+        c.TextBox13.Text = ""
+        Evento(c.SALVACLI)
+        Assert.Contains(TestEnv.Messaggi, Function(m) m.StartsWith("NESSUN IMPORTO INSERITO"))
+        Assert.Equal({"0001|0,00"}, TestEnv.Leggi("GITA.mdb", "SELECT CodiceSocioEV || '|' || ImportoVersatoEV FROM MovimentiEV"))
+    End Sub
+
     <Fact>
     Public Sub PrenotazioneRevocataConPenale()
         Avvia()
@@ -220,7 +247,7 @@ Public Class ActivitiesTests
         RevocaConPenale(c)
         ' 10 % of 60,50, in whole euros, is kept and 54,50 goes back, on the form and the receipt; the
         ' revoke is recorded as the member's credit.
-        Assert.Equal("54,50", Maschere.Penale.TextBox4.Text)
+        Assert.Equal({"60,50", "54,50"}, {Maschere.Penale.TextBox1.Text, Maschere.Penale.TextBox4.Text})
         Assert.Matches("SOMMA RESTITUITA\s+54,50\n", UltimaStampa())
         Assert.Equal({"RP01|6,00|" & Now.Date.ToString("dd/MM/yyyy")}, TestEnv.Leggi("GITA.mdb", "SELECT CodiveMovimentoEV || '|' || ImportoVersatoEV || '|' || StatoPrenotazione FROM MovimentiEV"))
         Assert.Equal({"RP01|54,50|A5U"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov || '|' || TipoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
@@ -276,6 +303,20 @@ Public Class ActivitiesTests
         Assert.Equal({"RP01|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT Movimento || '|' || ImportoMov FROM PrimaNota WHERE TipoMov = 'A5U'"))
         ' The refund receipt's CONTEGGI, formatted.
         Assert.Matches("Somma Pagata\s+50,00\n\s+Penale Addebitata\s+0,00\n", UltimaStampa())
+    End Sub
+
+    ' Opened again from the main window, the cancelled event lists its one booking once.
+    <Fact>
+    Public Sub EventoAnnullatoRiapertoConUnaPrenotazione()
+        Avvia()
+        Dim c = Gita()
+        Prenota(c, "ROSSI")
+        Evento(c.AnnStra)
+        Evento(c.CONFERMA)
+        Evento(c.USCITA)
+        Evento(Maschere.Paginiz.EventiSTRA)
+        c.ComboBox2.SelectedItem = "GITA"
+        Assert.Equal(1, c.ListBox4.Items.Count)
     End Sub
 
     ' The member picked first (the last booking was the non-member's), then the non-member: each
