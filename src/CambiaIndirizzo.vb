@@ -144,9 +144,12 @@ Public Class CambiaIndirizzo
     End Sub
 
     Private Sub TextBox3_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox3.Validated
-        If TextBox3.Text = "" Then
+        If TextBox3.Text = "" Or Not TextBox3.Modified Then
             Exit Sub
         End If
+        ' Only a name typed since the box was last left is appended, so leaving it again does not
+        ' add it twice.
+        TextBox3.Modified = False
         ' The text is appended with no separator, so TextBox2 should already end in "\", e.g.
         ' "C:\Dati\" plus "Nuova" gives "C:\Dati\Nuova".
         TextBox2.Text = TextBox2.Text + TextBox3.Text

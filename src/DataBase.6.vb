@@ -161,10 +161,11 @@ Partial Module DataBase
 
                     End If
                 End If
-                If y > 0 Then
+                If y > 0 And datrinnovo <> "-" Then
 
                     ' A card whose year and renewal date equal the member's own values counts in
-                    ' NuTe. A card with a different year and a later renewal date counts in nuis.
+                    ' NuTe. A card with a different year and a later renewal date counts in nuis. A
+                    ' member with no renewal date ("-") is not classified.
                     If Val(Annotess) = Val(annotessera) And CDate(DataRinn) = CDate(datrinnovo) Then
                         NuTe(y) = NuTe(y) + 1
                     ElseIf Val(Annotess) <> Val(annotessera) And CDate(DataRinn) > CDate(datrinnovo) Then

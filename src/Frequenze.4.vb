@@ -29,6 +29,8 @@ Partial Public Class Frequenze
         If Not TextBox7.Text = "" Then
 
             numercli = Trim(TextBox7.Text)
+            Button4_Click(sender, e)
+            AttivPisc = "" : AttivPale = "" : AttivBallo = "" : AttivGinn = "" : AttivBGrup = "" : NumTessAff = ""
             ATTIVIT.Visible = True
             cifra = "0"
             TextBox21.Text = Format(cifra, "##,##0.00")
@@ -45,8 +47,8 @@ Partial Public Class Frequenze
             ConnessioneS.Open()
             rstcli.Connection = ConnessioneS
             rst3 = rstcli.ExecuteReader
-            ' If several card rows match, the last one read wins. If none match, these fields keep
-            ' what they held before this click.
+            ' If several card rows match, the last one read wins. If none match, no activity is
+            ' ticked and no card number is shown.
             Do While rst3.Read()
                 CodSoc = rst3!CodiceTesSocio
                 NumTessAff = rst3!tesseraaff
@@ -62,7 +64,7 @@ Partial Public Class Frequenze
             Loop
 
             ' "SI" ticks the first box of an activity pair, and "SI / SI" also ticks the second.
-            ' Boxes are only set here, never cleared, which is why Button4 unticks them.
+            ' The boxes were unticked above through Button4.
             If AttivPisc = "SI" Then CheckBox4.Checked = True
             If AttivPisc = "SI / SI" Then
                 CheckBox4.Checked = True
@@ -165,6 +167,7 @@ Partial Public Class Frequenze
         Inse_Contr.TextBox2.Text = ""
         Inse_Contr.TextBox3.Text = ""
         ImpContrAtt = CSng("0")
+        CodAtt = "" : CostMagg = 0
         Inse_Contr.TextBox4.Text = ""
         Inse_Contr.TextBox5.Text = ""
         Inse_Contr.Label6.Text = ""

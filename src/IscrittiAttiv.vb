@@ -3,7 +3,7 @@ Public Class IscrittiAttiv
     Dim annoA, annoB, NAttiv, socio As Object
     ''' <summary>
     ''' rig and Lin are used at indices 1–5, one per activity list. numins holds the member codes
-    ''' already listed and is cleared only at indices 1–500.
+    ''' (each followed by its activity number) already listed and is cleared only at indices 1–500.
     ''' </summary>
     Dim Casella(1000), rig(6), Lin(6), numins(500), n As Object
 
@@ -200,15 +200,15 @@ Public Class IscrittiAttiv
                 n = n + 1
                 j = 0
                 For indice = 1 To n
-                    ' A code already in numins skips the whole card only when the current activity
-                    ' equals a, the highest-numbered activity marked on this card. n is then
-                    ' stepped back so the slot is reused.
-                    If Val(CodSoc) = Val(numins(indice)) And Val(Attiv_X) = a Then
+                    ' numins holds the member code followed by the activity number. A card whose
+                    ' member an earlier card already listed under this activity is skipped whole.
+                    ' n is then stepped back so the slot is reused.
+                    If Val(CodSoc & Attiv_X) = Val(numins(indice)) Then
                         n = n - 1
                         GoTo salto
                     End If
                 Next indice
-                numins(n) = CodSoc
+                numins(n) = CodSoc & Attiv_X
                 GoTo salto5
             End If
 salto2:
@@ -222,12 +222,12 @@ salto2:
                 End If
                 n = n + 1
                 For indice = 1 To n
-                    If Val(CodSoc) = Val(numins(indice)) And Val(Attiv_X) = a Then
+                    If Val(CodSoc & Attiv_X) = Val(numins(indice)) Then
                         n = n - 1
                         GoTo salto
                     End If
                 Next indice
-                numins(n) = CodSoc
+                numins(n) = CodSoc & Attiv_X
                 GoTo salto5
             End If
 salto3:
@@ -242,12 +242,12 @@ salto3:
                 End If
                 n = n + 1
                 For indice = 1 To n
-                    If Val(CodSoc) = Val(numins(indice)) And Val(Attiv_X) = a Then
+                    If Val(CodSoc & Attiv_X) = Val(numins(indice)) Then
                         n = n - 1
                         GoTo salto
                     End If
                 Next indice
-                numins(n) = CodSoc
+                numins(n) = CodSoc & Attiv_X
                 GoTo salto5
             End If
 salto4:
@@ -262,12 +262,12 @@ salto4:
                 End If
                 n = n + 1
                 For indice = 1 To n
-                    If Val(CodSoc) = Val(numins(indice)) And Val(Attiv_X) = a Then
+                    If Val(CodSoc & Attiv_X) = Val(numins(indice)) Then
                         n = n - 1
                         GoTo salto
                     End If
                 Next indice
-                numins(n) = CodSoc
+                numins(n) = CodSoc & Attiv_X
                 GoTo salto5
             End If
 salto6:
@@ -284,12 +284,12 @@ salto6:
                 End If
                 n = n + 1
                 For indice = 1 To n
-                    If Val(CodSoc) = Val(numins(indice)) And Val(Attiv_X) = a Then
+                    If Val(CodSoc & Attiv_X) = Val(numins(indice)) Then
                         n = n - 1
                         GoTo salto
                     End If
                 Next indice
-                numins(n) = CodSoc
+                numins(n) = CodSoc & Attiv_X
 
             Else
                 GoTo salto

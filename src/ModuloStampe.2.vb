@@ -32,6 +32,8 @@ Module ModuloStampe
 
         'Ottengo oggetti applicativi di Excel
 
+        ' From here on, a failing call is skipped and execution goes on with the next line, so a
+        ' short list field does not stop the list. A missing template stops it with its message.
         On Error Resume Next
 
         'crea oggetto Excel (crea sessione Excel) 
@@ -39,6 +41,11 @@ Module ModuloStampe
 
         ' Apre la cartella di lavoro
         WB1 = xls.Workbooks.Open(DestFile)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            xls.Quit()
+            Exit Sub
+        End If
 
         ' Rende l’applicazione visibile 
         xls.Visible = True

@@ -139,10 +139,12 @@ Public Class MembersTests
         ' A member who died in 2001, the year alone in NomeCompagno, is counted among the early deaths.
         InserisciSocio(9, "NERI PIO", tessera:=False)
         TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET SituazioneAnag = 'DECEDUTO', NomeCompagno = '2001' WHERE CodiceSocio = '0009'")
+        ' A member with this year's card and no renewal date ("-") is counted without stopping the run.
+        InserisciSocio(3, "GIALLI ANNA", "01/01/" & Now.Year - 81)
         AttivoFlag14 = "SI"
         Evento(Maschere.Paginiz.Statistiche)
         Dim s = Maschere.Statistic
-        Assert.Equal({"4", "81", "2", "2", "1"}, {s.TextBox19.Text, s.TextBox38.Text, s.TextBox2.Text, s.TextBox36.Text, s.TextBox50.Text})
+        Assert.Equal({"5", "81", "3", "3", "1"}, {s.TextBox19.Text, s.TextBox38.Text, s.TextBox2.Text, s.TextBox36.Text, s.TextBox50.Text})
     End Sub
 
     <Fact>
@@ -263,14 +265,17 @@ Public Class MembersTests
         NuovoSocio("ROSSI MARIO")
         Blocco()
         Dim t = Rinnovo("ROSSI MARIO", "101")
-        t.CheckBox1.Checked = True : t.CheckBox5.Checked = True
+        t.CheckBox1.Checked = True : t.CheckBox5.Checked = True : t.CheckBox8.Checked = True
         Evento(t.SALVACLI, "Click")
         Dim stagione = Now.Year & "/" & (Now.Year + 1)
         TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO FregAttivita (TesseraSocio, AttivitaSocio, MeseAttivita, AnnoAttivita, ImportoCentro) VALUES ('0001', '1', '10', '" & stagione & "', '5')")
+        TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO FregAttivita (TesseraSocio, AttivitaSocio, MeseAttivita, AnnoAttivita, ImportoCentro) VALUES ('0001', '4', '10', '" & stagione & "', '0')")
         Maschere.Frequenze.TextBox8.Text = stagione
         Evento(Maschere.Frequenze.ListaIscritti, "Click")
         Evento(Maschere.IscrittiAttiv, "Activated")
         Assert.Matches("^ROSSI MARIO +- 0001 - SI$", Assert.Single(Maschere.IscrittiAttiv.ListBox1.Items.Cast(Of String)))
+        ' His gymnastics, the card's other activity, lists him too.
+        Assert.Matches("^ROSSI MARIO +- 0001$", Assert.Single(Maschere.IscrittiAttiv.ListBox4.Items.Cast(Of String)))
     End Sub
 
     <Fact>
@@ -278,6 +283,11 @@ Public Class MembersTests
         Avvia()
         Dim nuova = Path.Combine(Path.GetTempPath(), "elsavo-nuova-" & Guid.NewGuid().ToString("N"))
         Evento(Maschere.Paginiz.ScegliCartella, "Click")
+        ' A new folder's name typed, the box left twice: the name is added once.
+        Dim c = Maschere.CambiaIndirizzo
+        c.TextBox2.Text = "X\" : c.TextBox3.Text = "NUOVA" : c.TextBox3.Modified = True
+        Evento(c.TextBox3, "Validated") : Evento(c.TextBox3, "Validated")
+        Assert.Equal("X\NUOVA", c.TextBox2.Text)
         ' Confirmed with no folder chosen: the message, and the data folder in use stays.
         Dim prima = percorso
         Maschere.CambiaIndirizzo.TextBox2.Text = ""

@@ -47,6 +47,11 @@ Public Class PrintingTests
         Assert.StartsWith("0025" & vbTab & "SOCIO 25", pag(1)(8))
         Assert.Equal(9, pag(1).Length)
         Assert.Contains("PAGINA N° 2", pag(1)(4))
+        ' Without its template the list tells so and prints nothing.
+        IO.File.Delete(Path.Combine(percorso, "Stampe", "ElencoSoci.xls"))
+        Evento(p.Stampelen, "Click")
+        Assert.Contains(TestEnv.Messaggi, Function(m) m.Contains("ElencoSoci.xls"))
+        Assert.Equal(2, Pagine().Count)
     End Sub
 
     <Fact>
