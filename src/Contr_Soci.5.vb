@@ -429,9 +429,7 @@ XXX:
             If risposta = vbNo Then Exit Sub
             If risposta = vbYes Then
                 Azione = "ANNULLA"
-                ' PrenotPag is zeroed before trovapaganti so the count shown covers only this
-                ' event.
-                PrenotPag = 0
+                ' trovapaganti zeroes PrenotPag, so the count shown covers only this event.
                 Call trovapaganti()
                 Label54.ForeColor = Color.Red
                 Label54.Text = "Per questa attivita ci sono n° " & PrenotPag & " prenotazioni per un importo di € " & Format(TotaIncas, "##,##0.00") & "   Clicca sulla SPUNTA per Confermare " & vbCr & vbCr & " Oppure su STOP per annullare "

@@ -396,7 +396,6 @@ Partial Public Class Contr_Soci
         End If
 
         If Azione = "ANNULLA" Then
-            ListBox4.Items.Clear()
             Label1.Text = "ANNULLA L'EVENTO " & TextBox16.Text
             ListBox4.Visible = True
             trovapaganti()
