@@ -354,18 +354,18 @@ Partial Public Class Contr_Soci
     End Sub
 
     ''' <summary>
-    ''' Checking adds the single-room surcharge MaggiorCam and unchecking removes it. In both
-    ''' directions ImpContEve, the last amount read by trovapaganti, is also subtracted.
+    ''' Checking adds the single-room surcharge MaggiorCam and unchecking removes it, so the total
+    ''' returns to its first value.
     ''' </summary>
     Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If CheckBox1.Checked Then
             CameraSing = "SI"
-            cifra = Val(Val(TextBox13.Text)) - Val(ImpContEve) + Val(MaggiorCam)
+            cifra = Val(Val(TextBox13.Text)) + Val(MaggiorCam)
             TextBox13.Text = Format(cifra, "##,##0.00")
         Else
             CameraSing = "NO"
-            cifra = Val(Val(TextBox13.Text)) - Val(ImpContEve) - Val(MaggiorCam)
+            cifra = Val(Val(TextBox13.Text)) - Val(MaggiorCam)
             TextBox13.Text = Format(cifra, "##,##0.00")
 
 

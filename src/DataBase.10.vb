@@ -238,9 +238,9 @@ ERR:
     End Sub
     Public Sub modifica_CreditoSoci()
         Connessione.Close()
-        ' Rows are matched on member and year only, so every credit of that member in that year
-        ' gets the same values; member and year are written back unchanged.
-        Dim cmdPre As New OleDbCommand("UPDATE CreditoSoci SET CreditoSoci.AnnoCredito= ? , CreditoSoci.CodiceCredito=?,CreditoSoci.InportoCredito=?, CreditoSoci.DataRimbCredito=?, CreditoSoci.DataCreaCredito=?, CreditoSoci.SocioCredito=? WHERE CreditoSoci.SocioCredito= ? and CreditoSoci.AnnoCredito= ?")
+        ' The row is matched on member, year, code and creation date as shown on the form, so the
+        ' member's other credits of that year keep their values.
+        Dim cmdPre As New OleDbCommand("UPDATE CreditoSoci SET CreditoSoci.AnnoCredito= ? , CreditoSoci.CodiceCredito=?,CreditoSoci.InportoCredito=?, CreditoSoci.DataRimbCredito=?, CreditoSoci.DataCreaCredito=?, CreditoSoci.SocioCredito=? WHERE CreditoSoci.SocioCredito= ? and CreditoSoci.AnnoCredito= ? and CreditoSoci.CodiceCredito= ? and CreditoSoci.DataCreaCredito= ?")
         cmdPre.Parameters.AddWithValue("?", AnnoCred & "")
         cmdPre.Parameters.AddWithValue("?", CodCred & "")
         cmdPre.Parameters.AddWithValue("?", ImpCred & "")
@@ -249,6 +249,8 @@ ERR:
         cmdPre.Parameters.AddWithValue("?", SocCred & "")
         cmdPre.Parameters.AddWithValue("?", SocCred & "")
         cmdPre.Parameters.AddWithValue("?", AnnoCred & "")
+        cmdPre.Parameters.AddWithValue("?", CodCred & "")
+        cmdPre.Parameters.AddWithValue("?", datCreaCred & "")
         Connessione.Open()
         cmdPre.Connection = Connessione
 

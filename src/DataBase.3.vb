@@ -440,7 +440,7 @@ k1:
 
         ModuloVariabili.NumePre = "RP01"
         ModuloVariabili.NotaPre = "Rimborso Contributo x Revoca prenotazione "
-        ModuloVariabili.VoceCosti = "Attivita interne"
+        ModuloVariabili.VoceCosti = "Attività interne"
         ModuloVariabili.TipoPre = "U"
         RegistraNote()
 

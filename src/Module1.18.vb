@@ -215,12 +215,12 @@ Partial Module Module1
             Resocont.TextBox12.Text = Format((cifra), "##,##0.00")
             TotaleEntrate = 0
             TotaleUscite = 0
-            ' The check clears only ResiduoP and the first 20 slots. RESIDUOAPPAS1 keeps the
-            ' carry-over, which is still added to the grand total and shown on row 0.
+            ' The check clears only ResiduoP and the slots of the voci read above. RESIDUOAPPAS1
+            ' keeps the carry-over, which is still added to the grand total and shown on row 0.
             If Resocont.CheckBox1.Checked = True Then
 
                 ResiduoP = 0
-                For I = 1 To 20
+                For I = 1 To nvt
 
                     DifferenzaP(I) = 0
                     ImPentr(I) = 0

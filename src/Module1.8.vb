@@ -42,8 +42,9 @@ Partial Module Module1
         RigA = RigA + 1
         w = "                    *********************  ATTENDI  ___  CONTROLLO ARCHIVIO  **********************************"
         Resocont.ListBox1.Items.Add(w)
-        ' Any runtime error from here on jumps to label 7. That handler shows "year not found" and
-        ' moves TextBox2 one year away from anno.
+        ' Any runtime error from here on jumps to label 7. That handler shows "year not found",
+        ' moves TextBox2 one year away from anno and ends the run (through label 8 when the year
+        ' moves back, which closes the connections).
         On Error GoTo 7
         OGGETTORES = "RESOCONTO MOVIMENTI  ANNO "
         'ricaviamo la data di inizio e fine della gestione richiesta
@@ -236,10 +237,10 @@ Partial Module Module1
         TotaleUscite = 0
         ImMov = 0
 
-        ' When checked, per-voce residual lines are dropped from the listing. The overall residual
-        ' RESID still enters the cash total.
+        ' When checked, per-voce residual lines are dropped from the listing, for every voce read
+        ' above. The overall residual RESID still enters the cash total.
         If Resocont.CheckBox1.Checked = True Then
-            For contache2 As Integer = 1 To 20
+            For contache2 As Integer = 1 To nvt
                 DifferenzaP(contache2) = 0
                 ImPentr(contache2) = 0
                 ImpUscit(contache2) = 0
@@ -622,7 +623,7 @@ Partial Module Module1
             Resocont.TextBox2.Text = Val(anno) + 1
         Else
             Resocont.TextBox2.Text = Val(anno) - 1
-            Resume 1
+            Resume 8
         End If
 
     End Sub

@@ -341,9 +341,11 @@ Module ModuloStampe
                 EXapp.Selection.RowHeight = 10.5
             End If
             pagattiva = pagattiva + 1
-            ' After the total and a blank row, the next account stays on this sheet while row 46
-            ' or less is free; otherwise control falls into the new-sheet block at label 4.
-            If pagattiva <= 46 Then GoTo 3
+            ' After the total and a blank row, the next account stays on this sheet while its
+            ' heading and previous-year line fit by row 45 (it starts on row 44 or before), and the
+            ' grand total after the last account while row 46 or less is free; otherwise control
+            ' falls into the new-sheet block at label 4.
+            If pagattiva <= 44 Or (pagattiva <= 46 And whilecont = Val(vuote)) Then GoTo 3
 4:
             EXapp.Cells(47, 1).Select
             With EXapp.Selection.Font

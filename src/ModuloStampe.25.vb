@@ -99,7 +99,7 @@ Partial Module ModuloStampe
                 Dim stream As New System.IO.StreamReader(CartelCom & Comun_Soci.TextBox10.Text & ".txt")
                 Dim s As String = ""
                 ' Body text starts at row 27, so a 5-line text fills rows 27 to 31. Only rows up
-                ' to 46 reach the sheet, and the righe array ends at row 65.
+                ' to 46 reach the sheet, so reading stops after 20 lines.
                 pp = pp + 1
                 a = 0
                 Dim m, ap As Integer
@@ -111,7 +111,7 @@ Partial Module ModuloStampe
                         righe(pp) = s
                         pp = pp + 1
                     End If
-                Loop Until s Is Nothing
+                Loop Until s Is Nothing Or pp > 46
 
                 stream.Close()
                 a = pp + 8
@@ -147,6 +147,8 @@ Partial Module ModuloStampe
                     xlApp.Cells(I, 2).Select()
                     xlApp.ActiveCell.FormulaR1C1 = righedati(I)
                 Next
+                xlApp.Cells(14, 1).Select()
+                xlApp.ActiveCell.FormulaR1C1 = righe(14)
                 xlApp.Cells(23, 1).Select()
                 xlApp.ActiveCell.FormulaR1C1 = righe(23)
                 For I = 24 To 46

@@ -143,7 +143,7 @@ Partial Module ModuloStampe
                 stringa = Split(dato, "|")
                 tag4 = UBound(stringa)
                 iv(riga) = Trim(stringa(0))
-                cv(riga) = Val(stringa(1))
+                cv(riga) = CDbl(stringa(1))
                 For I = 3 To 11
                     IVD(riga, I) = stringa(I)
                 Next
@@ -387,7 +387,7 @@ Partial Module ModuloStampe
                     importo = Format(importo, "##,##0.00")
                     .ActiveCell.FormulaR1C1 = importo
 
-                    MontanteDareTotale = MontanteDareTotale + Val(importo)
+                    MontanteDareTotale = MontanteDareTotale + CDbl(importo)
 
                     For I = 3 To 10
                         .Cells(Colind, I).Select()

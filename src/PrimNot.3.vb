@@ -132,6 +132,8 @@ Partial Public Class PrimNot
                 AnnoGestCont = TextBox14.Text
                 '---------------GESTIONE IMPORTO CONTO CORRENTE-------------------
                 If RadioButton7.Checked And RadioButton2.Checked Then
+                    ' A cash deposit leaves the cash and goes into the bank account as positive.
+                    cifra = ImMovCont
                 ElseIf RadioButton6.Checked And RadioButton1.Checked Then
                     ' A withdrawal with RadioButton1 goes to the bank account as negative.
                     ' Otherwise RadioButton2 is negative and RadioButton1 positive. With neither
@@ -274,6 +276,8 @@ Partial Public Class PrimNot
     Private Sub TextBox13_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox13.Validated
         Dim lunTesto As Integer
         Dim lunghezza As Integer
+        ' Only an amount typed since the box was last left is taken off the reimbursement below.
+        Dim nuovo As Boolean = TextBox13.Modified
         If TextBox13.Text = "" Then Exit Sub
         ' Dots become commas before conversion, so "12.5" is read as 12,5 under a comma decimal
         ' separator. An amount that already has its comma, such as a formatted 1.000,00, keeps
@@ -283,12 +287,13 @@ Partial Public Class PrimNot
         TextBox13.Text = Format(cifra, "##,##0.00")
         lunghezza = Len(TextBox13.Text)
         lunTesto = lunghezza
-        If TextBox9.Text = "RS03" Then
+        If TextBox9.Text = "RS03" And nuovo Then
             Dim Tra As Object
-            ' Three times the amount is taken off InportoNRimb, e.g. 10,00 gives Tra = 30. This
-            ' runs on every validation of an RS03 row, so validating twice subtracts twice.
+            ' Three times the amount is taken off InportoNRimb, e.g. 10,00 gives Tra = 30, once for
+            ' each amount typed: leaving the box again subtracts nothing more.
             Tra = (TextBox13.Text * 3000) / 1000
             InportoNRimb = InportoNRimb - Tra
+            TextBox13.Modified = False
         End If
 
     End Sub

@@ -223,9 +223,9 @@ Partial Public Class PrimNot
         TextBox10.Visible = True
 
         ' The last character of Movimento gives the direction, e.g. "A12E" has lun = 4 and Mid
-        ' gives "E". Movimento must not be empty, because Mid with a start of 0 raises an
-        ' ArgumentException.
-        lun = Len(TipoPre)
+        ' gives "E". An empty Movimento, which the insert button allows, reads from 1 and gives
+        ' neither (Mid with a start of 0 would raise an ArgumentException).
+        lun = Math.Max(Len(TipoPre), 1)
 
         If Mid(TipoPre, lun, 1) = "E" Then
             RadioButton1.Checked = True

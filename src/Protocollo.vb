@@ -81,10 +81,11 @@ L0:
         End While
         Connessione.Close()
         ' This builds count, dash, last two digits of anno, then left-pads with zeros to six
-        ' characters. For example, NP = 7 and anno = 2024 give "7-24", then "007-24".
+        ' characters. For example, NP = 7 and anno = 2024 give "7-24", then "007-24"; from 1000
+        ' entries the number is already longer and is left as it is.
         TextBox1.Text = Val(NP) & "-" & Mid(anno, 3, 2)
         Do
-            If Len(TextBox1.Text) = 6 Then
+            If Len(TextBox1.Text) >= 6 Then
                 Exit Do
             End If
             TextBox1.Text = "0" & TextBox1.Text
@@ -144,7 +145,7 @@ L0:
             ' NP must already hold the count for the year from leggiProtocollo. With NP = 9 this
             ' gives "010-24".
             TextBox6.Text = Val(NP) + 1 & "-" & Mid(anno, 3, 2)
-            Do Until Len(TextBox6.Text) = 6
+            Do Until Len(TextBox6.Text) >= 6
                 TextBox6.Text = "0" & TextBox6.Text
             Loop
             inspro = inspro + 1
@@ -153,7 +154,7 @@ L0:
         End If
         If Trim(MioDato) = "USCITA" Then
             TextBox6.Text = Val(NP) + 1 & "-" & Mid(anno, 3, 2)
-            Do Until Len(TextBox6.Text) = 6
+            Do Until Len(TextBox6.Text) >= 6
                 TextBox6.Text = "0" & TextBox6.Text
             Loop
             inspro = inspro + 1
@@ -266,11 +267,13 @@ L0:
             Exit Sub
         End If
         NProt = TextBox6.Text
-        ' This matches the ComboBox1 item exactly, including the trailing space in "ENTRATA ".
-        If TextBox7.Text = "ENTRATA " Then
+        ' The direction shown in ComboBox1, which a choice and a loaded entry both set, is saved;
+        ' with none shown the entry is saved without one. "ENTRATA " has a trailing space.
+        SProt = ""
+        If ComboBox1.Text = "ENTRATA " Then
             SProt = "E"
         End If
-        If TextBox7.Text = "USCITA" Then
+        If ComboBox1.Text = "USCITA" Then
             SProt = "U"
         End If
         DProt = TextBox12.Text

@@ -519,9 +519,8 @@ Partial Public Class Scadenzario
             ii = TextBox23.Text
             cifra = ii
             IFatt = Format(cifra, "##,##0.00")
-            ' Both boxes are converted directly, so TextBox25 must already hold a number when VAT
-            ' is entered.
-            cc1 = TextBox25.Text
+            ' Both boxes are converted directly; an empty taxable amount counts as 0.
+            cc1 = "0" & TextBox25.Text
             cc2 = TextBox23.Text
             cifra = cc1 + cc2
             TextBox2.Text = Format(cifra, "##,##0.00")

@@ -28,6 +28,12 @@ Public Class AccountingTests
         Clic(p, "Salvacli_Click")
     End Sub
 
+    ''' <summary>One cash income of the amount for each note whose code is like codici, in the year, written straight into the cash book.</summary>
+    Private Shared Sub Incassi(codici As String, importo As String, anno As Integer)
+        TestEnv.Scrivi("DatiCentro.mdb", "INSERT INTO PrimaNota (CodiceSocioMov, Movimento, ImportoMov, MotivoMov, DataMov, DocumentoMov, TipoMov, NumeroAssegno, AnnoGestione, CodiceGruppo, Documento, RicevutaStra, Operatore) " &
+                       "SELECT '0000', CodicePrest, '" & importo & "', Notaprest, '10/01/" & anno & "', 'Contanti', 'E', '-', '" & anno & "', '001', '-', '-', 'ADMIN' FROM NotePrest WHERE CodicePrest LIKE '" & codici & "'")
+    End Sub
+
     <Fact>
     Public Sub EntrataInContantiEUscitaConBonificoEDIlSuoCosto()
         Registra("Incasso BAR", "Gestione Centro", "100", Maschere.PrimNot.RadioButton3)
@@ -74,6 +80,7 @@ Public Class AccountingTests
     Public Sub VersamentoInBancaModificatoSenzaRigheInPiu()
         Registra("Deposito in banca", "Gestione Centro", "100", Maschere.PrimNot.RadioButton7)
         Assert.Equal(2, Db("SELECT * From PrimaNota").Count)
+        Assert.Equal({"D001 100,00"}, Db("SELECT MovimentoConto||' '||ImpoertMovContoC From ContoCorrente"))
         Dim p = Maschere.PrimNot
         p.CheckBox4.Checked = True
         Clic(p, "Button1_Click")
@@ -83,6 +90,24 @@ Public Class AccountingTests
         p.RadioButton7.Checked = True : Clic(p, "RadioButton7_Click", p.RadioButton7)
         Clic(p, "Salvacli_Click")
         Assert.Equal({"D001 150,00", "D001 150,00"}, Db("SELECT Movimento||' '||ImportoMov From PrimaNota"))
+    End Sub
+
+    ' A bar expense refund (RS03) with its receipt: the amount, typed once and left twice, is taken once off the part not refunded.
+    <Fact>
+    Public Sub RimborsoSpeseBarConLaRicevuta()
+        ' The note is stored with a trailing space, which the lookup by its trimmed text does not find here.
+        TestEnv.Scrivi("DatiCentro.mdb", "UPDATE NotePrest SET Notaprest = rtrim(Notaprest) WHERE CodicePrest = 'RS03'")
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        Dim p = Maschere.PrimNot
+        p.ComboBox1.SelectedIndex = p.ComboBox1.FindString("Rimborso Spese servizio bar")
+        p.ComboBox2.SelectedIndex = p.ComboBox2.FindString("Gestione Centro")
+        p.TextBox20.Text = "0001"
+        InportoNRimb = "100"
+        p.TextBox13.Text = "10" : p.TextBox13.Modified = True : Clic(p, "TextBox13_Validated") : Clic(p, "TextBox13_Validated")
+        p.RadioButton3.Checked = True : Clic(p, "RadioButton3_Click", p.RadioButton3)
+        TestEnv.Risposte.Enqueue(DialogResult.Yes)
+        Clic(p, "Salvacli_Click")
+        Assert.Equal({"RS03|10,00|70"}, Db("SELECT CodiceRimborso||'|'||InportoRimborso||'|'||InportoNonRimborso From Rimborsi"))
     End Sub
 
     ' A cash expense with the shop's receipt opens again from the list with its supplier and receipt number.
@@ -126,10 +151,16 @@ Public Class AccountingTests
         Assert.Equal("", p.TextBox28.Text)
         p.TextBox28.Text = "77" : Clic(p, "TextBox28_Validated")
         p.ComboBox4.SelectedIndex = 0
-        p.TextBox31.Text = "U"
+        ' Saved with no Movimento, which the insert allows, the note can still be chosen.
+        p.TextBox31.Text = ""
         Clic(p, "Button7_Click")
         Assert.Equal({"Pulizie straordinarie"}, Db("SELECT Notaprest From noteprest Where CodicePrest='0077'"))
         Assert.False(p.INSNOT.Visible)
+        p.Close()
+        Clic(Maschere.Paginiz, "PrimaNota_Click")
+        p = Maschere.PrimNot
+        p.ComboBox1.SelectedIndex = p.ComboBox1.FindString("Pulizie straordinarie")
+        Assert.Equal("0077", p.TextBox9.Text)
     End Sub
 
     <Fact>
@@ -167,6 +198,31 @@ Public Class AccountingTests
         r.ListBox1.SelectedIndex = r.ListBox1.Items.Cast(Of String).ToList().FindIndex(Function(l) l.Contains("Incasso BAR"))
         Clic(r, "ListBox1_Click")
         Assert.Contains(r.ListBox2.Items.Cast(Of String), Function(l) l.Contains("TOTALE") And l.Contains("100,00"))
+        ' The year before, with no archive of its own, is told as not found once.
+        TestEnv.Messaggi.Clear()
+        Clic(r, "Command2_Click")
+        Assert.Single(TestEnv.Messaggi, Function(m) m.Contains("non è stato trovato"))
+        ' With Data ticked no voce shows a residual of the years before, the twenty-first neither.
+        TestEnv.Scrivi("DatiCentro.mdb", "WITH RECURSIVE n(i) AS (SELECT 6 UNION ALL SELECT i + 1 FROM n WHERE i < 21) INSERT INTO VoceMov (VoceCostoMov) SELECT 'Voce ' || i FROM n")
+        TestEnv.Scrivi("DatiCentro.mdb", "INSERT INTO NotePrest VALUES ('X021', 'Nota ventuno', 'Voce 21', 'E')")
+        Incassi("X021", "40,00", Now.Year - 1)
+        Clic(r, "Command8_Click")
+        Assert.DoesNotContain(r.ListBox1.Items.Cast(Of String), Function(l) l.Contains("Residuo anno precedente"))
+    End Sub
+
+    ' The Cassa print: a voce that would start on row 45, after a voce of 32 notes, starts on the next sheet with its heading.
+    <Fact>
+    Public Sub StampaDelleVociSuDuePagine()
+        TestEnv.Scrivi("DatiCentro.mdb", "INSERT INTO VoceMov (VoceCostoMov) VALUES ('Voce A'), ('Voce B')")
+        TestEnv.Scrivi("DatiCentro.mdb", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 33) INSERT INTO NotePrest SELECT printf('Z%03d', i), 'Nota ' || i, CASE WHEN i < 33 THEN 'Voce A' ELSE 'Voce B' END, 'E' FROM n")
+        Incassi("Z%", "1,00", Now.Year)
+        Clic(Maschere.Paginiz, "Consuntivi_Click")
+        Dim r = Maschere.Resocont
+        Clic(r, "Command8_Click")
+        r.RadioButton5.Checked = True : Clic(r, "RadioButton4_Click", r.RadioButton5)
+        Dim stampa = Uscita(Cartelpdf, "resoconto Voci").Replace(vbCr, "")
+        Assert.Matches("\t Totale Voce A\t +32,00\t +0,00\n\n\n\nSEGUE PAGINA", stampa)
+        Assert.Matches("Foglio2 ===[^\n]*\n(?:[^\n]*\n){7}Voce B\n\tResiduo anno precedente *\t +0,00\t +0,00\n\tNota 33 ", stampa)
     End Sub
 
     ' The reports keep the cents in December's cash and transfer expenses and in the balances, and an amount under 1,00

@@ -92,7 +92,7 @@ Public Class DataTests
         TestEnv.Avvia()
         NuovoSocio("0007", "VERDI ANNA", "01/01/1945")
         For Each importo In {"10", "20"}
-            AnnoCred = anno : CodCred = "NS01-001" : ImpCred = importo : datRimbCred = "-" : datCreaCred = "01/02/" & anno : SocCred = "0007"
+            AnnoCred = anno : CodCred = "NS01-001" : ImpCred = importo : datRimbCred = "-" : datCreaCred = importo & "/02/" & anno : SocCred = "0007"
             scrivi_CreditoSoci()
         Next
         Maschere.Paginiz.Label57.Text = ""
@@ -102,6 +102,10 @@ Public Class DataTests
         Cerca_CreditoSoci()
         Assert.Equal("20", Maschere.Gest_Crediti.TextBox8.Text)
         Assert.Equal("VERDI ANNA", Maschere.Gest_Crediti.TextBox1.Text)
+        ' Repaid, that credit alone is changed.
+        Maschere.Gest_Crediti.CheckBox1.Checked = True
+        Evento(Maschere.Gest_Crediti.Button1)
+        Assert.Equal({"10|-", "20|" & Format(Now, "dd/MM/yyyy")}, TestEnv.Leggi("DatiCentro.mdb", "SELECT InportoCredito || '|' || DataRimbCredito FROM CreditoSoci ORDER BY DataCreaCredito"))
     End Sub
 
     <Fact>

@@ -71,6 +71,9 @@ Public Class OfficeTests
         Cerca(s, "0020." & Right(Now.Year, 2))
         Assert.Equal("100,00", s.TextBox2.Text)
         Evento(s.MODDOC, "Click")
+        ' VAT entered while the taxable amount is empty: the total is the VAT alone.
+        s.TextBox25.Text = "" : s.TextBox23.Text = "22" : Evento(s.TextBox23, "Validated")
+        Assert.Equal("22,00", s.TextBox2.Text)
         ' Taxable 5.000,00 and VAT 1.100,00 make 6.100,00, each box left twice.
         s.TextBox25.Text = "5000" : Evento(s.TextBox25, "Validated")
         s.TextBox23.Text = "1100" : Evento(s.TextBox23, "Validated") : Evento(s.TextBox23, "Validated")
@@ -236,6 +239,21 @@ Public Class OfficeTests
         Assert.Equal({"001-" & aa, "002-" & aa}, prot.Select(Function(r) CStr(r("NumeroProt"))))
         Assert.Equal({"RICHIESTA DATI", "RISPOSTA"}, prot.Select(Function(r) CStr(r("OggettoProt"))))
         Assert.Equal({"E", "U"}, prot.Select(Function(r) CStr(r("SituazioneProt"))))
+        ' Saved with no direction chosen, an entry has none, not the one saved or listed last.
+        p.TextBox3.Text = "COMUNE" : Evento(p.TextBox3, "Validated")
+        p.TextBox4.Text = "AVVISO" : Evento(p.TextBox4, "Validated")
+        p.ComboBox2.SelectedIndex = 0
+        Evento(p.TextBox1, "Validated")
+        Evento(p.SALVACLI, "Click")
+        Assert.Equal("", CStr(Righe(Connessione, "SELECT * From Protocolli Where OggettoProt='AVVISO'").Single()("SituazioneProt")))
+        ' From the thousandth entry of the year the number is longer than six characters and is left as it is.
+        TestEnv.Scrivi("DatiCentro.mdb", "WITH RECURSIVE n(i) AS (SELECT 4 UNION ALL SELECT i + 1 FROM n WHERE i < 1000) " &
+                       "INSERT INTO Protocolli (NumeroProt, AnnoProt, SituazioneProt, DataProt, OggettoProt, DestinatarioProt, ModalitaInvioProt, EmailProt) " &
+                       "SELECT printf('%03d-" & aa & "', i), '" & Now.Year & "', 'E', '01/02/" & Now.Year & "', 'AVVISO', 'COMUNE', 'FAX', '' FROM n")
+        Evento(p.VediElenco, "Click") : Evento(p.Command2, "Click")
+        Assert.Equal("1000-" & aa, p.TextBox1.Text)
+        p.ComboBox1.SelectedIndex = 1
+        Assert.Equal("1001-" & aa, p.TextBox6.Text)
     End Sub
 
     <Fact>

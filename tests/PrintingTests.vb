@@ -179,15 +179,21 @@ Public Class PrintingTests
         InserisciSocio(1, "ROSSI MARIO")
         Dim c = Maschere.Comun_Soci
         c.ListBox1.Items.Add("0001*ROSSI MARIO")
-        c.TextBox11.Text = "1" : c.TextBox10.Text = "ASSEMBLEA" : c.TextBox1.Text = "Convocazione dei soci."
+        c.TextBox11.Text = "1" : c.TextBox10.Text = "ASSEMBLEA" : c.TextBox15.Text = "007-26"
+        ' A body of 40 lines: the letter has room for 20 (rows 27 to 46), then the date on row 47.
+        c.TextBox1.Text = "Convocazione dei soci." & vbCrLf & String.Join(vbCrLf, Enumerable.Range(2, 39).Select(Function(n) "Riga " & n))
         c.CheckBox2.Checked = True
         Evento(c.Button1, "Click")
         Assert.Empty(Pagine())
         c.CheckBox2.Checked = False
         Evento(c.Button1, "Click")
-        Dim lettera = Testo(Pagine().Single())
+        Dim pagina = Pagine().Single(), lettera = Testo(pagina)
         Assert.Contains("OGGETTO: ASSEMBLEA", lettera)
+        Assert.Contains("Prot. 007-26", pagina(14))
         Assert.Contains("Convocazione dei soci.", lettera)
+        Assert.Contains("Riga 20", pagina(46))
+        Assert.DoesNotContain("Riga 21", lettera)
+        Assert.Contains(" li ", pagina(47))
         Assert.Contains("ROSSI MARIO", Uscita(CartellaElab, "ASSEMBLEA-ROSSI MARIO"))
     End Sub
 
