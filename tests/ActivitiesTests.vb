@@ -199,9 +199,7 @@ Public Class ActivitiesTests
     Public Sub PrenotazioneSalvataSoloConTipoDiPagamento()
         Avvia()
         Dim c = Gita()
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         Evento(c.SALVACLI, "Click")
         Assert.Contains("Attenzione non è stato scelto nessun tipo di pagamento ", TestEnv.Messaggi)
         Evento(c.RadioButton3, "Click")
@@ -215,9 +213,7 @@ Public Class ActivitiesTests
     Public Sub PrenotazioneConBonificoNelContoCorrente()
         Avvia()
         Dim c = Gita()
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         Evento(c.RadioButton5)
         Evento(c.SALVACLI)
         Assert.Equal({"0004|50,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT MovimentoConto || '|' || ImpoertMovContoC FROM ContoCorrente"))
@@ -228,9 +224,7 @@ Public Class ActivitiesTests
     Public Sub PrenotazioneAZeroConLaCarta()
         Avvia()
         Dim c = Gita()
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         c.TextBox13.Text = ""
         Evento(c.RadioButton6)
         c.TextBox13.Text = ""
@@ -263,9 +257,7 @@ Public Class ActivitiesTests
         Dim c = Gita()
         Prenota(c, "ROSSI")
         Evento(c.Button1)
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         Evento(c.CheckBox9)
         c.ListBox6.SelectedIndex = 0
         Assert.True(c.SALVACLI.Visible)
@@ -361,9 +353,7 @@ Public Class ActivitiesTests
         Avvia()
         InserisciSocio(2, "BIANCHI ANNA", tessera:=False)
         Dim c = Gita(quota:="60,50")
-        c.TextBox1.Text = "BIANCHI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "BIANCHI")
         Assert.Contains(TestEnv.Messaggi, Function(m) m.StartsWith("TESSERA Non rinnovata"))
         Assert.Equal({"60,50", "sessanta/50"}, {c.TextBox13.Text, c.Label13.Text})
     End Sub
@@ -374,9 +364,7 @@ Public Class ActivitiesTests
         Avvia()
         InserisciSocio(2, "BIANCHI ANNA", tessera:=False)
         Dim c = Gita("20,00", "60,50")
-        c.TextBox1.Text = "BIANCHI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "BIANCHI")
         Assert.Equal("20,00", c.TextBox13.Text)
         Evento(c.TextBox13, "DoubleClick")
         Assert.Equal({"60,50", "SALDO"}, {c.TextBox13.Text, c.Label36.Text})
@@ -393,9 +381,7 @@ Public Class ActivitiesTests
                        "TelefonoNonSocio, StatoPrenotazione, NumNonSocio, AccontoVersatoEV, CameraSingola FROM MovimentiEV")
         Evento(c.Button1)
         TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         c.TextBox13.Text = "10,25"
         Evento(c.RadioButton3)
         Evento(c.SALVACLI)
@@ -415,9 +401,7 @@ Public Class ActivitiesTests
         TestEnv.Scrivi("GITA.mdb", "UPDATE MovimentiEV SET DataVersamentoEV = '02/03/" & Now.Year & "'")
         Evento(c.Button1, "Click")
         TestEnv.Risposte.Enqueue(DialogResult.OK) : TestEnv.Risposte.Enqueue(DialogResult.No)
-        c.TextBox1.Text = "ROSSI"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI")
         Evento(c.Stampa, "Click")
         c.ListBox3.SelectedIndex = 0
         Evento(c.ListBox3, "Click")

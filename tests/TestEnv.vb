@@ -184,11 +184,16 @@ Friend Module TestEnv
         Return c
     End Function
 
-    ''' <summary>A booking paid in cash for the member or non-member typed in the name box.</summary>
-    Public Sub Prenota(c As Contr_Soci, nome As String)
+    ''' <summary>The name typed in the booking's name box and the box left, as the user looks a member up.</summary>
+    Public Sub ScriviNome(c As Contr_Soci, nome As String)
         c.TextBox1.Text = nome
         c.TextBox1.Modified = True
         Evento(c.TextBox1, "Validated")
+    End Sub
+
+    ''' <summary>A booking paid in cash for the member or non-member typed in the name box.</summary>
+    Public Sub Prenota(c As Contr_Soci, nome As String)
+        ScriviNome(c, nome)
         Evento(c.RadioButton3)
         Evento(c.SALVACLI)
     End Sub
@@ -196,9 +201,7 @@ Friend Module TestEnv
     ''' <summary>ROSSI MARIO's booking revoked with a 10 % penalty (Penale), saved.</summary>
     Public Sub RevocaConPenale(c As Contr_Soci)
         Evento(c.Button1)
-        c.TextBox1.Text = "ROSSI MARIO"
-        c.TextBox1.Modified = True
-        Evento(c.TextBox1, "Validated")
+        ScriviNome(c, "ROSSI MARIO")
         Evento(c.Button3)
         Maschere.Penale.TextBox2.Text = "10"
         Evento(Maschere.Penale.TextBox2, "Validated")
