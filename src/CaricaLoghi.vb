@@ -62,6 +62,8 @@ Public Class CaricaLoghi
         If CheckBox1.Checked = False And CheckBox2.Checked = False And CheckBox3.Checked = False Then
             Exit Sub
         End If
+        ' With no folder chosen yet there is nothing to list.
+        If dir Is Nothing Then Exit Sub
         If CheckBox1.Checked = True Then
             Estens = "*.jpg"
         End If

@@ -51,6 +51,7 @@ Partial Module DataBase
         TotDon = 0
         TotUom = 0
         DecVec = 0
+        DeceN(0) = 0
         at = 0
         soc1 = 0
         ate = 1
@@ -192,9 +193,11 @@ Partial Module DataBase
 AvanzaSocio:
             Loop
             If StatoAnag = "DECEDUTO" Or StatoAnag = "DECEDUTA" Then
-                ' When at is 0, no card fell in the year of death. The death goes to DeceN, and
-                ' the member is left out of the age and sex totals.
+                ' When at is 0, no card fell in the year of death. The death goes to DeceN of that
+                ' year (to DeceN(0) when the year is missing or outside the five), and the member
+                ' is left out of the age and sex totals.
                 If at = 0 Then
+                    y = 0
                     For index = 1 To 5
                         If Val(AnnoDec) = Val(AnnoControl(index)) Then
                             y = index

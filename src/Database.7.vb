@@ -6,9 +6,9 @@ Partial Module DataBase
         ' yields NaN here instead of an exception. For example, etatotale 3450 and Totiscr 47 give
         ' 73.4, which Int truncates to 73.
         Statistic.TextBox38.Text = Int(Val(etatotale) / Val(Totiscr))
-        ' Groups 1 to 5 are used and index 0 is ignored. The enrolment arrays further down use
-        ' indexes 1 to 4.
-        Statistic.TextBox56.Text = Val(DeceN(1)) + Val(DeceN(2)) + Val(DeceN(3)) + Val(DeceN(4)) + Val(DeceN(5))
+        ' Groups 1 to 5 are the years; index 0 holds the deaths with no year, or one outside the
+        ' five, which no column shows. The enrolment arrays further down use indexes 1 to 4.
+        Statistic.TextBox56.Text = Val(DeceN(0)) + Val(DeceN(1)) + Val(DeceN(2)) + Val(DeceN(3)) + Val(DeceN(4)) + Val(DeceN(5))
         ' TextBox50 is not filled here and must already hold its count. TextBox19 and TextBox56
         ' were set just above, so these three assignments keep their order.
         Statistic.TextBox57.Text = Val(Statistic.TextBox19.Text) - Val(Statistic.TextBox50.Text) - Val(Statistic.TextBox56.Text)

@@ -494,10 +494,10 @@ salto:
 
     Private Sub ListBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox4.SelectedIndexChanged
 
-        ' When this list is the print choice, selecting a name does nothing. Otherwise the text
-        ' before the first "-" is the padded name. It is trimmed and passed to Tesserament, and
-        ' Ritorno becomes "ATTIVITA".
-        If Ritorno = "ATTIVITA4" Then Exit Sub
+        ' When this list is the print choice, or the list is emptied on activation, nothing is
+        ' done. Otherwise the text before the first "-" is the padded name. It is trimmed and
+        ' passed to Tesserament, and Ritorno becomes "ATTIVITA".
+        If Ritorno = "ATTIVITA4" Or ListBox4.SelectedIndex < 0 Then Exit Sub
 
         MioDato = ListBox4.SelectedItem
         elem = Split(MioDato, "-")
@@ -515,7 +515,7 @@ salto:
 
     Private Sub ListBox5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox5.SelectedIndexChanged
 
-        If Ritorno = "ATTIVITA5" Then Exit Sub
+        If Ritorno = "ATTIVITA5" Or ListBox5.SelectedIndex < 0 Then Exit Sub
 
         MioDato = ListBox5.SelectedItem
         elem = Split(MioDato, "-")
@@ -533,7 +533,7 @@ salto:
 
     Private Sub ListBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox3.SelectedIndexChanged
 
-        If Ritorno = "ATTIVITA3" Then Exit Sub
+        If Ritorno = "ATTIVITA3" Or ListBox3.SelectedIndex < 0 Then Exit Sub
 
         MioDato = ListBox3.SelectedItem
         elem = Split(MioDato, "-")
@@ -550,7 +550,7 @@ salto:
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
 
-        If Ritorno = "ATTIVITA2" Then Exit Sub
+        If Ritorno = "ATTIVITA2" Or ListBox2.SelectedIndex < 0 Then Exit Sub
 
         MioDato = ListBox2.SelectedItem
         elem = Split(MioDato, "-")
@@ -571,7 +571,7 @@ salto:
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
         ' Same as the other lists: skipped when pool is the print choice. Only the text before the
         ' first "-" is passed on as the name.
-        If Ritorno = "ATTIVITA1" Then Exit Sub
+        If Ritorno = "ATTIVITA1" Or ListBox1.SelectedIndex < 0 Then Exit Sub
 
         MioDato = ListBox1.SelectedItem
         elem = Split(MioDato, "-")

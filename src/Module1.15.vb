@@ -106,6 +106,8 @@ INIZ:
                     w = "          " & NotaPre & " * " & EntrTot(nnt, nmt) & " * " & UsciTot(nnt, nmt)
                     Resocont.ListBox1.Items.Add(w)
                     RigA = RigA + 1
+                    ' The totals are one cell for all the notes, so they are listed once.
+                    Exit For
                 End If
 prosk:
             Next k

@@ -305,7 +305,7 @@ rese:
             etacli = ""
             If datnasccli <> "" Then
                 'Calcola l'eta
-                etacli = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(Now.Date))
+                etacli = etaAnni(Date.Parse(datnasccli), Date.Parse(Now.Date))
             End If
 
             newAppPath.Cells(X, 1).Select

@@ -229,10 +229,9 @@ cra00:
             ' number.
             If Trim(nnt) = "0000" Then nomesoc = nome : TrovaSocioXnome()
             If Trim(nnt) <> "0000" Then trovaSocioXnumero()
-            ' DateDiff by year counts only the change of calendar year, so someone born 31/12/2000
-            ' shows 25 on 01/01/2025. A member with no birth date gets no age.
+            ' The age in completed years. A member with no birth date gets no age.
             etacli = ""
-            If datnasccli <> "" Then etacli = DateDiff(DateInterval.Year, Date.Parse(datnasccli), Date.Parse(dd))
+            If datnasccli <> "" Then etacli = etaAnni(Date.Parse(datnasccli), Date.Parse(dd))
 cra: xls.Cells(X, 1).Select
             ' The leading apostrophe stores the value as text, so Excel keeps leading zeros and
             ' does not reformat it.

@@ -45,6 +45,7 @@ Partial Module ModuloStampe
                     stringa = Split(dato, "-")
                     tag4 = UBound(stringa)
                     iv(riga) = Trim(stringa(0))
+                    ilv(riga) = Trim(stringa(1))
                     If tag4 > 1 Then
                         If Trim(stringa(2)) = "SI" Then
                             ' at picks ContrCent(1) for PISCINA and ContrCent(2) for PALESTRA.
@@ -66,6 +67,7 @@ Partial Module ModuloStampe
                     stringa = Split(dato, "-")
                     tag4 = UBound(stringa)
                     iv(riga) = Trim(stringa(0))
+                    ilv(riga) = Trim(stringa(1))
                     If tag4 > 1 Then
                         If Trim(stringa(2)) = "SI" Then
                             valore = ContrCent(at)
@@ -84,6 +86,7 @@ Partial Module ModuloStampe
                     stringa = Split(dato, "-")
                     tag4 = UBound(stringa)
                     iv(riga) = Trim(stringa(0))
+                    ilv(riga) = Trim(stringa(1))
                     If tag4 > 1 Then
                         If Trim(stringa(2)) = "SI" Then
                             valore = ContrAttiv
@@ -120,6 +123,7 @@ Partial Module ModuloStampe
                     stringa = Split(dato, "-")
                     tag4 = UBound(stringa)
                     iv(riga) = Trim(stringa(0))
+                    ilv(riga) = Trim(stringa(1))
                     If tag4 > 1 Then
                         If Trim(stringa(2)) = "SI" Then
                             valore = ContrAttiv

@@ -29,17 +29,17 @@ Partial Public Class Tesserament
         Do While rst.Read
 
 
-            TextBox1.Text = rst("NomeSocio")
-            TextBox2.Text = rst("ViaSocio")
-            TextBox3.Text = rst("CapSocio")
-            TextBox4.Text = rst("CittaSocio")
-            TextBox6.Text = rst("CodFisSocio")
-            datnasccli = rst("DataNascita")
+            TextBox1.Text = rst("NomeSocio") & ""
+            TextBox2.Text = rst("ViaSocio") & ""
+            TextBox3.Text = rst("CapSocio") & ""
+            TextBox4.Text = rst("CittaSocio") & ""
+            TextBox6.Text = rst("CodFisSocio") & ""
+            datnasccli = rst("DataNascita") & ""
             TextBox5.Text = datnasccli
-            TextBox7.Text = rst("Codicesocio")
-            TextBox10.Text = rst("TelefonoSocio")
+            TextBox7.Text = rst("Codicesocio") & ""
+            TextBox10.Text = rst("TelefonoSocio") & ""
 
-            Label26.Text = rst("DataRinnovo")
+            Label26.Text = rst("DataRinnovo") & ""
 
         Loop
         rst.Close()
@@ -63,8 +63,8 @@ Partial Public Class Tesserament
         End If
 
 
-        ' With an empty birth date the age is not recomputed, and TextBox13 shows the previous
-        ' etacli.
+        ' With an empty birth date TextBox13 shows no age.
+        etacli = ""
         If datnasccli <> "" Then
 
             Dim x As Date = DateTime.Parse(datnasccli)

@@ -162,22 +162,23 @@ Partial Public Class Tesserament
 
         While rst1.Read
 
-            TextBox1.Text = rst1.Item("NomeSocio")
-            TextBox2.Text = rst1.Item("ViaSocio")
-            TextBox3.Text = rst1.Item("CapSocio")
-            TextBox4.Text = rst1.Item("CittaSocio")
-            datnasccli = rst1.Item("DataNascita")
+            TextBox1.Text = rst1.Item("NomeSocio") & ""
+            TextBox2.Text = rst1.Item("ViaSocio") & ""
+            TextBox3.Text = rst1.Item("CapSocio") & ""
+            TextBox4.Text = rst1.Item("CittaSocio") & ""
+            datnasccli = rst1.Item("DataNascita") & ""
             TextBox5.Text = datnasccli
-            TextBox6.Text = rst1.Item("CodFisSocio")
-            TextBox7.Text = rst1.Item("Codicesocio")
-            TextBox10.Text = rst1.Item("TelefonoSocio")
-            Label26.Text = rst1.Item("DataRinnovo")
+            TextBox6.Text = rst1.Item("CodFisSocio") & ""
+            TextBox7.Text = rst1.Item("Codicesocio") & ""
+            TextBox10.Text = rst1.Item("TelefonoSocio") & ""
+            Label26.Text = rst1.Item("DataRinnovo") & ""
 
 
         End While
         rst1.Close()
         ConnessioneS.Close()
-        If Not datnasccli = "" Then etacli = etaAnni(CDate(datnasccli), CDate(CStr(dd)))
+        etacli = ""
+        If IsDate(datnasccli) Then etacli = etaAnni(CDate(datnasccli), CDate(CStr(dd)))
 
         TextBox13.Text = etacli
 
@@ -406,8 +407,8 @@ Partial Public Class Tesserament
 
         ' With Tessera "SI", the ImpPremio deduction from TextBox18 applies only before
         ' DatMagCost, e.g. 40,00 - 5,00 = 35,00; on or after that date the full CostoEffetivo is
-        ' kept.
-        If Tessera = "SI" And CDate(TextBox8.Text) >= CDate(DatMagCost) Then
+        ' kept. A year with no block has no DatMagCost.
+        If Tessera = "SI" AndAlso IsDate(DatMagCost) AndAlso CDate(TextBox8.Text) >= CDate(DatMagCost) Then
             CostoTotaleTessera = CostoEffetivo
 
         ElseIf Tessera = "SI" And Val(TextBox18.Text) > 0 Then
@@ -434,7 +435,7 @@ Partial Public Class Tesserament
             If TextBox8.Text = "" Then TextBox8.Text = "00:00:00"
             ' ImpMag is subtracted unless the year shown is the current year and the date is on or
             ' after DatMagCost, e.g. 40,00 - 5,00 = 35,00.
-            If AnnoR = anno And CDate(TextBox8.Text) >= CDate(DatMagCost) Then
+            If AnnoR = anno AndAlso IsDate(DatMagCost) AndAlso CDate(TextBox8.Text) >= CDate(DatMagCost) Then
                 cifra = 0
 
                 cifra = CostoTotaleTessera

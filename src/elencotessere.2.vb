@@ -164,6 +164,8 @@ Partial Public Class ElencoTessere
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
         ' Stops the Label5 blinking before anything else is done.
         Timer1.Stop()
+        ' Emptying the list to reload it selects nothing: no card is filled or shown.
+        If ListBox2.SelectedIndex < 0 Then Exit Sub
         If provenienza = "TESSERAMENTO" Then
             'se devo aggiornare il socio
             If RadioButton19.Checked = True Then

@@ -172,6 +172,14 @@ Public Class DataTests
         controlladate()
         Assert.Equal("1", Maschere.Statistic.TextBox19.Text)
         Assert.Equal("1", Maschere.Statistic.TextBox18.Text)
+        ' A death with no year, after a card of this year, goes in no year's column but in the total.
+        anno = annotessera
+        NuovoSocio("0006", "BRUNI ELSA", "01/06/1940")
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET SituazioneAnag = 'DECEDUTA' WHERE CodiceSocio = '0006'")
+        CodSoc = "0006" : NumTessAff = "112"
+        RegistraTessere()
+        controlladate()
+        Assert.Equal({"0", "1"}, {Maschere.Statistic.TextBox55.Text, Maschere.Statistic.TextBox56.Text})
     End Sub
 
     <Fact>

@@ -163,6 +163,9 @@ Public Class MembersTests
     Public Sub TesseraRinnovataPerLAnno()
         Avvia()
         NuovoSocio("ROSSI MARIO")
+        ' A card of another municipality before any block of the year: its zero cost confirmed, nothing to pay.
+        TestEnv.Risposte.Enqueue(DialogResult.Yes)
+        Assert.Equal("0,00", Rinnovo("ROSSI MARIO", "NO").Label11.Text)
         Blocco()
         Dim t = Rinnovo("ROSSI MARIO", "101")
         Assert.Equal({"20,00", "10,00", "30"}, {t.Label11.Text, t.Label21.Text, t.TextBox11.Text})
@@ -170,8 +173,14 @@ Public Class MembersTests
         Evento(t.SALVACLI, "Click")
         Assert.Equal({"0001|" & Now.Year & "|101|SI"}, TestEnv.Leggi("DatiSoci.mdb", "SELECT CodiceTesSocio || '|' || AnnoTessera || '|' || TesseraAff || '|' || AttPiscina FROM tessere"))
         Assert.Equal({"002|20,00", "003|10,00"}, TestEnv.Leggi("DatiCentro.mdb", "SELECT CodiceGruppo || '|' || ImportoMov FROM PrimaNota ORDER BY CodiceGruppo"))
+        ' A phone stored as null reads as empty, by name and by card.
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET TelefonoSocio = NULL, DataNascita = '01/01/1950'")
         t.ListBox1.SelectedItem = "ROSSI MARIO"
         Assert.Equal("Socio già tesserato per l'anno " & Now.Year, t.Label1.Text)
+        ' With no birth date ("-") the card lookup shows no age (not the one before).
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET DataNascita = '-'")
+        t.TextBox15.Text = "101" : Evento(t.Button5, "Click")
+        Assert.Equal({"ROSSI MARIO", "", ""}, {t.TextBox1.Text, t.TextBox10.Text, t.TextBox13.Text})
     End Sub
 
     ' "Tessera gratuita": no association fee, the total paid (and its words, on the receipt) is the card alone.
@@ -249,6 +258,7 @@ Public Class MembersTests
         Assert.Equal("1", el.Label5.Text)
         ' The prints' TESSERA CENTRO column: VERDI's booking, and no card (not ROSSI's before him) among all members.
         TestEnv.Scrivi("DatiSoci.mdb", "INSERT INTO Tessere (CodiceTesSocio,DataRinnovoTes,AnnoTessera,TesseraAff,AttPiscina,AttPalestra,AttBallo,AttGinnastica,AttBalliGru,ComuneDive,NumAffDive) VALUES ('0002','" & Now.Date & "','" & Now.Year & "','PROPOSTA','NO','NO','NO','NO','NO','-','-')")
+        TestEnv.Scrivi("DatiSoci.mdb", "UPDATE Soci SET DataNascita = '31/12/1950' WHERE CodiceSocio = '0001'")
         For Each b In {el.RadioButton19, el.RadioButton9}
             b.Checked = True
             Evento(b, "Click")
@@ -257,6 +267,9 @@ Public Class MembersTests
         Dim verdi = Function(lista As String) Uscita(CartellaElab, "ELENCO SOCI CON TESSERE " & lista).Split(ChrW(10)).Single(Function(l) l.Contains("VERDI LUCA"))
         Assert.EndsWith(vbTab & "PROPOSTA", verdi("PROPOSTA"))
         Assert.EndsWith(vbTab, verdi("TUTTE"))
+        ' ROSSI, born 31/12, is listed with the years completed.
+        Dim rossi = Uscita(CartellaElab, "ELENCO SOCI CON TESSERE TUTTE").Split(ChrW(10)).Single(Function(l) l.Contains("ROSSI MARIO"))
+        Assert.Equal(CStr(Now.Year - If(Now.ToString("ddMM") = "3112", 1950, 1951)), rossi.Split(ChrW(9))(8))
     End Sub
 
     <Fact>

@@ -304,6 +304,9 @@ Public Class OfficeTests
         End Using
         Evento(Maschere.Paginiz.Button52, "Click")
         Dim c = Maschere.CaricaLoghi
+        ' A format ticked before any folder is chosen lists nothing.
+        Evento(c.CheckBox2, "Click")
+        Assert.Empty(c.FilesList.Items)
         ' The path the drive and folder lists give (browsing /tmp itself lists thousands of folders).
         c.TextBox1.Text = Path.Combine(cartella, "centro.jpg")
         Evento(c.Gest_LogoB, "Click")

@@ -30,7 +30,7 @@ Public Class PrintingTests
         Avvia()
         Dim p = Maschere.Paginiz
         For n = 1 To 25
-            InserisciSocio(n, "SOCIO " & n.ToString("00"), If(n = 2, "-", "01/01/1950"))
+            InserisciSocio(n, "SOCIO " & n.ToString("00"), If(n = 2, "-", If(n = 3, "31/12/1950", "01/01/1950")))
             p.ListBox3.Items.Add(n.ToString("0000") & " - SOCIO " & n.ToString("00"))
         Next
         p.TextBox10.Text = "25"
@@ -41,6 +41,8 @@ Public Class PrintingTests
         ' No birth date, no age (not the row before's).
         Dim riga = pag(0)(8).Split(ChrW(9))
         Assert.Equal({"SOCIO 02", "-", ""}, {riga(1), riga(4), riga(8)})
+        ' Born 31/12: the age in years completed.
+        Assert.Equal(CStr(Now.Year - If(Now.ToString("ddMM") = "3112", 1950, 1951)), pag(0)(9).Split(ChrW(9))(8))
         Assert.StartsWith("0023" & vbTab & "SOCIO 23", pag(0)(29))
         Assert.Equal(30, pag(0).Length)
         Assert.StartsWith("0024" & vbTab & "SOCIO 24", pag(1)(7))
@@ -234,6 +236,10 @@ Public Class PrintingTests
         Assert.Contains(" BALLI GRUPPO ", elenco)
         Assert.Contains(vbTab & "MARZO" & vbTab & "APRILE" & vbTab & "MAGGIO", elenco)
         Assert.Contains("ROSSI MARIO", elenco)
+        ' The address layout looks the member up by the code in the list.
+        i.RadioButton3.Checked = True
+        Evento(i.STAMPA, "Click")
+        Assert.Contains("0001" & vbTab & "ROSSI MARIO" & vbTab & "VIA ROMA 1" & vbTab & "SAVONA", Testo(Pagine().Last()))
     End Sub
 
     <Fact>
